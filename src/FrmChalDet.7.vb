@@ -1,0 +1,145 @@
+Imports System.Data.OleDb
+Imports mshtml
+Imports myNTOOL.imsTools
+Partial Public Class FrmChalDet
+    Inherits System.Windows.Forms.Form
+
+    Private Sub CmbChlBank_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbFclPnBank.KeyDown, CmbChlBank.KeyDown, CmbRange.KeyDown, CmbDiv.KeyDown, CmbCollectr.KeyDown, CmbPayCash.KeyDown, CmbChlType.KeyDown, CmbChlServ.KeyDown, CmbMonQtr.KeyDown
+        ContKyDwn(sender, e)
+    End Sub
+
+    Private Sub BtnTaxPayDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTaxPayDet.Click
+
+        ' Cleared first so the view does not keep text from the previous request.
+        RtbView.Text = ""
+        ' SelectedIndex is zero-based, but ShowTaxIn takes the period counted from 1. For example,
+        ' the first month or quarter in the list is passed as 1. With no selection, -1 becomes 0.
+        ShowTaxIn(CmbMonQtr.SelectedIndex + 1)
+
+
+        PnlEntr.Visible = False
+        PnlViewState.Visible = True
+
+        ' The panels share space, so the one shown must also be brought to the top.
+        PnlViewState.BringToFront()
+
+        RtbView.Focus()
+
+
+    End Sub
+    Private Sub BtnViewBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnViewBack.Click
+
+        PnlViewState.Visible = False
+        PnlEntr.Visible = True
+        PnlEntr.BringToFront()
+
+        TxtChlDate.Focus()
+
+    End Sub
+    Private Sub BtnCVatCrdtDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCVatCrdtDet.Click
+
+
+        ' Codes: 1 is all four combined, and 2 to 5 are single heads. The fallback branch sets 1
+        ' again so the code stays right when no radio button is checked.
+        Dim bit As Integer = 1
+        Dim bldr As String = ""
+        If RdSTaxCrdt.Checked Then
+            bit = 2
+            bldr = "FOR 1ST HALF (Service Tax)"
+        ElseIf RdEdCrdt.Checked Then
+            bit = 3
+            bldr = "FOR 1ST HALF (Education Cess)"
+        ElseIf RdSheCrdt.Checked Then
+            bit = 4
+            bldr = "FOR 1ST HALF (SHE Cess)"
+        ElseIf rdSBC.Checked Then
+            bit = 5
+            bldr = "FOR 1ST HALF (KKC)"
+        Else
+            bit = 1
+            bldr = "FOR 1ST HALF (Service Tax + Education Cess + SHE Cess + KKC)"
+        End If
+
+        ' The heading text always says 1ST HALF, whichever head is chosen.
+        ShowOpeningBalDet(1, bit, bldr)
+        Exit Sub
+
+
+    End Sub
+
+    Private Sub BtnChlPrnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnChlPrnt.Click
+        PrntRepFlg = "CHALLAN"
+        PrintOpt.Show()
+    End Sub
+    Private Sub BtnSPayDetPrnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSPayDetPrnt.Click
+        If WebBrowser1.Visible Then
+            WebBrowser1.ShowPrintPreviewDialog()
+        Else
+            ' The RTF goes to a fixed name under STAXFILEPATH, so each save replaces the previous
+            ' SPayDet.Rtf.
+            RtbView.SaveFile(STAXFILEPATH & "\SPayDet.Rtf", RichTextBoxStreamType.RichText)
+        End If
+
+    End Sub
+
+    Private Sub CmbChlBank_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbFclPnBank.KeyPress, CmbChlBank.KeyPress, CmbRange.KeyPress, CmbDiv.KeyPress, CmbCollectr.KeyPress, CmbPayCash.KeyPress, CmbChlType.KeyPress, CmbChlServ.KeyPress, CmbMonQtr.KeyPress
+        ContKyPress(sender, e)
+    End Sub
+
+    Private Sub BtnBankHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBankHelp.Click
+        HlpVis(sender, True, True)
+    End Sub
+    Private Sub TxtBnkName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtBnkName.GotFocus
+        HlpVis(sender, True, False)
+    End Sub
+    Private Sub TxtBnkName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtBnkName.KeyDown
+        ' F1 opens the bank help list, the same as the help button.
+        If e.KeyCode = Keys.F1 Then
+            HlpVis(sender, True, True)
+        End If
+    End Sub
+    Private Sub TxtBnkName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtBnkName.LostFocus
+        HlpVis(sender, False, False)
+    End Sub
+
+    Private Sub CmbPayCash_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbPayCash.SelectedIndexChanged
+        ' Only item 0 disables the cheque number. Every other payment mode needs it.
+        If CmbPayCash.SelectedIndex = 0 Then
+            TxtChqNo.Enabled = False
+        Else
+            TxtChqNo.Enabled = True
+        End If
+    End Sub
+    Private Sub BtnUpdtFromAss_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdtFromAss.Click
+        ' Defaults come from element 0 of the stored settings arrays.
+        GetSetComboId(CmbCollectr, False, ChlColltr(0))
+        GetSetComboId(CmbRange, False, ChlRange(0))
+        GetSetComboId(CmbChlBank, False, ChlBank(0))
+        GetSetComboId(CmbDiv, False, ChlDiv(0))
+        GetSetComboId(CmbFclPnBank, False, FocalBnk(0))
+    End Sub
+
+
+    Private Sub BtnUpdtFromServCatg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdtFromServCatg.Click
+        Dim ID As Integer = GetSetComboId(CmbChlServ.Text, True, 0)
+        ' Columns C1 to C5 map to collectorate, division, range, challan bank and focal bank, in
+        ' that order. This differs from the order used in the other update button, so keep the
+        ' indexes matched to the SELECT list. Recr(0) to Recr(4) assume one row is returned for
+        ' this category ID.
+        Dim Recr() As Object = GetValue(StructSM.con, "SELECT C1,C2,C3,C4,C5 FROM PAY WHERE TABID = " & ID, True)
+        GetSetComboId(CmbCollectr, False, Recr(0))
+        GetSetComboId(CmbDiv, False, Recr(1))
+        GetSetComboId(CmbRange, False, Recr(2))
+        GetSetComboId(CmbChlBank, False, Recr(3))
+        GetSetComboId(CmbFclPnBank, False, Recr(4))
+    End Sub
+
+    Private Sub Button1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.MouseHover
+        lblChalFormat.BringToFront()
+        lblChalFormat.Visible = True
+    End Sub
+
+    Private Sub Button1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.MouseLeave
+        lblChalFormat.Visible = False
+    End Sub
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents PnlMain As System.Windows.Forms.Panel
+    Friend WithEvents BtnChngAss As System.Windows.Forms.Button
+    Friend WithEvents LblDispStat As System.Windows.Forms.Label
+    Friend WithEvents PnlGrid As System.Windows.Forms.Panel
+    Friend WithEvents BtnDgBack As System.Windows.Forms.Button
+    Friend WithEvents btnproceed As System.Windows.Forms.Button
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents txtsearch As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents dg As System.Windows.Forms.DataGridView
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents BtnMinMz As System.Windows.Forms.Button
+    Friend WithEvents BtnClose As System.Windows.Forms.Button
+    Friend WithEvents lblFinYear As System.Windows.Forms.Label
+    Friend WithEvents RdCollectorate As System.Windows.Forms.RadioButton
+    Friend WithEvents BtnOpnFld As System.Windows.Forms.Button
+    Friend WithEvents RdBanks As System.Windows.Forms.RadioButton
+    Friend WithEvents RdDivision As System.Windows.Forms.RadioButton
+    Friend WithEvents RdRange As System.Windows.Forms.RadioButton
+    Friend WithEvents RdServRate As System.Windows.Forms.RadioButton
+    Friend WithEvents RdServCatg As System.Windows.Forms.RadioButton
+    Friend WithEvents RdAssessee As System.Windows.Forms.RadioButton
+    Friend WithEvents RdIntRate As System.Windows.Forms.RadioButton
+    Friend WithEvents RdOPut As System.Windows.Forms.RadioButton
+    Friend WithEvents RdServDistr As System.Windows.Forms.RadioButton
+    Friend WithEvents RdServRecvd As System.Windows.Forms.RadioButton
+    Friend WithEvents RdOpnCrdDet As System.Windows.Forms.RadioButton
+    Friend WithEvents RdCenVat As System.Windows.Forms.RadioButton
+    Friend WithEvents RdDocDet As System.Windows.Forms.RadioButton
+    Friend WithEvents RdChallan As System.Windows.Forms.RadioButton
+    Friend WithEvents RdFormST3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RdFormST1 As System.Windows.Forms.RadioButton
+    Friend WithEvents LblChlType As System.Windows.Forms.Label
+    Friend WithEvents LblStaxNo As System.Windows.Forms.Label
+    Friend WithEvents lblAssName As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents BtnChngYear As System.Windows.Forms.Button
+    Friend WithEvents RdeRetST3 As System.Windows.Forms.RadioButton
+    Friend WithEvents LblContact As System.Windows.Forms.Label
+    Friend WithEvents RdRetReg As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents CmbFinYr As System.Windows.Forms.ComboBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlChYear As System.Windows.Forms.Panel
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents rdDtSetup As System.Windows.Forms.RadioButton
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents rdXlsImp As System.Windows.Forms.RadioButton
+    Friend WithEvents rdXmlImp As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,50 @@
+Partial Class FrmOPutEnt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnImp As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents BtnImport As System.Windows.Forms.Button
+    Friend WithEvents TxtImpPath As System.Windows.Forms.TextBox
+    Friend WithEvents BtnBrowse As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents BtnImpBack As System.Windows.Forms.Button
+    Friend WithEvents BtnCopyXL As System.Windows.Forms.Button
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtCurrAdvance As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtCCessRate As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TxtCCess As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtKCCRate As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtKCCVal As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents lblKCC As System.Windows.Forms.Label
+    Friend WithEvents ServName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DCrDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DOCNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TOTAMT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EXPORT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Exempted As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ADVANCE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents OthrDed As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TAXABLEAMT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TAXVAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CESSVAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SHEVAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CNCESS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents KCCVal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TOTTAX1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TOTTAX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TAXR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CESSR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SHERATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CCessR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents KCCRate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ISERV As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TABID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CrDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CURRADV As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

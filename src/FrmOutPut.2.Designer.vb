@@ -1,0 +1,56 @@
+Partial Class FrmOutPut
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents BtnBack As System.Windows.Forms.Button
+    Friend WithEvents PnlOServDet As System.Windows.Forms.Panel
+    Friend WithEvents TxtOIntAmt As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label218 As System.Windows.Forms.Label
+    Friend WithEvents TxtOSTxAdjAmt As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label217 As System.Windows.Forms.Label
+    Friend WithEvents TxtOServTotPayb As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label216 As System.Windows.Forms.Label
+    Friend WithEvents TxtOSHECess As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label215 As System.Windows.Forms.Label
+    Friend WithEvents TxtOEducCess As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label214 As System.Windows.Forms.Label
+    Friend WithEvents TxtOSTax As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label213 As System.Windows.Forms.Label
+    Friend WithEvents TxtOSTaxbAmt As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label211 As System.Windows.Forms.Label
+    Friend WithEvents TxtOAbtAmt1 As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label210 As System.Windows.Forms.Label
+    Friend WithEvents TxtOAbtRt1 As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label209 As System.Windows.Forms.Label
+    Friend WithEvents TxtOServTot As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtOPrvOrdNo As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label208 As System.Windows.Forms.Label
+    Friend WithEvents Label207 As System.Windows.Forms.Label
+    Friend WithEvents DGrdOpPercDet As System.Windows.Forms.DataGridView
+    Friend WithEvents Label205 As System.Windows.Forms.Label
+    Friend WithEvents Label212 As System.Windows.Forms.Label
+    Friend WithEvents PnlOTaxChrgd As System.Windows.Forms.Panel
+    Friend WithEvents Label224 As System.Windows.Forms.Label
+    Friend WithEvents TxtOTaxPaid As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label228 As System.Windows.Forms.Label
+    Friend WithEvents Label223 As System.Windows.Forms.Label
+    Friend WithEvents TxtOBTaxbAmt As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtOConsdr As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label225 As System.Windows.Forms.Label
+    Friend WithEvents Label222 As System.Windows.Forms.Label
+    Friend WithEvents Label226 As System.Windows.Forms.Label
+    Friend WithEvents TxtOExempt As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtOAbtAmt2 As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label221 As System.Windows.Forms.Label
+    Friend WithEvents Label227 As System.Windows.Forms.Label
+    Friend WithEvents TxtOExport As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtOAbtRt2 As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label220 As System.Windows.Forms.Label
+    Friend WithEvents TxtOGrsBlAmt As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtOPureAgnt As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents Label219 As System.Windows.Forms.Label
+    Friend WithEvents Label229 As System.Windows.Forms.Label
+    Friend WithEvents PnlEntr As System.Windows.Forms.Panel
+    Friend WithEvents Label292 As System.Windows.Forms.Label
+    Friend WithEvents RdServRecpt As System.Windows.Forms.RadioButton
+End Class

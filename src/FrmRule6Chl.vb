@@ -1,0 +1,255 @@
+Imports System.Data.OleDb
+Imports myNTOOL.imsTools
+Partial Public Class FrmRule6Chl
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' These are saved into every row written by BtnSave.
+    ''' </summary>
+    Public EntFlg, CHALID As Int32
+    Dim AddFlg As Boolean
+
+    Friend WithEvents PnlEntr As System.Windows.Forms.Panel
+    Friend WithEvents TxtIBillDt As myNTOOL.imsTools.Mydate1.MyDate
+    Friend WithEvents TxtIPAddr As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtIRegNo As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtICrdDate As myNTOOL.imsTools.Mydate1.MyDate
+    Friend WithEvents TxtIDocNo As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtITotCrdt As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtISheCess As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtIEduCess As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtISTax As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtIBillVal As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents CmbIAllServ As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtIpSearch As System.Windows.Forms.TextBox
+    Friend WithEvents DGrdLst As System.Windows.Forms.DataGridView
+    Friend WithEvents BtnMod As System.Windows.Forms.Button
+    Friend WithEvents BtnRem As System.Windows.Forms.Button
+    Friend WithEvents TxtSheRate As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtEdRate As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtSRate As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents CmbIPName As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents PnlDGrd As myNTOOL.imsTools.MyPnlDGrdLst
+    Friend WithEvents BtnPrnt As System.Windows.Forms.Button
+    Friend WithEvents TxtTDate As System.Windows.Forms.TextBox
+    Friend WithEvents CmbMonQtr As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtCCEssRate As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents TxtCCEss As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents DOCNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IVAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ICR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TAXVAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CESSVAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SHEVAL As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents REGNO As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PNAME As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BDATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IADDR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TAXR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CESSR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SHERATE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CCessR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ISERV As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TABID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtKCCRate As myNTOOL.imsTools.myTextbox1.MyTextbox
+    Friend WithEvents txtKCC As myNTOOL.imsTools.myTextbox1.MyTextbox
+
+    Public Sub ShowRec()
+        If DGrdLst.Rows.Count > 0 Then
+            TxtICrdDate.Text = DGrdLst.CurrentRow.Cells("DCrDATE").Value
+            TxtIDocNo.Text = DGrdLst.CurrentRow.Cells("DOCNO").Value
+            CmbIPName.Text = DGrdLst.CurrentRow.Cells("PNAME").Value
+            TxtIRegNo.Text = DGrdLst.CurrentRow.Cells("REGNO").Value
+            TxtIPAddr.Text = DGrdLst.CurrentRow.Cells("IADDR").Value
+            ' The service name is padded to 150 characters and followed by the service id.
+            ' GetSetComboId receives this same text in GetPTRate and on save.
+            CmbIAllServ.Text = padright(DGrdLst.CurrentRow.Cells("IPSERVNAME").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("ISERV").Value
+            TxtIBillDt.Text = DGrdLst.CurrentRow.Cells("BDATE").Value
+            TxtIBillVal.Text = DGrdLst.CurrentRow.Cells("IVAL").Value
+
+            TxtSRate.Text = DGrdLst.CurrentRow.Cells("TAXR").Value
+            TxtEdRate.Text = DGrdLst.CurrentRow.Cells("CESSR").Value
+            TxtSheRate.Text = DGrdLst.CurrentRow.Cells("SHERATE").Value
+            TxtISTax.Text = DGrdLst.CurrentRow.Cells("TAXVAL").Value
+            TxtIEduCess.Text = DGrdLst.CurrentRow.Cells("CESSVAL").Value
+            TxtISheCess.Text = DGrdLst.CurrentRow.Cells("SHEVAL").Value
+            TxtITotCrdt.Text = DGrdLst.CurrentRow.Cells("ICR").Value
+
+            ' Reading a missing column or a null value throws and is ignored here, leaving the
+            ' previous field values in place.
+            Try
+                TxtCCEssRate.Text = DGrdLst.CurrentRow.Cells("CCessR").Value
+                TxtCCEss.Text = DGrdLst.CurrentRow.Cells("CNCess").Value
+            Catch
+            End Try
+            Try
+                txtKCCRate.Text = DGrdLst.CurrentRow.Cells("KCCRATE").Value
+                txtKCC.Text = DGrdLst.CurrentRow.Cells("KCCVAL").Value
+            Catch
+            End Try
+            ' The amounts are recomputed from the rates, so stored amounts are replaced by fresh
+            ' calculations.
+            Call CalRule6Chal()
+        End If
+    End Sub
+
+    Public Sub GetPTRate(ByVal PDate As String)
+        Dim ServId As Double, IArr(0 To 6) As Object, TArr As ArrayList, I As Integer, FlgDef As Boolean = True
+        ServId = GetSetComboId(CmbIAllServ.Text, True, 0)
+        afill(IArr, 0, 0)
+        ' The rate table is looked up by TxtTDate, while rows are picked by the bill date in
+        ' PDate. Both dates go through the save format, so they compare in the same form.
+        TArr = GetCatgDateRateArr(ServId, False, SetDateInSaveFormat(TxtTDate.Text))
+        For I = 0 To TArr.Count - 1
+            ' Rows with a blank date or a zero tax rate are skipped. If no row matches, the rates
+            ' stay as IArr was filled before the loop.
+            If TArr(I)(0).ToString.Trim <> "" And TArr(I)(2) <> 0 Then
+                If PDate >= TArr(I)(0) Then
+                    IArr(1) = TArr(I)(2)
+                    IArr(2) = TArr(I)(3)
+                    IArr(4) = TArr(I)(4)
+                    IArr(5) = TArr(I)(7)
+                    IArr(6) = TArr(I)(8)
+                    ' Later matching rows overwrite earlier ones, so the last row dated on or
+                    ' before PDate supplies the rates. IArr(3) is the effective rate, e.g. 10 +
+                    ' 0.5 + 0.5 + 10 × (2 + 1) / 100 = 11.3.
+                    IArr(3) = (TArr(I)(2) + TArr(I)(7) + TArr(I)(8)) + ((TArr(I)(2) * (TArr(I)(3) + IArr(4))) / 100)
+                    FlgDef = False
+                End If
+            End If
+        Next
+        ' From 25/02/2009, any rate of 5 or more is replaced by fixed rates of 10, 2 and 1. The
+        ' two extra cess rates become 0.5 only from their own start dates; before those dates they
+        ' keep what the table gave.
+        If PDate >= SetDateInSaveFormat("25/02/2009") And IArr(1) >= 5.0 Then
+            IArr(1) = 10
+            IArr(2) = 2
+            IArr(4) = 1
+            If PDate >= SetDateInSaveFormat("15/11/2015") Then
+                IArr(5) = 0.5
+            End If
+            If PDate >= SetDateInSaveFormat("01/06/2016") Then
+                IArr(6) = 0.5
+            End If
+            IArr(3) = (IArr(1) + IArr(5) + IArr(6)) + ((IArr(1) * (IArr(2) + IArr(4))) / 100)
+            FlgDef = False
+        End If
+        TxtSRate.Text = IArr(1)
+        TxtEdRate.Text = IArr(2)
+        TxtSheRate.Text = IArr(4)
+        TxtCCEssRate.Text = IArr(5)
+        txtKCCRate.Text = IArr(6)
+        Call CalRule6Chal()
+    End Sub
+
+    Public Sub CalRule6Chal()
+        ' Tax must be set first, because both cesses on the next lines are taken from the rounded
+        ' tax. Example: a bill of 10000 at 10% gives tax 1000, cesses 20 and 10, the two extra
+        ' cesses 50 and 50, and a total of 1130.
+        TxtISTax.Text = Math.Round((TxtIBillVal.Value * TxtSRate.Value) / 100, 0)
+        TxtIEduCess.Text = Math.Round((TxtISTax.Value * TxtEdRate.Value) / 100, 0)
+        TxtISheCess.Text = Math.Round((TxtISTax.Value * TxtSheRate.Value) / 100, 0)
+        ' These two cesses are charged on the bill value, not on the tax.
+        TxtCCEss.Text = Math.Round((TxtIBillVal.Value * TxtCCEssRate.Value) / 100, 0)
+        txtKCC.Text = Math.Round((TxtIBillVal.Value * txtKCCRate.Value) / 100, 0)
+        TxtITotCrdt.Text = TxtISTax.Value + TxtIEduCess.Value + TxtISheCess.Value + TxtCCEss.Value + txtKCC.Value
+    End Sub
+
+    Private Sub BtnRem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If DGrdLst.Rows.Count > 0 Then
+            If MsgBox("Would you like to remove Input Service Credit Details ?", MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                ' The database row is deleted before the grid row is removed, because the TABID is
+                ' read from the current row.
+                Call DBQuery(StructAss.con, "DELETE * FROM RULE6CHL WHERE TABID = " & DGrdLst.CurrentRow.Cells("TABID").Value, True)
+                DGrdLst.Rows.Remove(DGrdLst.CurrentRow)
+                Call SetContr4Grid(DGrdLst, BtnMod, BtnRem, BtnPrnt, True, Nothing)
+            End If
+        End If
+        DGrdLst.Focus()
+    End Sub
+
+    Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Close()
+    End Sub
+
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim RecId As Int32
+        RecId = GetTabId(AddFlg, StructAss.con, "RULE6CHL", DGrdLst)
+        ' With no period selected, SelectedIndex is -1, so MONTH is stored as 0.
+        DBQuery(StructAss.con, "UPDATE RULE6CHL SET [CHALID] = " & CHALID & ",[MONTH] = " & CmbMonQtr.SelectedIndex + 1 & ",[ENTFLG] = " & EntFlg & "," &
+                                                "[DATE] = '" & TxtICrdDate.SetDateInSaveFormat & "',[DOCNO] = '" & Replace(TxtIDocNo.Text, "'", "''") & "',[NAME] = '" & Replace(CmbIPName.Text, "'", "''") & "',[REGNO] = '" & Replace(TxtIRegNo.Text, "'", "''") & "',[IADDR] = '" & Replace(TxtIPAddr.Text, "'", "''") & "'," &
+                                                "[ISERV] = " & GetSetComboId(CmbIAllServ.Text, True, 0) & ",[BDATE] = '" & TxtIBillDt.SetDateInSaveFormat & "',[IVAL] = " & TxtIBillVal.Value & "," &
+                                                "[TAXR] = " & TxtSRate.Value & ",[CESSR] = " & TxtEdRate.Value & ",[SHERATE] = " & TxtSheRate.Value & ",[TAXVAL] = " & TxtISTax.Value & ",[CESSVAL] = " & TxtIEduCess.Value & ",[SHEVAL] = " & TxtISheCess.Value & "," &
+                                                "[ICR] = " & TxtITotCrdt.Value & " WHERE TABID = " & RecId, True)
+        ' The cess columns are written by separate statements after the main update, all keyed by
+        ' the same RecId.
+        DBQuery(StructAss.con, "UPDATE RULE6CHL SET [CCessR] = " & TxtCCEssRate.Value & ", [CNCess] = " & TxtCCEss.Value & " WHERE TABID = " & RecId, False)
+        DBQuery(StructAss.con, "UPDATE RULE6CHL SET [KCCRATE] = " & txtKCCRate.Value & ", [KCCVAL] = " & txtKCC.Value & " WHERE TABID = " & RecId, False)
+        Call FillGrd()
+        Call BtnBack_Click(sender, e)
+    End Sub
+
+    Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        PnlEntr.Visible = False
+        PnlDGrd.Visible = True
+        DGrdLst.Focus()
+    End Sub
+
+    Private Sub TxtIBillVal_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        Call CalRule6Chal()
+    End Sub
+
+    Private Sub CmbIAllServ_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Call ContKyDwn(sender, e)
+    End Sub
+
+    Private Sub TxtIBillDt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Leaving the bill date refetches the rates, overwriting any rates typed by hand.
+        GetPTRate(TxtIBillDt.SetDateInSaveFormat)
+    End Sub
+
+    Private Sub BtnPartyHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Both this form and FrmChalDet stay disabled after this handler returns while CommPMast
+        ' is open beside the party name.
+        FrmChalDet.Enabled = False
+        Enabled = False
+        CommPMast.FrmTop = Top + CmbIPName.Top
+        CommPMast.Show()
+    End Sub
+
+    Private Sub CmbIAllServ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Call ContKyPress(sender, e)
+    End Sub
+
+    Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        ClearSearchTB(e, TxtIpSearch, Nothing)
+    End Sub
+
+    Private Sub DGrdLst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Select Case e.KeyCode
+            ' Moving around the grid clears the search text, so the next typed character starts a
+            ' new search.
+            Case Keys.PageUp, Keys.PageDown, Keys.Left, Keys.Up, Keys.Right, Keys.Down
+                TxtIpSearch.Text = ""
+        End Select
+    End Sub
+
+    Private Sub DGrdLst_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        DGrdForSearch(e.KeyChar, TxtIpSearch)
+    End Sub
+
+    Private Sub TxtSearch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown Or e.KeyCode = Keys.PageUp Then
+            TxtIpSearch.Text = ""
+        End If
+    End Sub
+
+    Private Sub TxtSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        check4Search(DGrdLst, colindex, TxtIpSearch, False, False)
+    End Sub
+
+    Private Sub TxtSCessRate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+        Call CalRule6Chal()
+    End Sub
+
+End Class
