@@ -13,7 +13,7 @@ Friend Module DirectIE
     Public Function eChallanDirect(xSTAXNo As String, xWebLink As String, XCaptcha As String, Flag As Integer)
         xAssSTaxNo = xSTAXNo
 
-        Dim xdoc As HTMLDocument
+        Dim xdoc As mshtml.HTMLDocument
         Dim xinputs As IHTMLElementCollection
         Dim ipElem As IHTMLElement
         Dim sElemName As String
@@ -73,7 +73,7 @@ Out_:
     ''' Clicks the xCount-th match (1-based) of xTag whose xAttrb contains xSrchVal, ignoring case;
     ''' with xCount = 2 the second match is clicked. The default -1 never clicks and returns False.
     ''' </summary>
-    Public Function ExecByTag(xDoc As HTMLDocument, xTag As String, xAttrb As String, xSrchVal As String, Optional xCount As Integer = -1) As Boolean
+    Public Function ExecByTag(xDoc As mshtml.HTMLDocument, xTag As String, xAttrb As String, xSrchVal As String, Optional xCount As Integer = -1) As Boolean
         ExecByTag = False
         Dim mycountr As Integer = 0
         Dim xels As IHTMLElementCollection = xDoc.getElementsByTagName(xTag)

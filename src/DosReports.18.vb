@@ -69,7 +69,7 @@ Partial Module DosReports
 
       If Flag > 1 Then
       End If
-      PLine(Boldon() + padcentre("DETAILS OF INPUT SERVICE CREDIT RECEIVED & DISTRIBUTED", 78) + BoldOff, False)
+      PLine(Boldon + padcentre("DETAILS OF INPUT SERVICE CREDIT RECEIVED & DISTRIBUTED", 78) + BoldOff, False)
       ' For 2012 with SetupArr(3) at most 2, flags 2 to 5 are quarters. Otherwise flags 2 and 3
       ' are half-years. Flag 1 is always the whole year, and other flags print no period line.
       If (FinYear = 2012 And SetupArr(3) <= 2) Then
@@ -99,24 +99,24 @@ Partial Module DosReports
       End If
 
       PLine("", False)
-      PLine(Boldon() + "INPUT SERVICE CREDIT RECEIVED" + BoldOff, False)
-      PLine(CompOn() + "========================================================================================================================================" + CompOff(), False)
-      PLine(CompOn() + "Sr  Date and No. of            Detail of                           Category of Service                     ------ Credit Received ------" + CompOff, False)
-      PLine(CompOn() + "No. Document on which          service provider                    on which credit                           Service Education     Total" + CompOff, False)
-      PLine(CompOn() + "    credit is received         ST Reg. No./Address                 received                                      Tax      Cess    Credit" + CompOff, False)
-      PLine(CompOn() + "----------------------------------------------------------------------------------------------------------------------------------------" + CompOff, False)
+      PLine(Boldon + "INPUT SERVICE CREDIT RECEIVED" + BoldOff, False)
+      PLine(CompOn + "========================================================================================================================================" + CompOff, False)
+      PLine(CompOn + "Sr  Date and No. of            Detail of                           Category of Service                     ------ Credit Received ------" + CompOff, False)
+      PLine(CompOn + "No. Document on which          service provider                    on which credit                           Service Education     Total" + CompOff, False)
+      PLine(CompOn + "    credit is received         ST Reg. No./Address                 received                                      Tax      Cess    Credit" + CompOff, False)
+      PLine(CompOn + "----------------------------------------------------------------------------------------------------------------------------------------" + CompOff, False)
       ' Section 1 prints credit received and section 2 prints credit distributed, each under its
       ' own header.
       PrnIdstRU(Flag, 1, False)
 
       PLine("", False)
 
-      PLine(Boldon() + "SERVICE CREDIT DISTRIBUTED" + BoldOff, False)
-      PLine(CompOn() + "========================================================================================================================================" + CompOff(), False)
-      PLine(CompOn() + "Sr  Date and                   Detail of                           Category of Service                    ---- Credit Distributed ------" + CompOff, False)
-      PLine(CompOn() + "No. Document no. of            service recepient                   on which credit                           Service Education     Total" + CompOff, False)
-      PLine(CompOn() + "    credit distributed         ST Reg. No./Address                 distributed                                   Tax      Cess    Credit" + CompOff, False)
-      PLine(CompOn() + "----------------------------------------------------------------------------------------------------------------------------------------" + CompOff, False)
+      PLine(Boldon + "SERVICE CREDIT DISTRIBUTED" + BoldOff, False)
+      PLine(CompOn + "========================================================================================================================================" + CompOff, False)
+      PLine(CompOn + "Sr  Date and                   Detail of                           Category of Service                    ---- Credit Distributed ------" + CompOff, False)
+      PLine(CompOn + "No. Document no. of            service recepient                   on which credit                           Service Education     Total" + CompOff, False)
+      PLine(CompOn + "    credit distributed         ST Reg. No./Address                 distributed                                   Tax      Cess    Credit" + CompOff, False)
+      PLine(CompOn + "----------------------------------------------------------------------------------------------------------------------------------------" + CompOff, False)
       PrnIdstRU(Flag, 2, False)
    End Sub
 End Module

@@ -1663,4 +1663,31 @@ Partial Class FrmCenVat
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents Label299 As System.Windows.Forms.Label
+    Friend WithEvents BtnIServ As System.Windows.Forms.Button
+    Friend WithEvents BtnGds As System.Windows.Forms.Button
+    Friend WithEvents BtnInput As System.Windows.Forms.Button
+    Friend WithEvents Label242 As System.Windows.Forms.Label
+    Friend WithEvents Label240 As System.Windows.Forms.Label
+    Friend WithEvents Label237 As System.Windows.Forms.Label
+    Friend WithEvents Label235 As System.Windows.Forms.Label
+    Friend WithEvents Label234 As System.Windows.Forms.Label
+    Friend WithEvents Label233 As System.Windows.Forms.Label
+    Friend WithEvents Label232 As System.Windows.Forms.Label
+    Friend WithEvents Label231 As System.Windows.Forms.Label
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents BtnBack As System.Windows.Forms.Button
+    Friend WithEvents Label236 As System.Windows.Forms.Label
+    Friend WithEvents lblKCCTop As System.Windows.Forms.Label
+    Friend WithEvents BtnOthr As System.Windows.Forms.Button
+    Friend WithEvents BtnLTU As System.Windows.Forms.Button
+    Friend WithEvents BtnDistr As System.Windows.Forms.Button
+    Friend WithEvents TxtTDate As System.Windows.Forms.TextBox
+    Friend WithEvents Label298 As System.Windows.Forms.Label
+    Friend WithEvents TxtFDate As System.Windows.Forms.TextBox
+    Friend WithEvents Label297 As System.Windows.Forms.Label
+    Friend WithEvents BtnMonSel As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
 End Class

@@ -1444,4 +1444,40 @@ Partial Class FrmRule6Chl
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents BtnPartyHelp As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label247 As System.Windows.Forms.Label
+    Friend WithEvents Label246 As System.Windows.Forms.Label
+    Friend WithEvents Label245 As System.Windows.Forms.Label
+    Friend WithEvents Label244 As System.Windows.Forms.Label
+    Friend WithEvents Label243 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents BtnBack As System.Windows.Forms.Button
+    Friend WithEvents Label254 As System.Windows.Forms.Label
+    Friend WithEvents Label255 As System.Windows.Forms.Label
+    Friend WithEvents Label256 As System.Windows.Forms.Label
+    Friend WithEvents Label257 As System.Windows.Forms.Label
+    Friend WithEvents Label260 As System.Windows.Forms.Label
+    Friend WithEvents Label265 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents DCrDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IPServName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CNCESS As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CrDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label294 As System.Windows.Forms.Label
+    Friend WithEvents BtnNew As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents PnlMonSel As System.Windows.Forms.Panel
+    Friend WithEvents Label298 As System.Windows.Forms.Label
+    Friend WithEvents TxtFDate As System.Windows.Forms.TextBox
+    Friend WithEvents Label297 As System.Windows.Forms.Label
+    Friend WithEvents BtnMonSel As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lblKCC As System.Windows.Forms.Label
 End Class

@@ -77,7 +77,7 @@ Module GenModule
         If Not IsNothing(DGrdLst.Columns("N" & ColNm)) Then
             If DGrdLst.Columns(ColNm).DefaultCellStyle.Format = "dd/MM/yyyy" Then
                 RetDesc = DGrdLst.Rows(RowId).Cells(ColNm).Value
-                DGrdLst.Rows(RowId).Cells("N" & ColNm).Value = DtObj.SetDateInSaveFormat()(RetDesc)
+                DGrdLst.Rows(RowId).Cells("N" & ColNm).Value = DtObj.SetDateInSaveFormat(RetDesc)
             End If
         End If
     End Sub
@@ -93,9 +93,9 @@ Module GenModule
                     If DGrdLst.Columns(CurCell).DefaultCellStyle.Format = "dd/MM/yyyy" Then
                         Try
                             If Not SortDtColAssd Then
-                                DGrdLst.Sort(DGrdLst.Columns(tmpClmN), ComponentModel.ListSortDirection.Ascending)
+                                DGrdLst.Sort(DGrdLst.Columns(tmpClmN), System.ComponentModel.ListSortDirection.Ascending)
                             Else
-                                DGrdLst.Sort(DGrdLst.Columns(tmpClmN), ComponentModel.ListSortDirection.Descending)
+                                DGrdLst.Sort(DGrdLst.Columns(tmpClmN), System.ComponentModel.ListSortDirection.Descending)
                             End If
                         Catch
                         End Try

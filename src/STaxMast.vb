@@ -342,7 +342,7 @@ Public Class STaxMast
                     Dim BankDatabase As New myDatabase()
                     Dim Rowsmade As New Integer
                     BankDatabase.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DATAPATH & "\BANKMASTER.mdb")
-                    FillGridData(BankDatabase.Con, "SELECT BANKCODE,BANKNAME,BRANCH,ADDRESS FROM BSRCODE", DgBank)
+                    Tool.FillGridData(BankDatabase.Con, "SELECT BANKCODE,BANKNAME,BRANCH,ADDRESS FROM BSRCODE", DgBank)
                     GridBHeader()
                 End If
 

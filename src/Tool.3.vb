@@ -35,11 +35,6 @@ Partial Module Tool
 
 #Region " Chalan Related Information "
 
-    Public ChlColltr As Object()
-    Public ChlRange As Object()
-    Public ChlBank As Object()
-    Public ChlDiv As Object()
-    Public FocalBnk As Object()
 
 #End Region
 

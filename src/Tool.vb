@@ -33,10 +33,6 @@ Partial Module Tool
     Public LTUName As String, PremCode As String, PremAdd1 As String, PremAdd2 As String, PremArea As String
     Public PremCity As String, PremPin As String, PremAdd5 As String
     Public AssRetType As Integer, NatureType As Integer, CompType As Integer, Amendmt As Integer
-    Public LastTaxPayer As Boolean
-    Public ServType As Boolean
-    Public InpServDistr As Boolean
-    Public AnyPrvdTax, TOverUpto60Lakhs As Boolean
     Private tmprowid As Integer
     Private pcol As Integer
     Public IsDemoFlag As Boolean = False

@@ -14,7 +14,7 @@ Partial Module XMLFile
             Dim i As Integer = 1
             Dim ChallanType As Integer = 1
             Dim xretValue As Object = ""
-            Dim retData As Object() = DosReports.PrntNewPaidDet(ChallanType, xretValue, AssId, SetupArr(3))
+            Dim retData As Object() = DosReports.PrntNewPaidDet(ChallanType, xretValue, AssId, SetupArr(3), 0, 0, True)
             Dim DateArr As Object = retData(0)
             AdvPayArr = retData(1)
             Try

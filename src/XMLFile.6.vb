@@ -16,7 +16,7 @@ Partial Module XMLFile
             Next j
             ' This condition must stay identical to the closing tag's condition so the XML stays
             ' balanced.
-            If (FinYear = 2012 And SetupArr.Item(3) >= 2) Or FinYear > 2012 Then PLine("    <CHALLAN-SERVICE>")
+            If (FinYear = 2012 And SetupArr(3) >= 2) Or FinYear > 2012 Then PLine("    <CHALLAN-SERVICE>")
             PLine("    <CHALLAN-NUMBERS>")
             ' Receipts are written by entry index, then by month, so the output interleaves
             ' months: the first receipt of every month, then the second of every month, and so on.
@@ -26,12 +26,12 @@ Partial Module XMLFile
                     ' must have the same shape as ChallanArr(1).
                     If ChallanArr(1)(j).Length > i Then
                         If GetValueFlag(j) = True Then
-                            If (FinYear = 2012 And SetupArr.Item(3) >= 2) Or FinYear > 2012 Then
+                            If (FinYear = 2012 And SetupArr(3) >= 2) Or FinYear > 2012 Then
                                 PLine("        <CHALLAN-NUMBER>")
-                                If FinYear = 2012 And SetupArr.Item(3) <= 2 Then
-                                    ' The month offset moves with SetupArr.Item(3). For example,
+                                If FinYear = 2012 And SetupArr(3) <= 2 Then
+                                    ' The month offset moves with SetupArr(3). For example,
                                     ' value 2 adds 3, so j = 1 gives offset 3, the fourth month.
-                                    PLine("        <FOR-MONTH>" & GetPeriodStr(xAssStatus, xPeriod, j + IIf(SetupArr.Item(3) = 2, 3, IIf(SetupArr.Item(3) = 3, 6, IIf(SetupArr.Item(3) = 4, 9, 0))) - 1, "") & _
+                                    PLine("        <FOR-MONTH>" & GetPeriodStr(xAssStatus, xPeriod, j + IIf(SetupArr(3) = 2, 3, IIf(SetupArr(3) = 3, 6, IIf(SetupArr(3) = 4, 9, 0))) - 1, "") & _
                                             "</FOR-MONTH>")
                                 Else
                                 PLine("        <FOR-MONTH>" & GetPeriodStr(xAssStatus, xPeriod, j - 1, "") & _
@@ -51,11 +51,11 @@ Partial Module XMLFile
             Next i
             PLine("    </CHALLAN-NUMBERS>")
 
-            If FinYear = 2012 And SetupArr.Item(3) <= 2 Then
-                StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM DOCS WHERE [MONTH] >= " & IIf(SetupArr.Item(3) = 1, "1", IIf(SetupArr.Item(3) = 2, "4", IIf(SetupArr.Item(3) = 3, "7", "10"))) & " AND [MONTH] <= " & IIf(SetupArr.Item(3) = 1, "3", IIf(SetupArr.Item(3) = 2, "6", IIf(SetupArr.Item(3) = 3, "9", "12"))), StructAss.con)
+            If FinYear = 2012 And SetupArr(3) <= 2 Then
+                StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM DOCS WHERE [MONTH] >= " & IIf(SetupArr(3) = 1, "1", IIf(SetupArr(3) = 2, "4", IIf(SetupArr(3) = 3, "7", "10"))) & " AND [MONTH] <= " & IIf(SetupArr(3) = 1, "3", IIf(SetupArr(3) = 2, "6", IIf(SetupArr(3) = 3, "9", "12"))), StructAss.con)
             Else
                 ' Value 1 selects months 1 to 6. Any other value selects months 7 to 12.
-                StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM DOCS WHERE [MONTH] " & IIf(SetupArr.Item(3) = 1, "<=", ">") & " 6", StructAss.con)
+                StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM DOCS WHERE [MONTH] " & IIf(SetupArr(3) = 1, "<=", ">") & " 6", StructAss.con)
             End If
             StructAss.dr = StructAss.cmd.ExecuteReader()
             Dim oFlag As Boolean = False
@@ -64,17 +64,17 @@ Partial Module XMLFile
                 Try
                     If StructAss.dr.Item("OptNo") > 0 Then
                         PLine("<SOURCE-DOCUMENT-DETAIL>")
-                        If (FinYear = 2012 And SetupArr.Item(3) >= 2) Or FinYear > 2012 Then
+                        If (FinYear = 2012 And SetupArr(3) >= 2) Or FinYear > 2012 Then
                             PLine("        <DESC-PAYMENT-TYPE>" & GenSourceDocSection(StructAss.dr.Item("OptNo").ToString) & "</DESC-PAYMENT-TYPE>")
-                            ' When SetupArr.Item(3) is above 2, stored months 7 to 12 are shifted
+                            ' When SetupArr(3) is above 2, stored months 7 to 12 are shifted
                             ' down by 6. For example, MONTH 8 gives offset 1.
-                            PLine("        <MONTH_QUARTER>" & GetPeriodStr(xAssStatus, xPeriod, StructAss.dr.Item("MONTH") - IIf(SetupArr.Item(3) <= 2, 0, 6) - 1, "") & "</MONTH_QUARTER>")
+                            PLine("        <MONTH_QUARTER>" & GetPeriodStr(xAssStatus, xPeriod, StructAss.dr.Item("MONTH") - IIf(SetupArr(3) <= 2, 0, 6) - 1, "") & "</MONTH_QUARTER>")
                             PLine("        <CHALLAN-NO_PERIOD>" & StructAss.dr.Item("DocNo") & "</CHALLAN-NO_PERIOD>")
                             PLine("        <DATE>" & SetDateInShowFormat(StructAss.dr.Item("DocDate")) & "</DATE>")
                             PLine("        <AMOUNT>" & StructAss.dr.Item("Amount") & "</AMOUNT>")
                         Else
                             PLine("        <PAYMENT-TYPE>" & GenSourceDocSection(StructAss.dr.Item("OptNo").ToString) & "</PAYMENT-TYPE>")
-                            PLine("        <MONTH_QUARTER>" & GetPeriodStr(xAssStatus, xPeriod, StructAss.dr.Item("MONTH") - IIf(SetupArr.Item(3) = 1, 0, 6) - 1, "") & "</MONTH_QUARTER>")
+                            PLine("        <MONTH_QUARTER>" & GetPeriodStr(xAssStatus, xPeriod, StructAss.dr.Item("MONTH") - IIf(SetupArr(3) = 1, 0, 6) - 1, "") & "</MONTH_QUARTER>")
                             PLine("        <NO_PERIOD>" & StructAss.dr.Item("DocNo") & "</NO_PERIOD>")
                             PLine("        <DATE>" & SetDateInShowFormat(StructAss.dr.Item("DocDate")) & "</DATE>")
                         End If
@@ -90,7 +90,7 @@ Partial Module XMLFile
             ' empty.
             If oFlag = False Then
                 PLine("<SOURCE-DOCUMENT-DETAIL>")
-                If (FinYear = 2012 And SetupArr.Item(3) >= 2) Or FinYear > 2012 Then
+                If (FinYear = 2012 And SetupArr(3) >= 2) Or FinYear > 2012 Then
                     PLine("        <DESC-PAYMENT-TYPE></DESC-PAYMENT-TYPE>")
                     PLine("        <MONTH_QUARTER></MONTH_QUARTER>")
                     PLine("        <CHALLAN-NO_PERIOD></CHALLAN-NO_PERIOD>")
@@ -105,7 +105,7 @@ Partial Module XMLFile
                 PLine("</SOURCE-DOCUMENT-DETAIL>")
             End If
             PLine("    </SOURCE-DOCUMENT-DETAILS>")
-            If (FinYear = 2012 And SetupArr.Item(3) >= 2) Or FinYear > 2012 Then PLine("    </CHALLAN-SERVICE>")
+            If (FinYear = 2012 And SetupArr(3) >= 2) Or FinYear > 2012 Then PLine("    </CHALLAN-SERVICE>")
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try

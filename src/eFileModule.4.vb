@@ -7,8 +7,6 @@ Imports iTextSharp.text.pdf
 Imports iTextSharp.text
 
 Partial Module eFileModule
-    Public ReadOnly RET_STCNUMBER, RET_ASSESSEENAME, RET_FINYEAR, RET_RETPERIOD _
-    , RET_LARGETAXPAYER, RET_CITYNAME, RET_PREMISECODE, RET_CONSTIASS
 
     ''' <summary>
     ''' Two sheet layouts: FinYear 2013 and later, or 2012 with SetupArr(3) of 2 or more, use the

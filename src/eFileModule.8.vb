@@ -6,9 +6,9 @@ Partial Module eFileModule
     ''' set these first. Any error that escapes the inner Try blocks stops the fill where it is,
     ''' leaves the cells already written in place and is only shown in a message box.
     ''' </summary>
-    Public Sub SetDistributors(ByRef xApp As Excel.Application, ByRef WSPayService As Excel.Worksheet, ByVal DistributorsArr, ByVal xAssStatus As String)
+    Public Sub SetDistributors(ByRef xApp As Excel.Application, ByRef WSPayService As Excel.Worksheet, ByVal DistributorsArr As Object, ByVal xAssStatus As String)
         Try
-            Dim i As Integer = 8, j As Integer = 1, k As String, l As String, cdArr, m As String, n As String
+            Dim i As Integer = 8, j As Integer = 1, k As String, l As String, cdArr As Object, m As String, n As String
 
             cdArr = PrntNCrDTADet("", AssId, SetupArr(3), 1, True, "B")
 

@@ -1,0 +1,24 @@
+Imports System.Collections.ObjectModel
+Imports System.Reflection
+
+' Lays out a fresh copy of the data tree that the build writes beside FenraVo.exe (setup/) in a temporary folder and
+' starts the program's session on it as the start does: SetServTaxConn with the arguments "3 2017 <root>", then the
+' assessee's connection (OpnAssCon). Tests share the program's global state, so they run one at a time.
+Public Module TestTree
+    Public Root As String
+
+    Public Sub Start(Optional ByVal OpenAssessee As Boolean = True)
+        Dim bin As String = Path.GetDirectoryName(GetType(Tool).Assembly.Location)
+        Root = Path.Combine(Path.GetTempPath(), "fenravo-" & Guid.NewGuid().ToString("N"))
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(bin, "FenraVoData"), Root)
+        File.WriteAllText(Path.Combine(Application.StartupPath, "SoftPath.Tax"), Root)
+        SetArgs("3", "2017", Root)
+        Tool.SetServTaxConn()
+        If OpenAssessee Then Tool.OpnAssCon()
+    End Sub
+
+    ' My.Application.CommandLineArgs holds the test runner's own arguments; the program reads its arguments from there.
+    Public Sub SetArgs(ParamArray args() As String)
+        GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(FenraVo.My.MyProject.Application, New ReadOnlyCollection(Of String)(args), Nothing)
+    End Sub
+End Module
