@@ -1,0 +1,6 @@
+Public Class SplashScrn
+
+    Private Sub SplashScrn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SetServTaxConn()
+    End Sub
+End Class
