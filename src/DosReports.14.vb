@@ -11,10 +11,11 @@ Imports System.Net.Mail
 
 
 Partial Module DosReports
+    Private cmd As OleDbCommand, dr As OleDbDataReader
 
     Public Sub GetIST3CrDet(ByVal RType As Object, ByRef MtArr As Object, ByVal tFlag As Object, ByVal RHalf As Object, ByVal OptCess As Object)
         Dim Mon, k As Object, SvCr As Boolean = False, incr As Integer = 0, MBool As Boolean = False
-        cmd = New OleDbCommand("SELECT * FROM IDIST WHERE (TYPE) = ?", con)
+        cmd = New OleDbCommand("SELECT * FROM IDIST WHERE (TYPE) = ?", StructAss.con)
         cmd.Parameters.AddWithValue("@TYPE", RType)
         dr = cmd.ExecuteReader
         Do While dr.Read

@@ -4,6 +4,7 @@ Imports FenraVo.Tool.PrivVar
 Imports iTextSharp.text.pdf
 Imports iTextSharp.text
 Partial Module SpecialRep
+    Private cmd As OleDbCommand, dr As OleDbDataReader
 
 #Region "2nd Part"
     Public Sub Spec_PrnPremDet(ByRef OutStr As String, ByVal TblStartStr As String, ByVal TblEndStr As String, ByVal VarArr() As String)
@@ -14,7 +15,7 @@ Partial Module SpecialRep
 
         PrintedStr = GetHtmTableInfo(TblStartStr, TblEndStr, OutStr)
 
-        cmd = New OleDbCommand("SELECT * FROM PREM WHERE ASSID = ?", con)
+        cmd = New OleDbCommand("SELECT * FROM PREM WHERE ASSID = ?", StructM.con)
         cmd.Parameters.AddWithValue("?", AssId)
         dr = cmd.ExecuteReader
         ' The first row is read here, and the loop tests Read only at its end, so the first row is

@@ -26,11 +26,52 @@ Partial Module Tool
 #End Region
 
 #Region " Constants "
-
+    ''' <summary>SASS.RETURN, held in AssRetType: 1 files monthly; any other value is read as quarterly.</summary>
+    Public Enum enm_AssRetType
+        Monthly_Assessee = 1
+        Quarterly_Assessee = 2
+    End Enum
 #End Region
 
 #Region " HTML Report Declerations and Constants "
+    ''' <summary>n non-breaking spaces; at least one, so HtmlSpace(0) fills a blank cell.</summary>
+    Public Function HtmlSpace(ByVal n As Integer) As String
+        Return Replace(Space(Math.Max(n, 1)), " ", "&nbsp;")
+    End Function
 
+    Public Function PAGEBREAK() As String
+        Return "<p style='page-break-before:always'></p>"
+    End Function
+
+    ''' <summary>
+    ''' Opens a report cell Width % wide. Align is J(ustify), R(ight), C(entre) or L(eft); FontSize is the HTML
+    ''' font size 1-7. With a FontName the text goes in a font tag that TdEnd(True) closes.
+    ''' </summary>
+    Public Function TdStart(ByVal Width As Integer, ByVal ColSpan As Integer, ByVal RowSpan As Integer, ByVal Align As String, _
+            ByVal FontSize As Integer, Optional ByVal FontName As String = "", Optional ByVal BgColor As String = "", _
+            Optional ByVal Height As Integer = 0) As String
+        TdStart = "<td width=""" & Width & "%"""
+        If ColSpan > 0 Then TdStart &= " colspan=""" & ColSpan & """"
+        If RowSpan > 0 Then TdStart &= " rowspan=""" & RowSpan & """"
+        Select Case UCase(Align)
+            Case "J" : TdStart &= " align=""justify"""
+            Case "R" : TdStart &= " align=""right"""
+            Case "C" : TdStart &= " align=""center"""
+            Case Else : TdStart &= " align=""left"""
+        End Select
+        If BgColor <> "" Then TdStart &= " bgcolor=""" & BgColor & """"
+        If Height > 0 Then TdStart &= " height=""" & Height & """"
+        If FontName = "" Then
+            TdStart &= " style=""font-size:" & FontSize * 2 + 6 & "pt"">"
+        Else
+            TdStart &= "><font size=""" & FontSize & """ face=""" & FontName & """>"
+        End If
+    End Function
+
+    ''' <summary>Closes a TdStart cell: FontEnd closes its font tag, LineEnd starts a new source line.</summary>
+    Public Function TdEnd(Optional ByVal FontEnd As Boolean = False, Optional ByVal LineEnd As Boolean = False) As String
+        Return IIf(FontEnd, "</font>", "") & "</td>" & IIf(LineEnd, vbCrLf, "")
+    End Function
 #End Region
 
 #Region " Chalan Related Information "

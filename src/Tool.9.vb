@@ -1,0 +1,128 @@
+Imports System.Data.OleDb
+
+Partial Module Tool
+
+    ''' <summary>
+    ''' Blank test: Nothing, DBNull, a string of spaces only and a numeric zero are empty. Any other value,
+    ''' including a string of printer codes, is not.
+    ''' </summary>
+    Public Function empty(ByVal v As Object) As Boolean
+        If IsNothing(v) OrElse IsDBNull(v) Then Return True
+        If TypeOf v Is String OrElse TypeOf v Is Char Then Return v.ToString.Trim = ""
+        If IsNumeric(v) Then Return CDbl(v) = 0
+        Return False
+    End Function
+
+    ''' <summary>Closes the reader, disposes the command and, when one is given, closes the connection.</summary>
+    Public Sub DisposeCmd(ByVal cmd As OleDbCommand, ByVal dr As OleDbDataReader, Optional ByVal con As OleDbConnection = Nothing)
+        Try
+            If Not IsNothing(dr) Then dr.Close()
+            If Not IsNothing(cmd) Then cmd.Dispose()
+            If Not IsNothing(con) Then con.Close() : con.Dispose()
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>Puts a form inside ServMDI, showing ServMDI first (which hides FrmMain).</summary>
+    Public Sub SetMdiChild(ByVal frm As Form)
+        If Not ServMDI.Visible Then ServMDI.Show()
+        frm.MdiParent = ServMDI
+    End Sub
+
+    ''' <summary>Enter moves the focus on to the next control in tab order.</summary>
+    Public Sub ContKyDwn(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            e.Handled = True : e.SuppressKeyPress = True
+            CType(sender, Control).FindForm.SelectNextControl(sender, True, True, True, True)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A text field's help button (the F1/F2 button just right of it) shows while the field has the focus:
+    ''' a shows or hides it; b puts the cursor in the field. ctl is the field or its button.
+    ''' </summary>
+    Public Sub HlpVis(ByVal ctl As Object, ByVal a As Boolean, ByVal b As Boolean)
+        Dim Fld As Control = ctl, Btn As Control = Nothing
+        If TypeOf ctl Is Button Then Btn = ctl : Fld = HlpPair(Btn, False) Else Btn = HlpPair(Fld, True)
+        ' Leaving the field to click its button keeps the button.
+        If Not IsNothing(Btn) AndAlso (a OrElse Not Btn.ClientRectangle.Contains(Btn.PointToClient(Control.MousePosition))) Then Btn.Visible = a
+        If b AndAlso Not IsNothing(Fld) Then Fld.Focus()
+    End Sub
+
+    Private Function HlpPair(ByVal c As Control, ByVal FindBtn As Boolean) As Control
+        If IsNothing(c.Parent) Then Return Nothing
+        For Each o As Control In c.Parent.Controls
+            Dim Gap As Integer = IIf(FindBtn, o.Left - c.Right, c.Left - o.Right)
+            If o IsNot c AndAlso (TypeOf o Is Button) = FindBtn AndAlso Gap >= 0 AndAlso Gap <= 10 AndAlso Math.Abs(o.Top - c.Top) <= 5 Then Return o
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Sets the NULL fields of a table to 0 (numeric) or '' (text), so later reads and sums work.</summary>
+    Public Sub UpdtDBNullField(ByVal con As OleDbConnection, ByVal TableName As String)
+        Dim Cmd As OleDbCommand = Nothing, Dr As OleDbDataReader = Nothing, Sets As New List(Of String)
+        Try
+            Cmd = New OleDbCommand("SELECT * FROM " & TableName, con)
+            Dr = Cmd.ExecuteReader
+            For i As Integer = 0 To Dr.FieldCount - 1
+                Dim Nm As String = "[" & Dr.GetName(i) & "]"
+                Select Case Type.GetTypeCode(Dr.GetFieldType(i))
+                    Case TypeCode.String : Sets.Add(Nm & " = '' WHERE " & Nm)
+                    Case TypeCode.Double, TypeCode.Single, TypeCode.Decimal, TypeCode.Int16, TypeCode.Int32, TypeCode.Int64, TypeCode.Byte
+                        Sets.Add(Nm & " = 0 WHERE " & Nm)
+                End Select
+            Next
+        Catch
+        End Try
+        DisposeCmd(Cmd, Dr)
+        For Each s As String In Sets
+            DBQuery(con, "UPDATE " & TableName & " SET " & s & " IS NULL", False)
+        Next
+    End Sub
+
+    ''' <summary>Lists the months (RetType 1) or, for any other return type, the quarters of the financial year.</summary>
+    Public Sub FillMonQtr(ByVal RetType As Integer, ByVal cmb As ComboBox)
+        Dim Arr() As String = IIf(RetType = enm_AssRetType.Monthly_Assessee, MonArr, QtrArr)
+        cmb.Items.Clear()
+        cmb.Items.AddRange(Arr)
+    End Sub
+
+    ''' <summary>Grid look for pick lists: whole-row selection (a) and multi-selection (b).</summary>
+    Public Sub DGridSkin(ByVal dg As DataGridView, ByVal a As Boolean, ByVal b As Boolean)
+        dg.SelectionMode = IIf(a, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.CellSelect)
+        dg.MultiSelect = b
+    End Sub
+
+    Public Function IsLeapYr(ByVal yr As Integer) As Boolean
+        Return Date.IsLeapYear(yr)
+    End Function
+
+    ''' <summary>
+    ''' Makes the service-tax taxpayer row (MASTERS SASS) for AssId from the suite's taxpayer row (ASSESSEE)
+    ''' when it is missing, so that the SASS updates and reads that follow find it.
+    ''' </summary>
+    Public Sub InsertETaxToSTax()
+        Dim Cmd As OleDbCommand = Nothing, Dr As OleDbDataReader = Nothing, Row() As Object = Nothing
+        Try
+            Cmd = New OleDbCommand("SELECT NAME, PAN, STATUS FROM ASSESSEE WHERE TABID = ? AND TABID NOT IN (SELECT TABID FROM SASS)", StructM.con)
+            Cmd.Parameters.AddWithValue("?", AssId)
+            Dr = Cmd.ExecuteReader
+            If Dr.Read Then Row = New Object() {Dr("NAME"), Dr("PAN"), Dr("STATUS")}
+        Catch
+        End Try
+        DisposeCmd(Cmd, Dr)
+        If IsNothing(Row) Then Exit Sub
+        Try
+            Cmd = New OleDbCommand("INSERT INTO SASS (TABID, NAME, PANO, CATEGORY) VALUES (?, ?, ?, ?)", StructM.con)
+            Cmd.Parameters.AddWithValue("?", AssId)
+            For Each v As Object In Row
+                Cmd.Parameters.AddWithValue("?", v)
+            Next
+            Cmd.ExecuteNonQuery()
+        Catch
+        End Try
+        DisposeCmd(Cmd, Nothing)
+        UpdtDBNullField(StructM.con, "SASS")
+    End Sub
+
+End Module
