@@ -68,7 +68,7 @@ Partial Public Class CompMast
 
 #Region "Button"
 
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs)
+    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
         Try
             ' A stored type of 0 means no type has been saved yet, so no challan periods are
             ' remapped. Remapping happens only when the stored type differs from the new
@@ -118,7 +118,7 @@ Partial Public Class CompMast
     End Sub
 
 
-    Private Sub ChkAnyPrvTx_GotFocus(sender As Object, e As EventArgs)
+    Private Sub ChkAnyPrvTx_GotFocus(sender As Object, e As EventArgs) Handles ChkAnyPrvTx.GotFocus, ChkInpServDist.GotFocus, ChkLTaxPyr.GotFocus, ChkPrvBothServ.GotFocus, ChkServPrvd.GotFocus, ChkServRecpt.GotFocus, ChkExmpServ.GotFocus, ChkMfgExmGds.GotFocus, RdMorePrems.GotFocus, RdOnePrems.GotFocus
         ChkAnyPrvTx.BackColor = Color.Transparent
         ChkInpServDist.BackColor = Color.Transparent
         ChkLTaxPyr.BackColor = Color.Transparent
@@ -134,18 +134,18 @@ Partial Public Class CompMast
         sender.BackColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub ChkAnyPrvTx_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub ChkAnyPrvTx_KeyDown(sender As Object, e As KeyEventArgs) Handles ChkAnyPrvTx.KeyDown, ChkInpServDist.KeyDown, ChkLTaxPyr.KeyDown, ChkPrvBothServ.KeyDown, ChkServPrvd.KeyDown, ChkServRecpt.KeyDown, ChkExmpServ.KeyDown, ChkMfgExmGds.KeyDown, RdMorePrems.KeyDown, RdOnePrems.KeyDown
         Tool.ContKyDwn(sender, e)
     End Sub
 
-    Private Sub BtnRetST1_Click(sender As Object, e As EventArgs)
+    Private Sub BtnRetST1_Click(sender As Object, e As EventArgs) Handles BtnRetST1.Click
         ' Saves first so the FORMST1 print reads the values currently on screen.
         SaveDetails()
         Tool.PrntRepFlg = "FORMST1"
         PrintOpt.Show()
     End Sub
 
-    Private Sub btnSrvAdd_Click(sender As Object, e As EventArgs)
+    Private Sub btnSrvAdd_Click(sender As Object, e As EventArgs) Handles btnSrvAdd.Click
         PnlServLst.Visible = True
         PnlServLst.BringToFront()
         btnSrvAdd.Enabled = False
@@ -154,7 +154,7 @@ Partial Public Class CompMast
         CmbCatgLst.Focus()
     End Sub
 
-    Private Sub btnServSave_Click(sender As Object, e As EventArgs)
+    Private Sub btnServSave_Click(sender As Object, e As EventArgs) Handles btnServSave.Click
         ' Fills the first row that is Nothing or blank. Duplicates are checked case-insensitively
         ' and only in rows above that slot. This relies on filled rows staying packed at the top,
         ' which btnServRemove_Click maintains.
@@ -176,7 +176,7 @@ Partial Public Class CompMast
         BtnServBack_Click(sender, e)
     End Sub
 
-    Private Sub BtnServBack_Click(sender As Object, e As EventArgs)
+    Private Sub BtnServBack_Click(sender As Object, e As EventArgs) Handles BtnServBack.Click
         PnlServLst.Visible = False
         btnSrvAdd.Enabled = True
         btnServRemove.Enabled = True
@@ -190,7 +190,7 @@ Partial Public Class CompMast
     End Sub
 
 
-    Private Sub btnServRemove_Click(sender As Object, e As EventArgs)
+    Private Sub btnServRemove_Click(sender As Object, e As EventArgs) Handles btnServRemove.Click
         If Not IsNothing(DGrdServCatg.CurrentRow.Cells(0).Value) Then
             Dim CtIUd As Boolean = False
             ' Only values longer than 150 characters carry an id after position 150. Shorter
@@ -224,8 +224,103 @@ Partial Public Class CompMast
     End Sub
 
 
-    Private Sub CmbCatgLst_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub CmbCatgLst_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CmbCatgLst.KeyPress
         Tool.ContKyPress(sender, e)
+    End Sub
+
+    ' Each of these buttons brings up its own panel of the assessee's details in place of the others.
+    Private Sub BtnServCatg_Click(sender As Object, e As EventArgs) Handles BtnServCatg.Click, BtnContPers.Click, BtnPrntDet.Click, BtnChlDet.Click, BtnPremise.Click
+        Dim Pnl() As Panel = {PnlServCatg, PnlContPers, PnlPrntDet, PnlChlDet, PnlPrmsDet}
+        Dim i As Integer = Array.IndexOf(New Button() {BtnServCatg, BtnContPers, BtnPrntDet, BtnChlDet, BtnPremise}, sender)
+        For j As Integer = 0 To Pnl.Length - 1
+            Pnl(j).Visible = (j = i)
+        Next
+        Pnl(i).BringToFront()
+    End Sub
+
+#End Region
+
+#Region "Form"
+
+    ''' <summary>
+    ''' Fills the masters' lists and shows the assessee's SASS row and the return flags SaveDetails
+    ''' writes.
+    ''' </summary>
+    Private Sub CompMast_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Under Mono, setting MdiParent below loads the form again; that second Load has nothing to do.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
+        Me.Hide()
+        Tool.SetMdiChild(Me)
+        ServMDI.tStripFrmNm.Text = "ASSESSEE DETAIL"
+        Dim Cmbs() As ComboBox = {CmbCollectr, CmbDiv, CmbRange, CmbChlBank, CmbFclPnBank}
+        For i As Integer = 0 To 4
+            ' CMAST TYPE 1 collectorate, 2 division, 3 range, 4 banks (both bank lists).
+            Tool.FillComboWithId(Cmbs(i), "SELECT NAME,TabId FROM CMAST WHERE TYPE = " & Math.Min(i + 1, 4) & " ORDER BY NAME", Tool.StructSM.con)
+        Next
+        Tool.FillComboWithId(CmbCatgLst, "SELECT NAME,TabId FROM PAY ORDER BY NAME", Tool.StructSM.con, 150, False)
+        ' SaveDetails reads the ten category rows CAT01 to CAT10.
+        DGrdServCatg.Columns.Add("CATG", "")
+        DGrdServCatg.Columns(0).Width = DGrdServCatg.Width - 30
+        DGrdServCatg.Rows.Add(10)
+
+        Dim Cmd As New OleDb.OleDbCommand("SELECT * FROM SASS WHERE TABID = ?", Tool.StructM.con)
+        Cmd.Parameters.AddWithValue("?", Tool.AssId)
+        Dim Dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
+        If Dr.Read Then
+            TxtAssNm.Text = Dr("ASSNAME").ToString : TxtCompNm.Text = Dr("NAME").ToString : TxtCompNm1.Text = Dr("NAME1").ToString
+            TxtPan.Text = Dr("PANO").ToString : TxtPanName.Text = Dr("PANNAME").ToString
+            CmbStatus.SelectedIndex = CmbStatus.FindString(Tool.GetStStr(Val(Dr("CATEGORY").ToString)))
+            TxtSTaxCode.Text = Dr("STAXNO").ToString : TxtSTaxReg.Text = Dr("REGNO").ToString
+            CmbChlType.SelectedIndex = Val(Dr("RETURN").ToString) - 1
+            TxtBusCmDate.SetDateInShowFormat(Dr("DATE").ToString, False)
+            ChkPrvBothServ.Checked = (Val(Dr("NATIONAL").ToString) = 2)
+            RdMorePrems.Checked = (Val(Dr("NATURE").ToString) = 2) : RdOnePrems.Checked = Not RdMorePrems.Checked
+            TxtContNm.Text = Dr("VNAME").ToString : TxtContDesg.Text = Dr("VCAP").ToString
+            TxtAddr1.Text = Dr("VADD1").ToString : TxtAddr2.Text = Dr("VADD2").ToString : TxtAddr3.Text = Dr("VADD3").ToString
+            CmbApplType.SelectedIndex = Val(Dr("AMEND").ToString) - 1
+            TxtAmdntDate.SetDateInShowFormat(Dr("DAMEND").ToString, False)
+            ChkLTaxPyr.Checked = (Val(Dr("LTAXPAYR").ToString) = 1) : TxtLtuNm.Text = Dr("LTUCITYNM").ToString
+            ' LSTAX 1 provider, 2 recipient, 3 both.
+            ChkServPrvd.Checked = (Val(Dr("LSTAX").ToString) Mod 2 = 1) : ChkServRecpt.Checked = (Val(Dr("LSTAX").ToString) >= 2)
+            ChkInpServDist.Checked = (Val(Dr("OSTAX1").ToString) = 2) : ChkAnyPrvTx.Checked = (Val(Dr("OSTAX2").ToString) = 2)
+            Tool.GetSetComboId(CmbCollectr, False, Val(Dr("COLRT").ToString)) : Tool.GetSetComboId(CmbRange, False, Val(Dr("RANGE").ToString))
+            Tool.GetSetComboId(CmbChlBank, False, Val(Dr("BANKS").ToString)) : Tool.GetSetComboId(CmbDiv, False, Val(Dr("DIVSN").ToString))
+            Tool.GetSetComboId(CmbFclPnBank, False, Val(Dr("FBANK").ToString))
+            TxtPremCode.Text = Dr("PRMCODENO").ToString : TxtPremAdd1.Text = Dr("OADD1").ToString : TxtPremAdd2.Text = Dr("OADD2").ToString
+            TxtPremAdd3.Text = Dr("OAREA").ToString : TxtPremAdd4.Text = Dr("OCITY").ToString : TxtPremPin.Text = Dr("OPIN").ToString : TxtPremAdd5.Text = Dr("OSTATE").ToString
+            CmbPubPvt.SelectedIndex = Val(Dr("COMPTYPE").ToString) - 1
+            ChkTOver60Lakhs.Checked = (Val(Dr("TOVER60LAKHS").ToString) = 1)
+            TxtPhone.Text = Dr("PPHONE").ToString : TxtMobile.Text = Dr("PMOBILE").ToString : TxteMail.Text = Dr("PEMAIL").ToString
+            chkHUF.Checked = (Val(Dr("HUFIND").ToString) = 1)
+            For i As Integer = 1 To 10
+                For Each Itm As String In CmbCatgLst.Items
+                    If Val(Itm.Substring(150)) = Val(Dr("CAT" & i.ToString("00")).ToString) Then DGrdServCatg.Rows(i - 1).Cells(0).Value = Itm
+                Next
+            Next
+        End If
+        Tool.DisposeCmd(Cmd, Dr)
+        Dim Ef() As Object = Tool.GetValue(Tool.StructAss.con, "SELECT E1,E2,E6 FROM SRET", False)
+        ChkExmpServ.Checked = (Ef(0) = "Y") : ChkMfgExmGds.Checked = (Ef(1) = "Y") : ChkMantSepAcCVAT.Checked = (Ef(2) = "Y")
+        Me.Show()
+    End Sub
+
+    Private Sub CompMast_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        Dim i As Integer = Array.IndexOf(New Keys() {Keys.F2, Keys.F3, Keys.F5, Keys.F7, Keys.F9}, e.KeyCode)
+        If i >= 0 Then BtnServCatg_Click((New Button() {BtnServCatg, BtnContPers, BtnPrntDet, BtnChlDet, BtnPremise})(i), e)
+        Select Case e.KeyCode
+            Case Keys.F10 : BtnSave_Click(sender, e)
+            Case Keys.F11 : BtnRetST1_Click(sender, e)
+            Case Keys.Escape
+                e.Handled = True
+                If PnlServLst.Visible Then BtnServBack_Click(sender, e) Else Me.Close()
+        End Select
+    End Sub
+
+    ' Back on the start screen, which shows the details as saved.
+    Private Sub CompMast_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Tool.GetAssMastVal()
+        FrmMain.ShowAssInfo()
+        ServMDI.Hide()
     End Sub
 
 #End Region

@@ -17,7 +17,7 @@ Partial Public Class CompMast
     Friend WithEvents TxtPhone As myNTOOL.imsTools.myTextbox1.MyTextbox
 
     '//**EVENTS**/\\
-    Private Sub btnCopyAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCopyAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyAddress.Click
 
         ' DefaultButton2 makes No the default, so pressing Enter leaves the premises fields
         ' unchanged.
@@ -39,7 +39,7 @@ Partial Public Class CompMast
 
     End Sub
 
-    Private Sub btnVerify_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnVerify_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnVerify.Click
 
         ' A code of only spaces counts as blank, so the trimmed registration number is passed
         ' instead. IIf evaluates both arguments.

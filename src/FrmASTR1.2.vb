@@ -1,7 +1,7 @@
 Partial Public Class FrmASTR1
     Inherits System.Windows.Forms.Form
 
-    Public ReadOnly FORMST4
+    Public ReadOnly FORMST4 = 4
 
     Friend WithEvents PnlFSTEnt As System.Windows.Forms.Panel
     Friend WithEvents BtnSTOthDet As System.Windows.Forms.Button
@@ -15,7 +15,7 @@ Partial Public Class FrmASTR1
         Return Replace(Value, "'", "''")
     End Function
 
-    Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSave.Click
         Dim TabId As Integer = 0
         Select Case FormFlag
             Case FORMASTR1, FORMASTR2
@@ -124,7 +124,7 @@ Partial Public Class FrmASTR1
     ''' Back works in two levels: first from the other-details panel to the main ST panel, then from
     ''' the entry panel to the list.
     ''' </summary>
-    Private Sub BtnBack_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnBack_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnBack.Click
         If PnlST5OthDet.Visible = True Then
             Me.PnlST5OthDet.Visible = False
             Me.PnlFSTEnt.Visible = True
@@ -136,7 +136,7 @@ Partial Public Class FrmASTR1
         End If
 
     End Sub
-    Private Sub BtnPrnt_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnPrnt_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPrnt.Click
         ' With no Case Else, a FormFlag that matches none of these leaves PrntRepFlg holding
         ' whatever value it had before.
         Select Case FormFlag
@@ -155,10 +155,10 @@ Partial Public Class FrmASTR1
         End Select
         PrintOpt.Show()
     End Sub
-    Private Sub ChkHpersn_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub ChkHpersn_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ChkHpersn.KeyDown
         ContKyDwn(sender, e)
     End Sub
-    Private Sub BtnSTOthDet_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnSTOthDet_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSTOthDet.Click
         Me.PnlFSTEnt.Visible = False
         ' Brought to the front before being shown so it is drawn above the other panels.
         Me.PnlST5OthDet.BringToFront()
@@ -166,7 +166,7 @@ Partial Public Class FrmASTR1
         Me.BtnSTOthDet.Visible = False
         Me.TxtApplant.Focus()
     End Sub
-    Private Sub ChkStaxDep_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChkStaxDep_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkStaxDep.CheckedChanged
         ' For ST6 and ST7 the deposit amounts stay enabled whether or not the box is ticked, so
         ' only ST4 and ST5 use the checkbox to lock them.
         If ChkStaxDep.Checked = True Or FormFlag = FORMST6 Or FormFlag = FORMST7 Then
@@ -200,7 +200,7 @@ Partial Public Class FrmASTR1
             ChkDispns.Enabled = True
         End If
     End Sub
-    Private Sub ChkRespnd_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChkRespnd_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkRespnd.CheckedChanged
         ' Only ST5 ties the respondent details to the checkbox. For every other form the field is
         ' always enabled.
         If FormFlag = FORMST5 Then
@@ -213,7 +213,7 @@ Partial Public Class FrmASTR1
             TxtRespDet.Enabled = True
         End If
     End Sub
-    Private Sub ChkOrdApl_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChkOrdApl_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ChkOrdApl.CheckedChanged
         ' Unlike the respondent checkbox, this applies to every form type.
         If ChkOrdApl.Checked = True Then
             TxtNoOrdinOrg.Enabled = True

@@ -14,7 +14,7 @@ Partial Public Class FrmASTR1
     ''' record or an edit of the selected row.
     ''' </summary>
     Private AddFlg As Boolean
-    Public ReadOnly FORMASTR1, FORMASTR2, FORMST5, FORMST6, FORMST7
+    Public ReadOnly FORMASTR1 = 1, FORMASTR2 = 2, FORMST5 = 5, FORMST6 = 6, FORMST7 = 7
 
     Friend WithEvents PnlEntr As System.Windows.Forms.Panel
     Friend WithEvents TxtDocEncl As myNTOOL.imsTools.myTextbox1.MyTextbox
@@ -81,7 +81,7 @@ Partial Public Class FrmASTR1
     Friend WithEvents ChkOrdApl As System.Windows.Forms.CheckBox
     Friend WithEvents TxtNoOrdinOrg As myNTOOL.imsTools.myTextbox1.MyTextbox
 
-    Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNew.Click
         AddFlg = True
         ' The grid panel is hidden and the entry panel brought to the front, so only one of the
         ' two is usable at a time.
@@ -101,7 +101,7 @@ Partial Public Class FrmASTR1
         End If
     End Sub
 
-    Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGrdLst.CellEnter
         Try
             If DGrdLst.Rows.Count > 0 Then
                 ' Val gives 0 for an empty or non-numeric TABID cell, so such rows run no query
@@ -199,7 +199,7 @@ Partial Public Class FrmASTR1
         End Try
     End Sub
 
-    Private Sub BtnMod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnMod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMod.Click
         AddFlg = False
         PnlDGrd.Visible = False : PnlEntr.Visible = True : PnlEntr.BringToFront()
         ' The fields are not cleared here because CellEnter has already loaded the selected row
@@ -207,7 +207,7 @@ Partial Public Class FrmASTR1
         If FormFlag = FORMASTR1 OrElse FormFlag = FORMASTR2 Then TxtADDRCOMS.Focus() Else If TxtOBJCTNO.Visible = True Then TxtOBJCTNO.Focus() Else TxtAplNo.Focus()
     End Sub
 
-    Private Sub BtnRem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnRem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRem.Click
         If DGrdLst.Rows.Count > 0 Then
             ' DefaultButton2 makes No the default, so pressing Enter does not delete.
             If MsgBox("Would you like to remove this record ?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
@@ -228,8 +228,51 @@ Partial Public Class FrmASTR1
         DGrdLst.Focus()
     End Sub
 
-    Private Sub BtnOExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         Close()
+    End Sub
+
+    ''' <summary>
+    ''' Opens on the list of the chosen form's saved records, with the entry panel of that form:
+    ''' the claim panel for ASTR-1 and ASTR-2 (with the duty, permission and work order of ASTR-2),
+    ''' the appeal panel for ST-4 to ST-7.
+    ''' </summary>
+    Private Sub FrmASTR1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SetMdiChild(Me)
+        LblTitle.Text = ServMDI.tStripFrmNm.Text
+        PnlASTR12Ent.Visible = (FormFlag = FORMASTR1 OrElse FormFlag = FORMASTR2)
+        PnlASTR2.Visible = (FormFlag = FORMASTR2) : TxtDUTYAMT.Visible = PnlASTR2.Visible : Label7.Visible = PnlASTR2.Visible
+        PnlFSTEnt.Visible = Not PnlASTR12Ent.Visible
+        BtnSTOthDet.Visible = (FormFlag = FORMST5 Or FormFlag = FORMST6 Or FormFlag = FORMST7)
+        FillGrd()
+    End Sub
+
+    Private Sub FrmASTR1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        FrmSetKeyDown(e, Me, PnlDGrd, PnlEntr, BtnNew, BtnMod, BtnRem, Nothing, BtnPrnt, BtnExit, BtnSave, BtnBack)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the records of this form: ASTR1 rows for ASTR-1 and ASTR-2, FORMST rows for the others,
+    ''' each table's rows of FLAG = FormFlag.
+    ''' </summary>
+    Sub FillGrd()
+        Dim Claim As Boolean = (FormFlag = FORMASTR1 OrElse FormFlag = FORMASTR2)
+        Dim Col() As String = IIf(Claim, New String() {"DTCLAIM", "SERVCNM", "STAXAMT"}, New String() {"APLNO", "APLYR", "DTCOMM"})
+        DGrdLst.Columns.Clear()
+        DGrdLst.Columns.Add("DG" & Col(0), IIf(Claim, "Date of Claim", "Appeal No."))
+        DGrdLst.Columns.Add("DG" & Col(1), IIf(Claim, "Service", "Year"))
+        DGrdLst.Columns.Add("DG" & Col(2), IIf(Claim, "Service Tax", "Date of Communication"))
+        DGrdLst.Columns.Add("TABID", "TABID")
+        DGrdLst.Columns("TABID").Visible = False
+        Dim Cmd As New OleDbCommand("SELECT * FROM " & IIf(Claim, "ASTR1", "FORMST") & " WHERE [FLAG] = ? ORDER BY TABID", StructAss.con)
+        Cmd.Parameters.AddWithValue("?", FormFlag)
+        Dim Dr As OleDbDataReader = Cmd.ExecuteReader
+        Do While Dr.Read
+            DGrdLst.Rows.Add(IIf(Claim, SetDateInShowFormat(Dr(Col(0)).ToString), Dr(Col(0)).ToString), Dr(Col(1)).ToString, _
+                             IIf(Claim, Dr(Col(2)).ToString, SetDateInShowFormat(Dr(Col(2)).ToString)), Dr("TABID"))
+        Loop
+        DisposeCmd(Cmd, Dr)
+        SetContr4Grid(DGrdLst, BtnMod, BtnRem, BtnPrnt, True, Nothing)
     End Sub
 
 End Class

@@ -142,4 +142,106 @@ Partial Public Class FrmChalDet
     Private Sub Button1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.MouseLeave
         lblChalFormat.Visible = False
     End Sub
+
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
+        If GetSetComboId(CmbChlServ.Text, True, 0) <= 0 Then
+            MsgBox("Please Insert Service Category !", MsgBoxStyle.Information)
+            CmbChlServ.Focus()
+        ElseIf TxtChlDate.IsBlankDate("", False) Then
+            MsgBox("Please Insert Challan Date !", MsgBoxStyle.Information)
+            TxtChlDate.Focus()
+        Else
+            ' SaveDetail also reloads the list, which BtnBack then shows.
+            SaveDetail(True)
+            BtnBack_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub BtnRule63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRule63.Click
+        ShowRule6(FrmRule6Chl.RULE63)
+    End Sub
+    Private Sub BtnRule64A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRule64A.Click
+        ShowRule6(FrmRule6Chl.RULE64A)
+    End Sub
+    Private Sub BtnRule64C_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRule64C.Click
+        ShowRule6(FrmRule6Chl.RULE64C)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the Rule 6 entries of one kind for this challan; this screen waits disabled until FrmRule6Chl closes. A
+    ''' new challan is saved first so the entries carry its TABID, and its row is made current so later saves update it.
+    ''' </summary>
+    Private Sub ShowRule6(ByVal Flg As Integer)
+        If AddFlg Then
+            SaveDetail(True)
+            If DGrdLst.SelectedCells.Count > 0 Then DGrdLst.CurrentCell = DGrdLst.SelectedCells(0)
+        End If
+        FrmRule6Chl.EntFlg = Flg
+        FrmRule6Chl.CHALID = Val(DGrdLst.CurrentRow.Cells("TABID").Value)
+        Me.Enabled = False
+        FrmRule6Chl.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the dues worked out by ShowTaxIn into the entry: TotSTaxChalArr rows are cash, credit used and interest,
+    ''' columns ST, EC, SHE, SBC and KKC (SBC takes no credit).
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim Boxes(,) As Object = {{TxtChlTxCash, TxtChlEduCash, TxtChlSheCash, TxtChlCCCash, TxtChlKCCCash}, _
+                                  {TxtChlTxCVat, TxtChlEduCVat, TxtChlSheCVat, Nothing, TxtChlKCCCVat}, _
+                                  {TxtChlInt, TxtChlIntECs, TxtChlIntSHE, TxtChlIntCC, TxtChlIntKCC}}
+        For R As Integer = 0 To 2
+            For C As Integer = 0 To TotSTaxChalArr.GetUpperBound(1)
+                If Not IsNothing(Boxes(R, C)) Then Boxes(R, C).Text = TotSTaxChalArr(R, C)
+            Next
+        Next
+        BtnViewBack_Click(sender, e)
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        pnlOthCenCrd.Visible = True
+        pnlOthCenCrd.BringToFront()
+        TxtChlTxCVatEC.Focus()
+    End Sub
+
+    Private Sub btnCenOBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCenOBack.Click
+        pnlOthCenCrd.Visible = False
+        Button4.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Builds the complete challan number as lblChalFormat shows it: BSR code, challan date as DDMMYYYY and the serial
+    ''' padded to 5 digits (20 characters, which Load and ShowRec split again).
+    ''' </summary>
+    Private Sub TxtBSRCd_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtBSRCd.Leave, TxtChlDate.Leave, TxtChlNo1.Leave
+        TxtChlNo.Text = TxtBSRCd.Text.Trim & SetDateInShowFormat(TxtChlDate.SetDateInSaveFormat).Replace("/", "") & padleft(TxtChlNo1.Text.Trim, 5, "0")
+    End Sub
+
+    Private Sub rdSpecial_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdSpecial.CheckedChanged
+        ' ShowTaxIn built both views; the choice only changes which one is shown.
+        If Not PnlViewState.Visible Then Exit Sub
+        RtbView.Visible = Not rdSpecial.Checked
+        WebBrowser1.Visible = rdSpecial.Checked
+        BtnSPayDetPrnt.Visible = rdSpecial.Checked
+        If rdSpecial.Checked Then WebBrowser1.BringToFront() Else RtbView.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' CMAST codes nest (collectorate 2 characters, division 4, range 6, as eOption and PDFChallan read them), so a
+    ''' new collectorate or division blanks a division or range that does not belong to it.
+    ''' </summary>
+    Private Sub CmbCollectr_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbCollectr.SelectedIndexChanged, CmbDiv.SelectedIndexChanged
+        Dim Child As ComboBox = IIf(sender Is CmbCollectr, CmbDiv, CmbRange)
+        Dim PCode As String = CMastCode(sender), CCode As String = CMastCode(Child)
+        If PCode <> "" And CCode <> "" And Not CCode.StartsWith(PCode) Then GetSetComboId(Child, False, 0)
+    End Sub
+
+    Private Function CMastCode(ByVal Cmb As ComboBox) As String
+        CMastCode = ""
+        StructSM.cmd = New OleDbCommand("SELECT CODE FROM CMAST WHERE TABID = ?", StructSM.con)
+        StructSM.cmd.Parameters.AddWithValue("?", GetSetComboId(Cmb.Text, True, 0))
+        StructSM.dr = StructSM.cmd.ExecuteReader
+        If StructSM.dr.Read Then CMastCode = StructSM.dr(0).ToString.Trim
+        DisposeCmd(StructSM.cmd, StructSM.dr, Nothing)
+    End Function
 End Class

@@ -186,6 +186,30 @@ Partial Public Class FrmChalDet
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Adds the tax payable line (total, then ST, EC, SHE, SBC and KKC) and, when any credit is set against it, the
+    ''' credit line to the text view (OutStr) and the HTML page (FileStr). Both callers pass the same order: ShowTaxIn
+    ''' the period's totals (before and after advance payments), PrintChlTable the amounts before its challans.
+    ''' </summary>
+    Sub PrnTaxPay(ByRef OutStr As Object, ByVal TPay As Double, ByVal StPay As Double, ByVal CsPay As Double, ByVal StCred As Double, ByVal CsCred As Double, _
+                  ByVal ShePay As Double, ByVal SheCred As Double, ByVal CCPay As Double, ByVal KCCPay As Double, ByVal KCCCred As Double)
+        Dim Amt() As Double = {TPay, StPay, CsPay, ShePay, CCPay, KCCPay, StCred + CsCred + SheCred + KCCCred, StCred, CsCred, SheCred, 0, KCCCred}
+        Dim Head() As String = {"Tax Payable", "CENVAT Credit"}, Lbl() As String = {"ST:", "EC:", "SHE:", "SBC:", "KKC:"}
+        For R As Integer = 0 To IIf(Amt(6) <> 0, 1, 0)
+            Dim MSg As String = Head(R) & "  " & Transform(Amt(R * 6), "9999999999") & " ("
+            FileStr &= "<TR> <TD>" & StartHtmlTable("TbTaxPay", 690, -1, 0, "#FFFFFF") & "<TR>"
+            FileStr += TdStart(35, 0, 0, "J", 2, "ARIAL", "", 0) & Head(R) & TdEnd(True, True)
+            FileStr += TdStart(15, 0, 0, "R", 2, "ARIAL", "", 0) & Transform(Amt(R * 6), "9999999999") & TdEnd(True, True)
+            For C As Integer = 1 To 5
+                MSg &= Lbl(C - 1) & Transform(Amt(R * 6 + C), "99999999") & IIf(C < 5, " ", ")")
+                FileStr += TdStart(5, 0, 0, "R", 2, "ARIAL", "", 0) & IIf(C = 1, "(", "") & Lbl(C - 1) & TdEnd(True, True)
+                FileStr += TdStart(10, 0, 0, "R", 2, "ARIAL", "", 0) & Transform(Amt(R * 6 + C), "99999999") & IIf(C = 5, ")", "") & TdEnd(True, True)
+            Next
+            aadd(OutStr, IIf(R = 0, Boldon & MSg & BoldOff, MSg))
+            FileStr &= "</TR>" & EndHtmlTable() & "</TD> </TR>"
+        Next
+    End Sub
 #End Region
 
 

@@ -48,6 +48,8 @@ Partial Public Class FrmChalDet
                 Case Keys.Escape, Keys.F10, Keys.F6
                     e.Handled = True
                     BtnViewBack_Click(sender, e)
+                Case Keys.F8
+                    Button2_Click(sender, e)
                 Case Else
             End Select
 
@@ -78,6 +80,9 @@ Partial Public Class FrmChalDet
                 Case Keys.F7
                     e.Handled = True
                     If btnPDF.Enabled Then btnPDF_Click(sender, e)
+                Case Keys.F9
+                    e.Handled = True
+                    btnChalVerify_Click(sender, e)
             End Select
         End If
 
@@ -302,6 +307,58 @@ Partial Public Class FrmChalDet
 
 
         CmbChlServ.Focus()
+    End Sub
+
+    Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGrdLst.CellEnter
+        ClearSearchTB(e, TxtChlSearch, Nothing)
+    End Sub
+
+    Private Sub DGrdLst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGrdLst.KeyDown
+        ' Moving around the grid clears the search text, so the next typed character starts a new search.
+        Select Case e.KeyCode
+            Case Keys.PageUp, Keys.PageDown, Keys.Left, Keys.Up, Keys.Right, Keys.Down
+                TxtChlSearch.Text = ""
+        End Select
+    End Sub
+
+    Private Sub DGrdLst_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DGrdLst.KeyPress
+        DGrdForSearch(e.KeyChar, TxtChlSearch)
+    End Sub
+
+    Private Sub TxtChlSearch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtChlSearch.KeyDown
+        If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown Or e.KeyCode = Keys.PageUp Then
+            TxtChlSearch.Text = ""
+        End If
+    End Sub
+
+    Private Sub TxtChlSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtChlSearch.TextChanged
+        check4Search(DGrdLst, colindex, TxtChlSearch, False, False)
+    End Sub
+
+    Private Sub btnPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPDF.Click
+        ' The challan on the current row is drawn onto the PDF form and opened in the PDF viewer.
+        If DGrdLst.Rows.Count > 0 Then PrintPDFChallan(Val(DGrdLst.CurrentRow.Cells("TABID").Value), True)
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ' e-Payment on the department's site for this assessee's registration number.
+        eOption.AssSTCode = IIf(STAXRegNo.ToString.Trim <> "", STAXRegNo, STAXNO)
+        eOption.OptionFlag = eOption.eCHALLAN
+        eOption.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Verifies the current row's challan on the department's site: BSR code and serial come from the 20-character
+    ''' challan number, the date in dd/MM/yyyy form, which eOption rearranges.
+    ''' </summary>
+    Private Sub btnChalVerify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChalVerify.Click
+        If DGrdLst.Rows.Count = 0 Then Exit Sub
+        eOption.ChalBSRCode = Mid(DGrdLst.CurrentRow.Cells("CHALNO").Value, 1, 7)
+        eOption.ChalDate = DGrdLst.CurrentRow.Cells("DCHALDATE").Value
+        eOption.ChalSrNo = Mid(DGrdLst.CurrentRow.Cells("CHALNO").Value, 16, 5)
+        eOption.ChalAmount = Val(DGrdLst.CurrentRow.Cells("ChalAmt").Value)
+        eOption.OptionFlag = eOption.VERIFYCHALLAN
+        eOption.Show()
     End Sub
 
 #End Region

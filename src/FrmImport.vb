@@ -61,7 +61,7 @@ Public Class FrmImport
         Me.Close()
     End Sub
 
-    Private Sub TxtFilePath_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtFilePath_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtImpPath.KeyDown
         If e.KeyCode = Keys.Enter Then SendKeys.Send("{TAB}")
     End Sub
 

@@ -268,5 +268,60 @@ Partial Public Class FrmOutPut
             DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         End If
     End Sub
+
+    ''' <summary>
+    ''' Fills Target with the serial numbers NOTIF holds for the notification in Cbo. When Target has none chosen, it takes
+    ''' the one whose categories (SCATID, e.g. "12,40,") include this entry's service.
+    ''' </summary>
+    Sub SetNotifications(ByVal Cbo As ComboBox, ByVal Target As ComboBox)
+        Dim SrNo As String = Target.Text, ServId As String = "," & GetSetComboId(CmbOServLst.Text, True) & ","
+        Dim cmd As New OleDbCommand("SELECT NOTSRNO, SCATID FROM NOTIF WHERE NOTNO = ?", StructSM.con), dr As OleDbDataReader
+        cmd.Parameters.AddWithValue("@NOTNO", Cbo.Text.Trim)
+        Target.Items.Clear()
+        dr = cmd.ExecuteReader
+        While dr.Read
+            If Not Target.Items.Contains(dr("NOTSRNO").ToString) Then Target.Items.Add(dr("NOTSRNO").ToString)
+            If SrNo = "" And ("," & dr("SCATID").ToString & ",").Contains(ServId) Then SrNo = dr("NOTSRNO").ToString
+        End While
+        DisposeCmd(cmd, dr)
+        Target.Text = SrNo
+    End Sub
+
+    ''' <summary>
+    ''' Lists once the numbers of the notifications of one type (NTYPE 1 abatement, 2 exemption, as FrmNotif saves them).
+    ''' </summary>
+    Private Sub FillNotifList(ByVal Cbo As ComboBox, ByVal NType As Integer)
+        If Cbo.Items.Count > 0 Then Exit Sub
+        Dim cmd As New OleDbCommand("SELECT DISTINCT NOTNO FROM NOTIF WHERE FLAG = 1 AND NTYPE = ? ORDER BY NOTNO", StructSM.con), dr As OleDbDataReader
+        cmd.Parameters.AddWithValue("@NTYPE", NType)
+        dr = cmd.ExecuteReader
+        While dr.Read
+            Cbo.Items.Add(dr("NOTNO").ToString)
+        End While
+        DisposeCmd(cmd, dr)
+    End Sub
+
+    ''' <summary>
+    ''' Partial reverse charge: its rate, the value it is reckoned on and the reverse-charge invoices are open only while
+    ''' ChkServPrvdPart is ticked.
+    ''' </summary>
+    Sub ChkReversal()
+        TxtServPrvdSRate.Enabled = ChkServPrvdPart.Checked
+        RdRevCh1.Enabled = ChkServPrvdPart.Checked : RdRevCh2.Enabled = ChkServPrvdPart.Checked
+        BtnRevCharg.Enabled = ChkServPrvdPart.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The amounts typed in (the ...I columns when tax is included, else the others) are white and open; the set CalOPutDet
+    ''' works out from them is grey and read-only, as is P.Reverse when not under partial reverse charge.
+    ''' </summary>
+    Sub ChngColorColumn()
+        For Each Col As DataGridViewColumn In DGrdOpPercDet.Columns
+            If Col.Index >= OpProv.Index And Col.Index <= OpOtherI.Index Then
+                Col.ReadOnly = (Col.Name.EndsWith("I") <> RdInclTax.Checked) Or (Col.Name.StartsWith("OpPReverse") And Not ChkServPrvdPart.Checked)
+                Col.DefaultCellStyle.BackColor = IIf(Col.ReadOnly, Color.WhiteSmoke, Color.White)
+            End If
+        Next
+    End Sub
 #End Region
 End Class

@@ -213,7 +213,7 @@ Partial Public Class FrmOutPut
     ''' <summary>
     ''' This one handler recalculates totals whenever any of the listed amount boxes loses focus.
     ''' </summary>
-    Private Sub TxtOAbtAmt1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtOSTxAdjAmt.LostFocus, TxtOEducCess.LostFocus, TxtOSHECess.LostFocus, TxtOServTotPayb.LostFocus, TxtOAbtAmt2.LostFocus, TxtOBTaxbAmt.LostFocus, TxtOTaxPaid.LostFocus, TxtOAbtRt2.LostFocus, TxtOExempt.LostFocus, TxtOConsdr.LostFocus, TxtOExport.LostFocus, TxtOPureAgnt.LostFocus, TxtORDCess.LostFocus, TxtOGrsBlAmt.LostFocus, TxtOServTot.LostFocus, TxtOAbtRt1.LostFocus, TxtOAbtAmt1.LostFocus, TxtOIntAmt.LostFocus, TxtOSTaxbAmt.LostFocus, TxtOSTax.LostFocus
+    Private Sub TxtOAbtAmt1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtOSTxAdjAmt.LostFocus, TxtOEducCess.LostFocus, TxtOSHECess.LostFocus, TxtOServTotPayb.LostFocus, TxtOAbtAmt2.LostFocus, TxtOBTaxbAmt.LostFocus, TxtOTaxPaid.LostFocus, TxtOAbtRt2.LostFocus, TxtOExempt.LostFocus, TxtOConsdr.LostFocus, TxtOExport.LostFocus, TxtOPureAgnt.LostFocus, TxtORDCess.LostFocus, TxtOGrsBlAmt.LostFocus, TxtOServTot.LostFocus, TxtOAbtRt1.LostFocus, TxtOAbtAmt1.LostFocus, TxtOIntAmt.LostFocus, TxtOSTaxbAmt.LostFocus, TxtOSTax.LostFocus, txtKCCVal.LostFocus
 
         CalOPutDet()
 
@@ -231,4 +231,111 @@ Partial Public Class FrmOutPut
         ' Shared keyboard navigation for every control listed above.
         ContKyDwn(sender, e)
     End Sub
+
+    ''' <summary>
+    ''' Invoice-wise entry of this month and service: FrmOPutEnt lists the invoices filed under this entry's TABID (the one
+    ''' SaveRecord will take for a new entry) and, when closed, writes their totals into DGrdOpPercDet and enables this form.
+    ''' </summary>
+    Private Sub BtnOputDet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOputDet.Click, BtnRevCharg.Click
+        If GetSetComboId(CmbOServLst.Text, True) <= 0 Then
+            MsgBox("SELECT SERVICE CATEGORY !")
+            CmbOServLst.Focus()
+            Exit Sub
+        End If
+        Me.Enabled = False
+        FrmOPutEnt.IsReverseCharge = sender Is BtnRevCharg
+        FrmOPutEnt.OPTabId = If(AddFlg, GetNextId(StructAss.con, "OPUT"), DGrdLst.CurrentRow.Cells("TABID").Value)
+        FrmOPutEnt.Show()
+    End Sub
+
+    Private Sub btnRHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRHelp.Click
+        MsgBox("Under partial reverse charge the other person pays tax on the share given after '@' (in %)." & vbCrLf & _
+               "Total Value : P.Reverse holds the whole value; that share of it, after abatement, is taken off the taxable value (Reverse Charge Deduction)." & vbCrLf & _
+               "Taxable Value : P.Reverse holds only your own taxable share, so nothing more is taken off.", MsgBoxStyle.Information, "Partial Reverse Charge")
+    End Sub
+
+    Private Sub BtnExmpNotif_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExmpNotif.Click
+        FillNotifList(CboOExmpNotifNo1, 2)
+        CboOExmpNotifNo1.Focus()
+        CboOExmpNotifNo1.DroppedDown = True
+    End Sub
+
+    Private Sub CboOExmpNotifNo1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboOExmpNotifNo1.GotFocus, CboOExmpNotifNo2.GotFocus, CboOExmpNotifNo3.GotFocus
+        FillNotifList(sender, 2)
+        sender.BackColor = Color.WhiteSmoke
+    End Sub
+
+    Private Sub CboOExmpNotifNo1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboOExmpNotifNo1.LostFocus, CboOExmpNotifNo2.LostFocus, CboOExmpNotifNo3.LostFocus
+        sender.BackColor = Color.White
+    End Sub
+
+    ''' <summary>
+    ''' The SrNo. box beside a notification lists that notification's serial numbers (pairs as in ShowRec).
+    ''' </summary>
+    Private Sub CboOAbatNotifNo1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboOAbatNotifNo1.Leave, CboOExmpNotifNo1.Leave, CboOExmpNotifNo2.Leave, CboOExmpNotifNo3.Leave
+        SetNotifications(sender, IIf(sender Is CboOAbatNotifNo1, TxtOAbtNotifNo, IIf(sender Is CboOExmpNotifNo1, CboNSerNo1, IIf(sender Is CboOExmpNotifNo2, CboNSerNo2, CboNSerNo3))))
+    End Sub
+
+    Private Sub ChkAbtApl_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkAbtApl.CheckedChanged
+        ' Abatement rate and notification are open only while abatement is claimed.
+        TxtOAbtRt1.Enabled = ChkAbtApl.Checked : CboOAbatNotifNo1.Enabled = ChkAbtApl.Checked : TxtOAbtNotifNo.Enabled = ChkAbtApl.Checked
+        If ChkAbtApl.Checked Then FillNotifList(CboOAbatNotifNo1, 1) Else TxtOAbtRt1.Text = 0
+        CalOPutDet()
+    End Sub
+
+    Private Sub ChkCompSchm_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkCompSchm.CheckedChanged
+        ' The composition scheme has rates of its own; FillCatgGrid reads this box.
+        FillCatgGrid(GetSetComboId(CmbOServLst.Text, True))
+        CalOPutDet()
+    End Sub
+
+    Private Sub CmbOServLst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbOServLst.SelectedIndexChanged
+        ' A service picked for a new entry sets up its rate grid at once; when modifying, ShowRec fills the grid itself.
+        If AddFlg And CmbOServLst.SelectedIndex >= 0 Then CmbOServLst_LostFocus(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' A change of tax mode, of provider/recipient or of partial reverse charge re-sets the grid and works the tax out again.
+    ''' </summary>
+    Private Sub RdExclTax_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RdExclTax.CheckedChanged, RdInclTax.CheckedChanged, RdServRecpt.CheckedChanged, ChkServPrvdPart.CheckedChanged, RdRevCh1.CheckedChanged, RdRevCh2.CheckedChanged
+        ChkReversal()
+        ChngColorColumn()
+        CalOPutDet()
+    End Sub
+
+    Private Sub DGrdOpPercDet_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGrdOpPercDet.CellEnter
+        If DGrdOpPercDet.Focused AndAlso Not DGrdOpPercDet.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly Then DGrdOpPercDet.BeginEdit(True)
+    End Sub
+
+    Private Sub DGrdOpPercDet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGrdOpPercDet.KeyDown
+        ' Enter on a cell not being edited moves on like Tab; from the totals row it leaves the grid for the abatement rate.
+        If e.KeyCode = Keys.Enter And Not IsNothing(DGrdOpPercDet.CurrentRow) Then
+            e.Handled = True
+            If DGrdOpPercDet.CurrentRow.Index = DGrdOpPercDet.Rows.Count - 1 Then TxtOAbtRt1.Focus() Else SendKeys.Send("{TAB}")
+        End If
+    End Sub
+
+#Region "SEARCH TEXT BOX AND DATAGRID"
+    Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGrdLst.CellEnter
+        ClearSearchTB(e, TxtChlSearch, Nothing)
+    End Sub
+
+    Private Sub DGrdLst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGrdLst.KeyDown, TxtChlSearch.KeyDown
+        ' Navigation keys clear the search text, so typing after moving starts a new search.
+        Select Case e.KeyCode
+            Case Keys.Up, Keys.Down, Keys.PageDown, Keys.PageUp
+                TxtChlSearch.Text = ""
+            Case Keys.Left, Keys.Right
+                If sender Is DGrdLst Then TxtChlSearch.Text = ""
+        End Select
+    End Sub
+
+    Private Sub DGrdLst_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DGrdLst.KeyPress
+        DGrdForSearch(e.KeyChar, TxtChlSearch)
+    End Sub
+
+    Private Sub TxtChlSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtChlSearch.TextChanged
+        check4Search(DGrdLst, DGrdLst.Columns("ServName").Index, TxtChlSearch)
+    End Sub
+#End Region
 End Class

@@ -465,4 +465,36 @@ Public Class FrmPrntDet
         EnbDsbPrntCont(sender, TxtNextRule, BtnNoteRule)
     End Sub
 
+    ''' <summary>
+    ''' Loads the saved return Tabid into SetupArr, the slots the ST-3 print, the e-file and the XML
+    ''' read: 1 date (shown form), 2 place, 3 period, 4-6 and 13-14, 23, 31, 46, 48 the parts to
+    ''' print (OPT), 10-12, 15, 24, 32, 47, 49 their page breaks (P), 16-18 the declarations, 25-30,
+    ''' 33, 50, 51 the notes, 34 revised, 35 tax not paid, 8 and 39-43 the CENVAT answers (E6, E1-E5),
+    ''' 44-45 the STRP.
+    ''' </summary>
+    Private Sub GetSetUpVal(ByVal Tabid As Integer)
+        Dim Col() As String = Split("- DATE PLACE HALF OPT1 OPT2 OPT3 - E6 - P2 P3 P6 OPT4 OPT5 P5 INTRDEP LATEFILE RETAUTH - - - - OPT6 P4 " & _
+                                    "NT1 NT2 NT3 NT4 NT5 NT6 OPT7 P7 NT7 REVISED STNOTPAID - - - E1 E2 E3 E4 E5 PRAC1 PRAC2 OPT9 P9 OPT10 P10 NT9 NT10")
+        UpdtDBNullField(StructAss.con, "SRET")
+        Dim Cmd As New OleDb.OleDbCommand("SELECT * FROM SRET WHERE TABID = ?", StructAss.con)
+        Cmd.Parameters.AddWithValue("?", Tabid)
+        Dim Dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
+        If Dr.Read Then
+            For i As Integer = 0 To Col.Length - 1
+                If Col(i) <> "-" Then SetupArr(i) = Dr(Col(i))
+            Next
+            SetupArr(1) = SetDateInShowFormat(Dr("DATE").ToString)
+        End If
+        DisposeCmd(Cmd, Dr)
+    End Sub
+
+    ''' <summary>
+    ''' A Y/N answer box takes only Y or N (and editing keys), upper-cased when UpperCase is set.
+    ''' </summary>
+    Private Sub YesNoKeyCheck(ByVal sender As Object, ByVal e As KeyPressEventArgs, ByVal UpperCase As Boolean)
+        If Char.IsControl(e.KeyChar) Then Exit Sub
+        If UpperCase Then e.KeyChar = Char.ToUpper(e.KeyChar)
+        e.Handled = (UCase(e.KeyChar) <> "Y" And UCase(e.KeyChar) <> "N")
+    End Sub
+
 End Class

@@ -8,6 +8,10 @@ Partial Public Class FrmRule6Chl
     ''' </summary>
     Public EntFlg, CHALID As Int32
     Dim AddFlg As Boolean
+    ''' <summary>
+    ''' ENTFLG values of RULE6CHL rows: Rule 6(3), 6(4A) and 6(4C) adjustments, in the order the reports print them.
+    ''' </summary>
+    Public Const RULE63 As Integer = 1, RULE64A As Integer = 2, RULE64C As Integer = 3
 
     Friend WithEvents PnlEntr As System.Windows.Forms.Panel
     Friend WithEvents TxtIBillDt As myNTOOL.imsTools.Mydate1.MyDate
@@ -53,6 +57,111 @@ Partial Public Class FrmRule6Chl
     Friend WithEvents TABID As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents txtKCCRate As myNTOOL.imsTools.myTextbox1.MyTextbox
     Friend WithEvents txtKCC As myNTOOL.imsTools.myTextbox1.MyTextbox
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub FrmRule6Chl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Opened from the challan entry, whose period and kind (EntFlg) it takes; the period panel stays disabled.
+        Me.Hide()
+        SetMdiChild(Me)
+        FillMonQtr(AssRetType, CmbMonQtr)
+        CmbMonQtr.SelectedIndex = FrmChalDet.CmbMonQtr.SelectedIndex
+        TxtFDate.Text = FrmChalDet.TxtFDate.Text
+        TxtTDate.Text = FrmChalDet.TxtTDate.Text
+        Label6.Text = "RULE " & IIf(EntFlg = RULE63, "6 (3)", IIf(EntFlg = RULE64A, "6 (4A)", "6 (4C)"))
+        FillComboWithId(CmbIAllServ, "SELECT NAME,TABID FROM PAY ORDER BY NAME", StructSM.con, 150, False)
+        FillGrd()
+        Me.Show()
+        If DGrdLst.Rows.Count > 0 Then DGrdLst.Focus() Else BtnNew_Click(sender, e)
+    End Sub
+
+    Private Sub FrmRule6Chl_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        FrmSetKeyDown(e, Me, PnlDGrd, PnlEntr, BtnNew, BtnMod, BtnRem, Nothing, BtnPrnt, BtnExit, BtnSave, BtnBack)
+        If PnlEntr.Visible And e.KeyCode = Keys.F1 Then BtnPartyHelp_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Gives the challan entry back its screen, with this kind's totals for the period in its Rule 6 boxes when any
+    ''' entry exists (ShowRec then keeps those boxes read-only).
+    ''' </summary>
+    Private Sub FrmRule6Chl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        FrmChalDet.Enabled = True
+        If DGrdLst.Rows.Count = 0 Then Exit Sub
+        Dim Tot(3) As Double
+        StructAss.cmd = New OleDb.OleDbCommand("SELECT SUM(TAXVAL),SUM(CESSVAL),SUM(SHEVAL),SUM(KCCVAL) FROM RULE6CHL WHERE ENTFLG = ? AND [MONTH] = ?", StructAss.con)
+        StructAss.cmd.Parameters.AddWithValue("?", EntFlg)
+        StructAss.cmd.Parameters.AddWithValue("?", CmbMonQtr.SelectedIndex + 1)
+        StructAss.dr = StructAss.cmd.ExecuteReader
+        If StructAss.dr.Read Then
+            For I As Integer = 0 To 3
+                Tot(I) = Val(StructAss.dr(I).ToString)
+            Next
+        End If
+        DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+        With FrmChalDet
+            Select Case EntFlg
+                Case RULE63
+                    .TxtChlTxR63.Text = Tot(0) : .TxtChlEduR63.Text = Tot(1) : .TxtChlSheR63.Text = Tot(2) : .TxtChlKCCR63.Text = Tot(3)
+                Case RULE64A
+                    .TxtChlTxR64a.Text = Tot(0) : .TxtChlEduR64a.Text = Tot(1) : .TxtChlSheR64a.Text = Tot(2) : .TxtChlKCCR64a.Text = Tot(3)
+                Case RULE64C
+                    .TxtChlTxR64c.Text = Tot(0) : .TxtChlEduR64c.Text = Tot(1) : .TxtChlSheR64c.Text = Tot(2)
+            End Select
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Lists the entries of this kind (EntFlg) for the period. The service name is taken from the service combo, which
+    ''' Load fills first.
+    ''' </summary>
+    Sub FillGrd()
+        Dim i As Integer = 0
+        DGrdLst.Rows.Clear()
+        With StructAss
+            .cmd = New OleDb.OleDbCommand("SELECT * FROM RULE6CHL WHERE ENTFLG = ? AND [MONTH] = ?", .con)
+            .cmd.Parameters.AddWithValue("?", EntFlg)
+            .cmd.Parameters.AddWithValue("?", CmbMonQtr.SelectedIndex + 1)
+            .dr = .cmd.ExecuteReader
+            Do While .dr.Read
+                Try
+                    DGrdLst.Rows.Add(1)
+                    For Each Col As String In New String() {"DOCNO", "IVAL", "ICR", "TAXVAL", "CESSVAL", "SHEVAL", "REGNO", "CNCESS", "IADDR", "TAXR", "CESSR", "SHERATE", "CCessR", "ISERV", "TABID"}
+                        DGrdLst.Rows(i).Cells(Col).Value = .dr.Item(Col).ToString
+                    Next
+                    DGrdLst.Rows(i).Cells("DCrDate").Value = SetDateInShowFormat(.dr.Item("DATE").ToString)
+                    DGrdLst.Rows(i).Cells("CrDate").Value = .dr.Item("DATE").ToString
+                    DGrdLst.Rows(i).Cells("PNAME").Value = .dr.Item("NAME").ToString
+                    DGrdLst.Rows(i).Cells("BDATE").Value = SetDateInShowFormat(.dr.Item("BDATE").ToString)
+                    For Each Itm As String In CmbIAllServ.Items
+                        If Val(Itm.Substring(150)) = Val(.dr.Item("ISERV").ToString) Then DGrdLst.Rows(i).Cells("IPServName").Value = Itm.Substring(0, 150).Trim
+                    Next
+                    i += 1
+                Catch
+                End Try
+            Loop
+            DisposeCmd(.cmd, .dr, Nothing)
+        End With
+        SetContr4Grid(DGrdLst, BtnMod, BtnRem, BtnPrnt, True, Nothing)
+    End Sub
+
+    Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNew.Click
+        ' With AddFlg True, the save creates a new entry instead of changing the selected one.
+        AddFlg = True
+        PnlDGrd.Visible = False
+        PnlEntr.Visible = True
+        ClearText(Me, PnlEntr)
+        TxtICrdDate.Focus()
+    End Sub
+
+    Private Sub BtnMod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMod.Click
+        AddFlg = False
+        PnlDGrd.Visible = False
+        PnlEntr.Visible = True
+        ShowRec()
+        TxtICrdDate.Focus()
+    End Sub
 
     Public Sub ShowRec()
         If DGrdLst.Rows.Count > 0 Then
@@ -155,7 +264,7 @@ Partial Public Class FrmRule6Chl
         TxtITotCrdt.Text = TxtISTax.Value + TxtIEduCess.Value + TxtISheCess.Value + TxtCCEss.Value + txtKCC.Value
     End Sub
 
-    Private Sub BtnRem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnRem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRem.Click
         If DGrdLst.Rows.Count > 0 Then
             If MsgBox("Would you like to remove Input Service Credit Details ?", MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ' The database row is deleted before the grid row is removed, because the TABID is
@@ -168,11 +277,11 @@ Partial Public Class FrmRule6Chl
         DGrdLst.Focus()
     End Sub
 
-    Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         Close()
     End Sub
 
-    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
         Dim RecId As Int32
         RecId = GetTabId(AddFlg, StructAss.con, "RULE6CHL", DGrdLst)
         ' With no period selected, SelectedIndex is -1, so MONTH is stored as 0.
@@ -189,26 +298,26 @@ Partial Public Class FrmRule6Chl
         Call BtnBack_Click(sender, e)
     End Sub
 
-    Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBack.Click
         PnlEntr.Visible = False
         PnlDGrd.Visible = True
         DGrdLst.Focus()
     End Sub
 
-    Private Sub TxtIBillVal_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtIBillVal_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtIBillVal.LostFocus
         Call CalRule6Chal()
     End Sub
 
-    Private Sub CmbIAllServ_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CmbIAllServ_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbIAllServ.KeyDown
         Call ContKyDwn(sender, e)
     End Sub
 
-    Private Sub TxtIBillDt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtIBillDt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbIAllServ.LostFocus, TxtIBillDt.LostFocus
         ' Leaving the bill date refetches the rates, overwriting any rates typed by hand.
         GetPTRate(TxtIBillDt.SetDateInSaveFormat)
     End Sub
 
-    Private Sub BtnPartyHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPartyHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPartyHelp.Click
         ' Both this form and FrmChalDet stay disabled after this handler returns while CommPMast
         ' is open beside the party name.
         FrmChalDet.Enabled = False
@@ -217,15 +326,15 @@ Partial Public Class FrmRule6Chl
         CommPMast.Show()
     End Sub
 
-    Private Sub CmbIAllServ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub CmbIAllServ_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbIAllServ.KeyPress
         Call ContKyPress(sender, e)
     End Sub
 
-    Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGrdLst.CellEnter
         ClearSearchTB(e, TxtIpSearch, Nothing)
     End Sub
 
-    Private Sub DGrdLst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DGrdLst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGrdLst.KeyDown
         Select Case e.KeyCode
             ' Moving around the grid clears the search text, so the next typed character starts a
             ' new search.
@@ -234,21 +343,21 @@ Partial Public Class FrmRule6Chl
         End Select
     End Sub
 
-    Private Sub DGrdLst_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub DGrdLst_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DGrdLst.KeyPress
         DGrdForSearch(e.KeyChar, TxtIpSearch)
     End Sub
 
-    Private Sub TxtSearch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtSearch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtIpSearch.KeyDown
         If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.PageDown Or e.KeyCode = Keys.PageUp Then
             TxtIpSearch.Text = ""
         End If
     End Sub
 
-    Private Sub TxtSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtIpSearch.TextChanged
         check4Search(DGrdLst, colindex, TxtIpSearch, False, False)
     End Sub
 
-    Private Sub TxtSCessRate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtSCessRate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSRate.LostFocus, TxtEdRate.LostFocus, TxtSheRate.LostFocus, TxtCCEssRate.LostFocus, txtKCCRate.LostFocus
         Call CalRule6Chal()
     End Sub
 

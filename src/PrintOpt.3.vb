@@ -357,7 +357,7 @@ Partial Public Class PrintOpt
                 End If
                 If My.Computer.FileSystem.FileExists(WinFileName) = True Then
                     ' Any existing file is deleted permanently before it is rewritten.
-                    My.Computer.FileSystem.DeleteFile(WinFileName, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                    My.Computer.FileSystem.DeleteFile(WinFileName)
                 End If
                 ' An empty argument means the current report text, so an empty file can never be
                 ' written on purpose.
@@ -446,6 +446,156 @@ Partial Public Class PrintOpt
         TxtStr = TxtStr.Replace(InitPrn, Space(0))
         WrtViewFile = TxtStr
     End Function
+
+    Private Sub SetHead(ByVal RepFlg As String)
+        Select Case RepFlg
+            Case "CHALLAN" : lblHead.Text = "CHALLAN"
+            Case "SRVGLOBAL" : lblHead.Text = "GLOBAL SERVICE TAX REPORT"
+            Case "SRVSUMMARY" : lblHead.Text = "SERVICE TAX SUMMARY"
+            Case "SRVSTATE" : lblHead.Text = "STATEMENT OF SERVICE TAX"
+            Case Else : lblHead.Text = RepFlg.Replace("FORMASTR", "FORM ASTR-").Replace("FORMST", "FORM ST-")
+        End Select
+        If IsST3eFile Then lblHead.Text = "ST-3 e-FILE (XML)"
+    End Sub
+
+#Region " Panels, keys and printing --------------------------------------"
+    Private Sub BtnExt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExt.Click
+        Me.Close()
+    End Sub
+
+    Private Sub BtnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExit.Click
+        PnlSel.Visible = False : PnlPrnSel.Visible = True : PnlPrnSel.BringToFront() : BtnGnrt.Focus()
+    End Sub
+
+    Private Sub BtnDosBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDosBack.Click
+        PnlDosView.Visible = False : PnlSel.Visible = True : PnlSel.BringToFront() : BtnView.Focus()
+    End Sub
+
+    Private Sub BtnViewBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnViewBack.Click
+        PnlSpcPrnt.Visible = False : PnlSel.Visible = True : PnlSel.BringToFront() : BtnView.Focus()
+    End Sub
+
+    Private Sub BtnWnBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnWnBack.Click
+        PnlWnPrntSt.Visible = False : PnlSel.Visible = True : PnlSel.BringToFront() : BtnPrnt.Focus()
+    End Sub
+
+    Private Sub btnPrintPrev_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrintPrev.Click
+        WebBrowser1.ShowPrintPreviewDialog()
+    End Sub
+
+    Private Sub BtnSaveHtm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnSaveHtm.Click
+        Call FileFrmt(STAXFILEPATH, LblFlName.Text, WebBrowser1.DocumentText)
+    End Sub
+
+    Private Sub BtnMail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMail.Click
+        PnlSel.Visible = False : PnlEmail.Visible = True : PnlEmail.BringToFront() : TxtAttach.Text = LblFlName.Text : txtFrom.Focus()
+    End Sub
+
+    Private Sub BtnFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnFile.Click
+        PnlFile.Visible = True : PnlFile.BringToFront() : CmbExtn.SelectedIndex = CmbExtn.FindString(CmbFlTy.Text) : TxtFlNm.Focus()
+    End Sub
+
+    Private Sub BtnFlBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnFlBack.Click
+        PnlFile.Visible = False : BtnFile.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' COPY: the report under the file panel's name and extension in STAXFILE; .Doc is the Word form of it.
+    ''' </summary>
+    Private Sub BtnFlSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnFlSave.Click
+        Dim FlNm As String = STAXFILEPATH & "\" & TxtFlNm.Text.Trim & CmbExtn.Text
+        If TxtFlNm.Text.Trim = "" Then TxtFlNm.Focus() : Exit Sub
+        Try
+            If CmbExtn.Text = ".Doc" Then GenerateWordViewFile(LblFlName.Text, FlNm) Else File.Copy(LblFlName.Text, FlNm, True)
+            Call BtnFlBack_Click(sender, e)
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    Private Sub BtnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExport.Click
+        Call ShowHtmlAndWord(LblFlName.Text, IIf(CmbFlTy.Text = ".DOC", WORDVIEW, HTMLVIEW))
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Using Dlg As New PrintDialog With {.PrinterSettings = New PrinterSettings}
+            If Dlg.ShowDialog() = DialogResult.OK Then TxtPrntName.Text = Dlg.PrinterSettings.PrinterName
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Dos: the file as generated, copies times, to LPT1 or the port/file typed under OTHER. Windows: Class1 prints
+    ''' the chosen pages on the chosen printer.
+    ''' </summary>
+    Private Sub BrnWnPrnt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrnWnPrnt.Click
+        Try
+            If DosFlg = True Then
+                File.WriteAllText(IIf(RdLpt1.Checked, "LPT1", TxtOthPrnt.Text.Trim), String.Concat(Linq.Enumerable.Repeat(File.ReadAllText(LblFlName.Text), CInt(TxtNCopy.Value))))
+            Else
+                Cl.pd = New PrintDocument : Cl.pd.PrinterSettings.Copies = TxtNCopy.Value
+                If TxtPrntName.Text.Trim <> "" Then Cl.pd.PrinterSettings.PrinterName = TxtPrntName.Text.Trim
+                If RdSelPg.Checked Then Cl.pd.PrinterSettings.PrintRange = PrintRange.SomePages : Cl.pd.PrinterSettings.FromPage = TxtPgFrom.Value : Cl.pd.PrinterSettings.ToPage = TxtPgTo.Value
+                topmargin = Val(TxtWinTop.Text) : leftmargin = Val(TxtWinLeft.Text)
+                Cl.startwinfile(WinFileName, pageoddeven)
+            End If
+            Call BtnWnBack_Click(sender, e)
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    Private Sub RdAllPg_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RdAllPg.CheckedChanged, RdSelPg.CheckedChanged, RdOddPg.CheckedChanged, RdEvenPg.CheckedChanged
+        TxtPgFrom.Enabled = RdSelPg.Checked : TxtPgTo.Enabled = RdSelPg.Checked
+        pageoddeven = IIf(RdOddPg.Checked, "ODD", IIf(RdEvenPg.Checked, "EVEN", ""))
+    End Sub
+
+    Private Sub RdDos_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RdDos.CheckedChanged, RdWin.CheckedChanged, RdSpec.CheckedChanged
+        PnlPrnSet.Enabled = Not RdSpec.Checked : ChkPrntChr.Enabled = RdDos.Checked
+    End Sub
+
+    Private Sub RdLpt1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RdLpt1.CheckedChanged, RdOther.CheckedChanged
+        TxtOthPrnt.Visible = RdOther.Checked
+    End Sub
+
+    Private Sub PnlWnPrntSt_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PnlWnPrntSt.VisibleChanged
+        If PnlWnPrntSt.Visible Then RdAllPg.Checked = True : TxtNCopy.Value = 1
+    End Sub
+
+    ''' <summary>
+    ''' Print, e-mail, copy and export need the generated file.
+    ''' </summary>
+    Private Sub LblFlName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblFlName.TextChanged, PnlSel.VisibleChanged
+        BtnPrnt.Enabled = File.Exists(LblFlName.Text) : BtnMail.Enabled = BtnPrnt.Enabled : BtnFile.Enabled = BtnPrnt.Enabled : BtnExport.Enabled = BtnPrnt.Enabled
+        If sender Is LblFlName Then Call FillFlTyCombo()
+    End Sub
+
+    Private Sub ChkPrntChr_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ChkPrntChr.KeyDown, CmbExtn.KeyDown, CmbFlTy.KeyDown, TxtNCopy.KeyDown, RdAllPg.KeyDown, RdDos.KeyDown, RdEvenPg.KeyDown, RdLpt1.KeyDown, RdOddPg.KeyDown, RdOther.KeyDown, RdSelPg.KeyDown, RdSpec.KeyDown, RdWin.KeyDown
+        ContKyDwn(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' The keys PnlDosView names: Ctrl+F search, F3 continue the search, Alt+L go to a line.
+    ''' </summary>
+    Private Sub RtbDosView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RtbDosView.KeyDown
+        If e.Control And e.KeyCode = Keys.F Then SearchStr = InputBox("Search", , SearchStr) : SearchInd = 0
+        If SearchStr <> "" And ((e.Control And e.KeyCode = Keys.F) Or e.KeyCode = Keys.F3) Then
+            SearchInd = RtbDosView.Find(SearchStr, SearchInd, RichTextBoxFinds.None) + 1
+            If SearchInd = 0 Then MsgBox("'" & SearchStr & "' not found.", MsgBoxStyle.Information)
+        ElseIf e.Alt And e.KeyCode = Keys.L Then
+            LnInd = Math.Min(Math.Max(Val(InputBox("Go to Line No.")), 1), RtbDosView.Lines.Length)
+            RtbDosView.Select(RtbDosView.GetFirstCharIndexFromLine(LnInd - 1), 0) : RtbDosView.ScrollToCaret()
+        End If
+    End Sub
+
+    Private Sub Preview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Preview.KeyDown
+        If e.KeyCode = Keys.Escape Then Preview.Close()
+    End Sub
+
+    Private Sub WebBrowser1_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles WebBrowser1.PreviewKeyDown
+        If e.KeyCode = Keys.Escape Or e.KeyCode = Keys.F10 Then Call BtnViewBack_Click(sender, e)
+        If e.KeyCode = Keys.F8 Then Call btnPrintPrev_Click(sender, e)
+    End Sub
+#End Region
 
 #End Region
 

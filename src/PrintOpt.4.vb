@@ -110,6 +110,23 @@ Partial Public Class PrintOpt
     SendEmail(Me.TxtCC.Text, Me.TxtAttach.Text, Me.TxtEmailSub.Text, Me.TxtEmailDesc.Text, True)
   End Sub
 
+  ''' <summary>
+  ''' Sends the mail from the FROM box to cc, with the report attached when flag is set, through the mail server
+  ''' that the MailServer setting names ("host" or "host:port"); then back to the print options.
+  ''' </summary>
+  Public Sub SendEmail(ByVal cc As String, ByVal attach As String, ByVal subject As String, ByVal body As String, ByVal flag As Boolean)
+    Dim Srv() As String = My.Settings.MailServer.Split(":"c)
+    Try
+      Using Msg As New Net.Mail.MailMessage(txtFrom.Text.Trim, cc.Trim, subject, body), Smtp As New Net.Mail.SmtpClient(Srv(0), If(Srv.Length > 1, Val(Srv(1)), 25))
+        If flag Then Msg.Attachments.Add(New Net.Mail.Attachment(attach))
+        Smtp.Send(Msg)
+      End Using
+      Call BtnEmailBack_Click(Nothing, Nothing)
+    Catch
+      MsgBox(Err.Description, MsgBoxStyle.Critical)
+    End Try
+  End Sub
+
   Private Sub BtnEmailBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEmailBack.Click
     PnlEmail.Visible = False
     PnlSel.Visible = True

@@ -26,6 +26,8 @@ Partial Public Class ServCtgMast
 
     Private Sub ServCtgMast_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' Under Mono, setting MdiParent below loads the form again; that second Load has nothing to do.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.Hide()
         Call SetMdiChild(Me)
         ' The removal prompt reads this column as "Name", so it depends on this rename having run
@@ -176,6 +178,109 @@ Partial Public Class ServCtgMast
         ' Focus returns to the grid whether or not anything was deleted.
         DGrdLst.Focus()
 
+    End Sub
+
+    ''' <summary>
+    ''' Saves the entry panel to its PAY row (a new row for an add), in the columns ShowRec reads
+    ''' back, then reloads the list.
+    ''' </summary>
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
+
+        If TxtCatgName.Text.Trim = "" Then
+            MsgBox("Please enter Service Category Name !", MsgBoxStyle.Information)
+            TxtCatgName.Focus()
+            Exit Sub
+        End If
+
+        Dim Cmd As New OleDb.OleDbCommand("UPDATE PAY SET [NAME] = ?,[EFILETEXT] = ?,[FROMDATE] = ?,[AMENT] = ?,[SRNOTIF] = ?,[CLAUSE65] = ?,[MHCODE] = ?,[SHCODE1] = ?,[SHCODE2] = ?,[SHCODE3] = ?," &
+                                          "[ACCODE] = ?,[ACCODE1] = ?,[ACCODE2] = ?,[ACCODE3] = ?,[SCCD1] = ?,[SCCD2] = ?,[SCCD3] = ?,[SPCRTAVAIL] = ?,[STRATE] = ?,[ECRATE] = ?,[SHERATE] = ?," &
+                                          "[C1] = ?,[C2] = ?,[C3] = ?,[C4] = ?,[C5] = ?,[PENACCD] = ?,[SBC] = ?,[KC] = ? WHERE TABID = ?", StructSM.con)
+        Try
+            For Each v As Object In New Object() {TxtCatgName.Text.Trim, CmbeFileCatgNm.Text.Trim, TxtEffDate.SetDateInSaveFormat, TxtAbatmt.Value, TxtNotifSr.Text, TxtSec65.Text,
+                                                  TxtMinCode.Text, TxtTxColCode.Text, TxtOthRecCode.Text, TxtDedCode.Text, TxtMinAcNo.Text, TxtTxColAcNo.Text, TxtOthRecAcNo.Text, TxtDedAcNo.Text,
+                                                  TxtTxColSCCD.Text, TxtOthRecSCCD.Text, TxtDedSCCD.Text, IIf(ChkSpcRate.Checked, 1, 0), TxtStRate.Value, TxtEducRate.Value, TxtSheRate.Value,
+                                                  GetSetComboId(CmbCollectr.Text, True, 0), GetSetComboId(CmbDiv.Text, True, 0), GetSetComboId(CmbRange.Text, True, 0),
+                                                  GetSetComboId(CmbChlBank.Text, True, 0), GetSetComboId(CmbFclPnBank.Text, True, 0), txtPenAcNo.Text, txtSBC.Value, txtKC.Value,
+                                                  GetTabId(AddFlg, StructSM.con, "PAY", DGrdLst)}
+                Cmd.Parameters.AddWithValue("?", v)
+            Next
+            Cmd.ExecuteNonQuery()
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
+        Call DisposeCmd(Cmd, Nothing)
+        Call UpdtDBNullField(StructSM.con, "PAY")
+
+        Call myNTOOL.imsTools.ToolModule.SetDllGridFld(PnlDGrdLst, DATAPATH & "\STAXMAST.MDB", " ORDER BY NAME", STaxPswd, False)
+        Call SetContr4Grid(DGrdLst, BtnMod, BtnRem, BtnPrnt, True, Nothing)
+        BtnBack_Click(sender, e)
+
+    End Sub
+
+    ' The reverse of BtnNew and BtnMod.
+    Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBack.Click
+        PnlChlDet.Visible = False
+        PnlEntr.Visible = False
+        PnlDGrdLst.Enabled = True
+        DGrdLst.Focus()
+    End Sub
+
+    ' F7 shows or hides the default challan masters of the category.
+    Private Sub BtnChlDet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnChlDet.Click
+        PnlChlDet.Visible = Not PnlChlDet.Visible
+        PnlChlDet.BringToFront()
+        CmbCollectr.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the e-file names the categories already carry, for the e-file name of a new
+    ''' category.
+    ''' </summary>
+    Private Sub FillTextList()
+        CmbeFileCatgNm.Items.Clear()
+        Dim Cmd As New OleDb.OleDbCommand("SELECT DISTINCT EFILETEXT FROM PAY ORDER BY EFILETEXT", StructSM.con)
+        Dim Dr As OleDb.OleDbDataReader = Cmd.ExecuteReader
+        Do While Dr.Read
+            If Dr(0).ToString.Trim <> "" Then CmbeFileCatgNm.Items.Add(Dr(0).ToString)
+        Loop
+        Call DisposeCmd(Cmd, Dr)
+    End Sub
+
+    Private Sub ChkSpcRate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkSpcRate.CheckedChanged
+        PnlSpcRate.Visible = ChkSpcRate.Checked
+    End Sub
+
+    Private Sub chkEdteName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEdteName.CheckedChanged
+        CmbeFileCatgNm.Enabled = chkEdteName.Checked
+    End Sub
+
+    ' An e-file name picked for a category still unnamed names it too.
+    Private Sub CmbeFileCatgNm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbeFileCatgNm.SelectedIndexChanged
+        If TxtCatgName.Text.Trim = "" Then TxtCatgName.Text = CmbeFileCatgNm.Text
+    End Sub
+
+    Private Sub CmbChlBank_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbChlBank.KeyDown, CmbCollectr.KeyDown, CmbDiv.KeyDown, CmbFclPnBank.KeyDown, CmbRange.KeyDown, CmbeFileCatgNm.KeyDown, chkEdteName.KeyDown
+        ContKyDwn(sender, e)
+    End Sub
+
+    Private Sub CmbChlBank_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbChlBank.KeyPress, CmbCollectr.KeyPress, CmbDiv.KeyPress, CmbFclPnBank.KeyPress, CmbRange.KeyPress
+        ContKyPress(sender, e)
+    End Sub
+
+    Private Sub DGrdLst_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGrdLst.CellEnter
+        ClearSearchTB(e, TxtSearch, Nothing)
+    End Sub
+
+    Private Sub DGrdLst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGrdLst.KeyDown, TxtSearch.KeyDown
+        ' Moving through the list starts a new search.
+        Select Case e.KeyCode
+            Case Keys.Up, Keys.Down, Keys.PageUp, Keys.PageDown
+                TxtSearch.Text = ""
+        End Select
+    End Sub
+
+    Private Sub TxtSearch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSearch.TextChanged
+        check4Search(DGrdLst, DGrdLst.Columns("NAME").Index, TxtSearch)
     End Sub
 
 End Class

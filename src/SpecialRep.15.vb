@@ -281,4 +281,45 @@ Partial Module SpecialRep
         Return ResText
     End Function
 
+    ''' <summary>
+    ''' The global service-tax report: the whole year's output of all services (OPUT) and the tax paid (Chal), month by
+    ''' month from April to March with a total row, as HTML. A quarterly assessee's Chal quarter goes to its first month.
+    ''' </summary>
+    Public Function Spec_STaxGlobalPrint() As String
+        Dim ResText As String = "", Tot(13, 6) As Double, M, C As Integer
+        Dim V = Function(Fld As String) Val(StructAss.dr(Fld).ToString)
+        Try
+            StructAss.cmd = New OleDbCommand("SELECT * FROM OPUT", StructAss.con)
+            StructAss.dr = StructAss.cmd.ExecuteReader
+            Do While StructAss.dr.Read
+                M = StructAss.dr("MONTH")
+                Tot(M, 1) += V("TAXSERV") : Tot(M, 2) += V("ABVAL") : Tot(M, 3) += V("NETRCV") : Tot(M, 4) += V("TPAY")
+            Loop
+            DisposeCmd(StructAss.cmd, StructAss.dr)
+            StructAss.cmd = New OleDbCommand("SELECT * FROM Chal", StructAss.con)
+            StructAss.dr = StructAss.cmd.ExecuteReader
+            Do While StructAss.dr.Read
+                M = StructAss.dr("MONTH") : If AssRetType = enm_AssRetType.Quarterly_Assessee Then M = M * 3 - 2
+                Tot(M, 5) += V("TAXPAID") + V("CESSPAID") + V("HSE") : Tot(M, 6) += V("TAXCRED") + V("CESSCRED") + V("HSECRED")
+            Loop
+            DisposeCmd(StructAss.cmd, StructAss.dr)
+            ResText = "<html><body lang=EN-US><p align=center style='font-family:Arial'><b>GLOBAL SERVICE TAX REPORT</b><br>" & AssName & " (" & STAXRegNo & ")<br>Financial Year " & FinYear & "-" & FinYear + 1 & "</p>" _
+                & "<table border=1 cellspacing=0 cellpadding=3 width=100% style='font-family:Arial;font-size:9pt'><tr><th>Month</th><th>Value of Taxable Services</th><th>Abatement</th>" _
+                & "<th>Net Taxable Value</th><th>Service Tax Payable</th><th>Paid in Cash</th><th>Paid by Credit</th></tr>"
+            For M = 1 To 13
+                ResText += "<tr><td>" & IIf(M = 13, "<b>Total</b>", MonthName((M + 2) Mod 12 + 1))
+                For C = 1 To 6
+                    If M < 13 Then Tot(13, C) += Tot(M, C)
+                    ResText += "</td><td align=right>" & Format(Tot(M, C), "0.00")
+                Next
+                ResText += "</td></tr>"
+            Next
+            ResText += "</table></body></html>"
+            PrntFlName = "stglobal" & Trim(AssId.ToString)
+        Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+        End Try
+        Return ResText
+    End Function
+
 End Module

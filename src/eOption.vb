@@ -32,6 +32,7 @@ Public Class eOption
 		' The form stays hidden until a site is chosen. The e-payment path closes without ever
 		' showing it.
 		Me.Hide()
+		Me.KeyPreview = True
 		FormSkin.Form_Skin(Me)
 		Dim SiteURL As String = ""
 		DeptWebSite = "http://www.aces.gov.in"
@@ -121,6 +122,11 @@ Public Class eOption
 
     Private Sub btn_exit_Click(sender As Object, e As EventArgs)
         Me.Close()
+    End Sub
+
+    ' Escape closes the window, as btn_exit does on the program's other screens.
+    Private Sub eOption_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then btn_exit_Click(sender, e)
     End Sub
 
 

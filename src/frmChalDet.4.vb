@@ -148,7 +148,7 @@ Partial Public Class FrmChalDet
             For I = 0 To DGrdLst.RowCount - 1
                 ' Rows are matched on the TabId column against the id returned by GetTabId. The
                 ' loop stops at the first match.
-                If DGrdLst.Item("TabId", I).Value = MyTabId Then
+                If DGrdLst.Item("TABID", I).Value = MyTabId Then
                     ' Selection is made on the CHALNO cell, looked up by column name. Renaming
                     ' that column breaks this lookup.
                     DGrdLst.Item("CHALNO", I).Selected = True

@@ -43,6 +43,16 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property MailServer() As String
+            Get
+                Return CType(Me("MailServer"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("MailServer") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,85 @@
+Imports System.Drawing.Printing
+Imports System.Linq
+Imports System.Net
+Imports System.Reflection
+
+' Report output (PrintOpt): generate, copy, print and e-mail, driven by the dialog's own keys.
+Public Class PrintOptTests
+    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+
+    Private Function Open(ByVal Flag As String, Optional ByVal Sql As String = "") As PrintOpt
+        TestTree.Start() : Tool.PrntRepFlg = Flag
+        If Sql <> "" Then Tool.DBQuery(Tool.StructAss.con, Sql, False)
+        Open = FenraVo.My.MyProject.Forms.PrintOpt
+        Open.Show() : Application.DoEvents()
+    End Function
+
+    ' A key on the dialog; a question the report asks meanwhile (ST-1: acknowledgement on its own page?) is closed.
+    Private Sub Key(ByVal F As PrintOpt, ByVal K As Keys)
+        Using T As New Timer With {.Interval = 200, .Enabled = True}
+            AddHandler T.Tick, Sub() Array.ForEach(Application.OpenForms.Cast(Of Form).Where(Function(M) M.Modal).ToArray(), Sub(M) M.Close())
+            GetType(PrintOpt).GetMethod("PrintOpt_KeyDown", NP).Invoke(F, {F, New KeyEventArgs(K)})
+        End Using
+    End Sub
+
+    <Fact> Sub GenerateWritesTheDosTextUnderStaxFile()
+        Dim F As PrintOpt = Open("FORMST1")
+        F.RdDos.Checked = True : Key(F, Keys.F10)
+        Assert.True(F.PnlSel.Visible)
+        Assert.Contains("FORM ST 1", File.ReadAllText(Tool.STAXFILEPATH & "\ecs3.st1"))
+        F.Close()
+    End Sub
+
+    <Fact> Sub GlobalReportOpensAsHtmlUnderStaxFile()
+        Dim F As PrintOpt = Open("SRVGLOBAL", "INSERT INTO OPUT (TABID,[MONTH],TAXSERV,NETRCV,TPAY) VALUES (1,10,1000,1000,150)")
+        Assert.Equal(Tool.STAXFILEPATH & "\stglobal3.Html", F.LblFlName.Text)
+        Dim Htm As String = File.ReadAllText(F.LblFlName.Text)
+        Assert.Contains("January</td><td align=right>1000.00</td><td align=right>0.00</td><td align=right>1000.00</td><td align=right>150.00", Htm)
+        Assert.Contains("<b>Total</b></td><td align=right>1000.00", Htm)
+        F.Close()
+    End Sub
+
+    <Fact> Sub CopySavesWhereTheFilePanelSays()
+        Dim F As PrintOpt = Open("SRVGLOBAL")
+        Key(F, Keys.F5) : F.TxtFlNm.Text = "MYCOPY" : Key(F, Keys.F10)
+        Assert.False(F.PnlFile.Visible)
+        Assert.Equal(File.ReadAllText(F.LblFlName.Text), File.ReadAllText(Tool.STAXFILEPATH & "\MYCOPY.Html"))
+        F.Close()
+    End Sub
+
+    <Fact> Sub DosPrintToAFileWritesEachCopy()
+        Dim F As PrintOpt = Open("FORMST1"), Port As String = Path.GetTempFileName()
+        F.RdDos.Checked = True : Key(F, Keys.F10) : Key(F, Keys.F3)
+        F.RdOther.Checked = True : F.TxtOthPrnt.Text = Port : F.TxtNCopy.Value = 2 : Key(F, Keys.F10)
+        Dim Txt As String = File.ReadAllText(F.LblFlName.Text)
+        Assert.Equal(Txt & Txt, File.ReadAllText(Port))
+        F.Close()
+    End Sub
+
+    <Fact> Sub MailPanelSendsTheReportWithItsAttachment()
+        Dim Box As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")), L As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        L.Start() : Threading.ThreadPool.QueueUserWorkItem(Sub() MailServer.MailServer.Serve(L, Box))
+        Global.FenraVo.My.MySettings.Default.MailServer = "127.0.0.1:" & CType(L.LocalEndpoint, IPEndPoint).Port
+        Dim F As PrintOpt = Open("SRVGLOBAL")
+        Key(F, Keys.F4) : F.txtFrom.Text = "office@example.in" : F.TxtCC.Text = "client@example.in" : F.TxtEmailSub.Text = "Global report"
+        Key(F, Keys.F10)
+        Dim Mail As String = File.ReadAllText(Directory.GetFiles(Box)(0))
+        Assert.Contains("Subject: Global report", Mail)
+        Assert.Contains("filename=stglobal3.Html", Mail)
+        Assert.True(F.PnlSel.Visible)
+        F.Close()
+    End Sub
+
+    <Fact> Sub Class1PrintsTheChosenPagesOfATextFile()
+        ' Mono prints only on an installed (CUPS) printer: a name is entered as one for a print that goes to a preview.
+        Dim Unix As Type = GetType(PrinterSettings).Assembly.GetType("System.Drawing.Printing.PrintingServicesUnix")
+        DirectCast(Unix.GetField("installed_printers", NP).GetValue(Nothing), Collections.Hashtable)("Test") = "Test"
+        Dim C As New Class1 With {.pd = New PrintDocument With {.PrintController = New PreviewPrintController}}
+        GetType(PrinterSettings).GetField("printer_name", NP).SetValue(C.pd.PrinterSettings, "Test")
+        C.pd.DefaultPageSettings.PaperSize = New PaperSize("A4", 827, 1169)
+        Dim Fl As String = Path.GetTempFileName()
+        File.WriteAllText(Fl, Tool.InitPrn & "page 1" & vbCrLf & Chr(12) & vbCrLf & "page 2" & Chr(12) & "page 3" & vbCrLf & Chr(12) & vbCrLf)
+        C.startwinfile(Fl, "ODD")
+        Assert.Equal(2, DirectCast(C.pd.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
+    End Sub
+End Class

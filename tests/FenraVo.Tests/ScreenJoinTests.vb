@@ -1,0 +1,149 @@
+Imports System.Linq
+Imports System.Reflection
+Imports System.Xml
+Imports Microsoft.Office.Interop
+
+' Service categories, assessee, CENVAT, the FORMS menu, the ST-3 e-return and the credit import, opened from the
+' start screen and driven through their own keys and buttons.
+Public Class ScreenJoinTests
+    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
+
+    Private Shared Sub Key(f As Form, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
+    End Sub
+
+    Private Shared Sub Fire(c As Control, ev As String)
+        c.GetType().GetMethod("On" & ev, NP, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub Check(c As Control, Rd As String)
+        For Each x As Control In c.Controls
+            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = (x.Name = Rd)
+            Check(x, Rd)
+        Next
+    End Sub
+
+    ' The start screen's option Rd, chosen as the start screen does.
+    Private Shared Function Opened(Of T As Form)(Rd As String) As T
+        Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed()
+        Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
+    End Function
+
+    ' Answers the next message box with R, as its reader would.
+    Private Shared Sub Answer(R As DialogResult)
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim M As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = "MessageBoxForm")
+                               If M IsNot Nothing Then T.Stop() : M.DialogResult = R
+                           End Sub
+        T.Start()
+    End Sub
+
+    ' The assessee's one service, April's output tax 1500 and input credit 400.
+    Private Shared Function MonthWithData() As Integer
+        TestTree.Start()
+        MonthWithData = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))
+        Tool.SCatgArr = New Object() {0, MonthWithData}
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,NETRCV,TAXSERV,STPAY,TPAY) VALUES (1,1," & MonthWithData & ",10000,10000,1500,1500)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CRED (TABID,[MONTH],[INPUT],CTOT) VALUES (1,1,400,400)", False)
+        Tool.UpdtDBNullField(Tool.StructAss.con, "OPUT") : Tool.UpdtDBNullField(Tool.StructAss.con, "CRED")
+        Check(Forms.FrmMain, "RdeRetST3")
+    End Function
+
+    ' The return for April-September, as F2 on the e-return screen starts it.
+    Private Shared Function NewReturn() As FrmPrntDet
+        NewReturn = Opened(Of FrmPrntDet)("RdeRetST3")
+        NewReturn.CmbHalf.SelectedIndex = 0 : NewReturn.TxtPlace.Text = "CHENNAI" : NewReturn.TxtRetDate.Text = "20/10/2016"
+    End Function
+
+    <Fact> Sub CategoryAddedIsReadBack()
+        TestTree.Start()
+        Dim F As ServCtgMast = Opened(Of ServCtgMast)("RdServCatg")
+        Key(F, Keys.F2)
+        F.TxtCatgName.Text = "TEST SERVICE" : F.TxtSec65.Text = "(zzzq)" : F.TxtEffDate.Text = "01/06/2016" : F.TxtAbatmt.Text = "30"
+        Key(F, Keys.F10)
+        Assert.False(F.PnlEntr.Visible)
+        F.DGrdLst.CurrentCell = F.DGrdLst.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("NAME").Value = "TEST SERVICE").Cells("NAME")
+        Key(F, Keys.F3)
+        Assert.Equal({"TEST SERVICE", "(zzzq)", "01/06/2016", "30"}, {F.TxtCatgName.Text, F.TxtSec65.Text, F.TxtEffDate.Text, F.TxtAbatmt.Text})
+        F.Close()
+    End Sub
+
+    <Fact> Sub AssesseeSavedIsShownByTheStartScreen()
+        TestTree.Start()
+        Dim F As CompMast = Opened(Of CompMast)("RdAssessee")
+        F.TxtCompNm.Text = "SAVED NAME PVT LTD" : F.TxtSTaxReg.Text = "AAAPL1234CSD009"
+        Key(F, Keys.F10)
+        Assert.True(F.IsDisposed)
+        Assert.Equal({"SAVED NAME PVT LTD", "AAAPL1234CSD009"}, {Forms.FrmMain.lblAssName.Text, Forms.FrmMain.LblStaxNo.Text})
+    End Sub
+
+    <Fact> Sub InputInvoiceGivesTheMonthsCenvatCredit()
+        TestTree.Start()
+        Dim F As FrmCenVat = Opened(Of FrmCenVat)("RdCenVat")
+        F.CmbMonQtr.SelectedIndex = 0 : Key(F, Keys.F5)
+        Fire(F.BtnInput, "Click")
+        Dim I As FrmIPutCrdt = Forms.FrmIPutCrdt
+        I.TxtICrdDate.Text = "10/04/2016" : I.TxtIBillDt.Text = "10/04/2016" : I.CmbIPName.Text = "STEEL TRADERS" : I.txtIName.Text = "STEEL"
+        I.TxtIBillVal.Text = "10000" : I.TxtSRate.Text = "15" : Fire(I.TxtSRate, "LostFocus")
+        Key(I, Keys.F10) : I.Close()
+        Fire(F.TxtCVIput, "LostFocus") : Key(F, Keys.F10)
+        Assert.Equal({1500.0, 1500.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT],CTOT FROM CRED WHERE [MONTH] = 1", False), Object()).Select(Function(x) CDbl(Val(x))))
+        F.Close()
+    End Sub
+
+    <Fact> Sub Astr1SavedIsPrinted()
+        TestTree.Start()
+        Forms.FrmMain.ASTR1ToolStripMenuItem.PerformClick()
+        Dim F As FrmASTR1 = Forms.FrmASTR1
+        Key(F, Keys.F2)
+        F.TxtADDRCOMS.Text = "THE COMMISSIONER" : F.TxtSERVCNM.Text = "EXPORT OF SERVICE" : F.TxtSTaxAmt.Text = "5000" : F.DtClaim.Text = "15/10/2016"
+        Key(F, Keys.F10)
+        Assert.Equal(1, F.DGrdLst.Rows.Count)
+        Assert.Equal(1.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT FLAG FROM ASTR1", False)))
+        Key(F, Keys.F8)
+        Dim Html As String = File.ReadAllText(Forms.PrintOpt.LblFlName.Text)
+        Assert.Contains("EXPORT OF SERVICE", Html) : Assert.Contains("5000", Html)
+        Forms.PrintOpt.Close() : F.Close()
+    End Sub
+
+    <Fact> Sub DirectXmlReturnPassesTheSchema()
+        MonthWithData()
+        Dim F As FrmPrntDet = NewReturn()
+        Answer(DialogResult.Yes) : Fire(F.BtnXMLFile, "Click")
+        Dim S As New XmlReaderSettings With {.ValidationType = ValidationType.Schema}, Errs As New List(Of String)
+        S.Schemas.Add(Nothing, Tool.XSDLocation)
+        AddHandler S.ValidationEventHandler, Sub(o, e) Errs.Add(e.Message)
+        Using R As XmlReader = XmlReader.Create(Tool.XMLLocation, S)
+            Do While R.Read : Loop
+        End Using
+        Assert.Empty(Errs)
+        Assert.Contains("CHENNAI", File.ReadAllText(Tool.XMLLocation))
+        Forms.PrintOpt.Close() : F.Close()
+    End Sub
+
+    <Fact> Sub St3WorkbookHoldsTheReturnsFigures()
+        MonthWithData()
+        Dim F As FrmPrntDet = NewReturn()
+        Key(F, Keys.F10) : Application.DoEvents()
+        Dim Wb As Excel.Workbook = New Excel.Application().Workbooks.Add(Forms.FrmSTReturn.LblLocation.Text)
+        Dim Col As String = IIf(eFileModule.IseFileQrtrly, "AI", "AH")
+        Assert.Equal(1500.0, Wb.Worksheets(IIf(eFileModule.IseFileQrtrly, "Payable-Quart-Service", "Payable-Service") & " (1)").Cells(84, Col).Value)
+        Assert.Equal(400.0, Wb.Worksheets(IIf(eFileModule.IseFileQrtrly, "CENVAT-Quarterly", "CENVAT")).Cells(52, Col).Value)
+        Forms.FrmSTReturn.Close() : F.Close()
+    End Sub
+
+    <Fact> Sub CsvOfInputCreditsIsImported()
+        TestTree.Start()
+        Dim Svc As Integer = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY", False)), Csv As String = Path.GetTempFileName() & ".csv"
+        File.WriteAllLines(Csv, {",,,,,,,,2016-17,,APRIL", "Date,Party", "12/04/2016,STEEL TRADERS,REG1,STEEL,,12/04/2016,10000,1500,0,0,1500,Inputs", ",,,,",
+                                 "", "", "", "", "", ",,,,,,,,,,,,,,,,,,STEEL," & Svc})
+        Dim F As FrmImport = Opened(Of FrmImport)("rdXlsImp")
+        F.TxtImpPath.Text = Csv
+        Answer(DialogResult.OK) : Key(F, Keys.F5)
+        Assert.Equal(1.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM IPUT WHERE ENTFLG = 1", False)))
+        Assert.Equal(1500.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT] FROM CRED WHERE [MONTH] = 1", False)))
+        F.Close()
+    End Sub
+End Class
