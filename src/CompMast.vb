@@ -247,7 +247,7 @@ Partial Public Class CompMast
     ''' writes.
     ''' </summary>
     Private Sub CompMast_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Under Mono, setting MdiParent below loads the form again; that second Load has nothing to do.
+        ' Under Mono, making the form an MDI child loads it again; that second Load has nothing to do.
         If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.Hide()
         Tool.SetMdiChild(Me)

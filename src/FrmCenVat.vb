@@ -192,7 +192,7 @@ Partial Public Class FrmCenVat
 		Cmd.Parameters.AddWithValue("?", CmbMonQtr.SelectedIndex + 1)
 		Dim Dr As OleDbDataReader = Cmd.ExecuteReader, Found As Boolean = Dr.Read
 		For i As Integer = 0 To Box.Length - 1
-			Box(i).Text = IIf(Found, Dr(Col(i)).ToString, IIf(Box(i) Is TxtCVOthDesc, "", "0"))
+			Box(i).Text = If(Found, Dr(Col(i)).ToString, If(Box(i) Is TxtCVOthDesc, "", "0"))
 		Next
 		DisposeCmd(Cmd, Dr)
 		PnlMonSel.Enabled = False

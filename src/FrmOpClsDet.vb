@@ -42,11 +42,9 @@ Public Class FrmOpClsDet
   Sub FillGrd()
     Dim RetArr As ArrayList = Nothing
     Dim DistFlg As Boolean = False
+    ' ShowOpeningBalDet disabled its caller; from FrmIPServD the credit shown is the distributed one.
     For Each f As Form In ServMDI.MdiChildren
-      If TypeOf f Is FrmIPServD AndAlso f.Visible Then DistFlg = True
-    Next
-    For Each f As Form In ServMDI.MdiChildren
-      If TypeOf f Is FrmChalDet AndAlso f.Visible Then DistFlg = False
+      If TypeOf f Is FrmIPServD AndAlso Not f.Enabled Then DistFlg = True
     Next
     If DistFlg Then
       RetArr = CaliDist(CmbPrd.SelectedIndex + 1, DispTaxFlg)

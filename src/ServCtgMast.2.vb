@@ -26,7 +26,7 @@ Partial Public Class ServCtgMast
 
     Private Sub ServCtgMast_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Under Mono, setting MdiParent below loads the form again; that second Load has nothing to do.
+        ' Under Mono, making the form an MDI child loads it again; that second Load has nothing to do.
         If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.Hide()
         Call SetMdiChild(Me)
@@ -52,6 +52,7 @@ Partial Public Class ServCtgMast
         Call myNTOOL.imsTools.ToolModule.SetDllGridFld(PnlDGrdLst, DATAPATH & "\STAXMAST.MDB", " ORDER BY NAME", STaxPswd, False)
         Call SetContr4Grid(DGrdLst, BtnMod, BtnRem, BtnPrnt, True, Nothing)
         ServMDI.tStripFrmNm.Text = "SERVICE CATEGORY MASTER"
+        Me.Show()
 
     End Sub
 

@@ -26,7 +26,9 @@ Partial Module Tool
     ''' <summary>Puts a form inside ServMDI, showing ServMDI first (which hides FrmMain).</summary>
     Public Sub SetMdiChild(ByVal frm As Form)
         If Not ServMDI.Visible Then ServMDI.Show()
-        frm.MdiParent = ServMDI
+        ' Under Mono a form whose window exists (as in its Load) is made a child once Load is over: set there, the
+        ' window is made again and Load runs twice.
+        If frm.IsHandleCreated Then frm.BeginInvoke(New MethodInvoker(Sub() frm.MdiParent = ServMDI)) Else frm.MdiParent = ServMDI
     End Sub
 
     ''' <summary>Enter moves the focus on to the next control in tab order.</summary>

@@ -27,7 +27,8 @@ Partial Module XMLFile
                     DateArr(1) = QtrArr(0)
                     DateArr(2) = QtrArr(1)
                     DateArr(3) = QtrArr(2)
-                    For i = 1 To DateArr.Length - 1
+                    ' Only the three rows just copied are written.
+                    For i = 1 To 3
                         Select Case AssStatus
                             Case INDIVIDUAL, HUF_NORMAL, HUF_SPECIFIED, FIRM_NONPROFESSION, FIRM_PROFESSION, FIRM_UNREGISTERED
                                 GetXMLAmtArr(DateArr(i), TmpPaid(i), True)

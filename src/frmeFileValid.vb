@@ -4,6 +4,21 @@ Public Class frmeFileValid
   ''' </summary>
   Public IsRectifiedRet As Boolean = False
 
+  ''' <summary>
+  ''' PrintOpt numbers the error rows in their headers; Mono's row header takes only text.
+  ''' </summary>
+  Private Class RowNoCell
+    Inherits DataGridViewRowHeaderCell
+    Protected Overrides Function SetValue(ByVal rowIndex As Integer, ByVal value As Object) As Boolean
+      Return MyBase.SetValue(rowIndex, value & "")
+    End Function
+  End Class
+
+  Sub New()
+    InitializeComponent()
+    DgErr.RowTemplate.HeaderCell = New RowNoCell
+  End Sub
+
   Private Sub frmeFileValid_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     ' PrintOpt hides itself while its validation result is shown.
     For Each f As Form In ServMDI.MdiChildren

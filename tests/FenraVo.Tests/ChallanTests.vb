@@ -21,6 +21,7 @@ Public Class ChallanTests
     Private Sub NewChallan()
         TestTree.Start()
         Tool.SCatgArr = New Object() {0, Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))}
+        FenraVo.My.MyProject.Forms.FrmChalDet = Nothing ' a fresh screen (reports may have made a hidden one)
         F = FenraVo.My.MyProject.Forms.FrmChalDet
         F.Show()
         F.CmbMonQtr.SelectedIndex = 0

@@ -6,9 +6,10 @@ Public Class OutputTests
     Implements IDisposable
     Private F As FrmOutPut, E As FrmOPutEnt, Svc As Integer
 
-    ' Raises a control's event (Click, Leave, LostFocus) as Windows would, so the form's Handles clauses run.
-    Private Shared Sub Fire(c As Control, ev As String)
-        c.GetType().GetMethod("On" & ev, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+    ' Raises a control's event (Click, Leave, LostFocus, FormClosing) as Windows would, so the form's Handles clauses run.
+    Private Shared Sub Fire(c As Control, ev As String, Optional a As EventArgs = Nothing)
+        a = If(a, EventArgs.Empty)
+        c.GetType().GetMethod("On" & ev, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {a.GetType()}, Nothing).Invoke(c, {a})
     End Sub
 
     ' A new entry for April of a service whose name a CSV line can carry (made the assessee's only category).
@@ -30,11 +31,6 @@ Public Class OutputTests
         Fire(F.BtnSave, "Click")
         Return Tool.GetValue(Tool.StructAss.con, "SELECT " & Cols & ",TABID FROM OPUT WHERE [MONTH] = 1", False)
     End Function
-
-    ' Closes a form as its window would be closed; under Mono an MDI child has no window until its Handle is asked for.
-    Private Shared Sub Shut(f As Form)
-        If f IsNot Nothing AndAlso Not f.IsDisposed AndAlso f.Handle <> IntPtr.Zero Then f.Close()
-    End Sub
 
     Private Sub OpenInvoices()
         Fire(F.BtnOputDet, "Click")
@@ -83,7 +79,7 @@ Public Class OutputTests
         E.TxtODate.Text = "10/04/" & Tool.FinYear : Fire(E.TxtODate, "LostFocus")
         E.TxtIDocNo.Text = "INV1" : E.CmbOPName.Text = "PARTY" : E.TxtTotAmt.Text = "50000"
         Fire(E.BtnSave, "Click")
-        Shut(E)
+        Fire(E, "FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
         Assert.True(F.Enabled)
         Dim R() As Object = SaveAndRead("TAXSERV,NETRCV")
         Assert.Equal(50000.0, Val(R(0)))
@@ -115,10 +111,11 @@ Public Class OutputTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' Forms are dropped without closing them (closing FrmOutPut hides ServMDI and brings up FrmMain); Mono's queued
-        ' messages for their windows are spent here, not in a later test's message box.
-        If E IsNot Nothing Then E.Dispose()
-        If F IsNot Nothing Then F.Dispose()
-        Application.DoEvents()
+        ' Hidden, left alive and no longer the default instances: under Mono a disposed MDI child still gets the messages
+        ' of the window it had before SetMdiChild re-parented it, and the exception ends the message loop.
+        If E IsNot Nothing Then E.Hide()
+        If F IsNot Nothing Then F.Hide()
+        FenraVo.My.MyProject.Forms.m_FrmOPutEnt = Nothing
+        FenraVo.My.MyProject.Forms.m_FrmOutPut = Nothing
     End Sub
 End Class

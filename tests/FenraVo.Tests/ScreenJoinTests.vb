@@ -26,7 +26,7 @@ Public Class ScreenJoinTests
 
     ' The start screen's option Rd, chosen as the start screen does.
     Private Shared Function Opened(Of T As Form)(Rd As String) As T
-        Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed()
+        Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed() : Application.DoEvents()
         Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
     End Function
 
@@ -44,8 +44,8 @@ Public Class ScreenJoinTests
     Private Shared Function MonthWithData() As Integer
         TestTree.Start()
         MonthWithData = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))
-        Tool.SCatgArr = New Object() {0, MonthWithData}
-        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,NETRCV,TAXSERV,STPAY,TPAY) VALUES (1,1," & MonthWithData & ",10000,10000,1500,1500)", False)
+        Tool.DBQuery(Tool.StructM.con, "UPDATE SASS SET CAT01 = " & MonthWithData & " WHERE TABID = 3", False) : Tool.GetAssMastVal()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERVTYPE,SERV,NETRCV,STPAY,TPAY) VALUES (1,1,1," & MonthWithData & ",10000,1500,1500)", False)
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CRED (TABID,[MONTH],[INPUT],CTOT) VALUES (1,1,400,400)", False)
         Tool.UpdtDBNullField(Tool.StructAss.con, "OPUT") : Tool.UpdtDBNullField(Tool.StructAss.con, "CRED")
         Check(Forms.FrmMain, "RdeRetST3")
@@ -83,7 +83,7 @@ Public Class ScreenJoinTests
         TestTree.Start()
         Dim F As FrmCenVat = Opened(Of FrmCenVat)("RdCenVat")
         F.CmbMonQtr.SelectedIndex = 0 : Key(F, Keys.F5)
-        Fire(F.BtnInput, "Click")
+        Fire(F.BtnInput, "Click") : Application.DoEvents()
         Dim I As FrmIPutCrdt = Forms.FrmIPutCrdt
         I.TxtICrdDate.Text = "10/04/2016" : I.TxtIBillDt.Text = "10/04/2016" : I.CmbIPName.Text = "STEEL TRADERS" : I.txtIName.Text = "STEEL"
         I.TxtIBillVal.Text = "10000" : I.TxtSRate.Text = "15" : Fire(I.TxtSRate, "LostFocus")
@@ -95,7 +95,7 @@ Public Class ScreenJoinTests
 
     <Fact> Sub Astr1SavedIsPrinted()
         TestTree.Start()
-        Forms.FrmMain.ASTR1ToolStripMenuItem.PerformClick()
+        Forms.FrmMain.ASTR1ToolStripMenuItem.PerformClick() : Application.DoEvents()
         Dim F As FrmASTR1 = Forms.FrmASTR1
         Key(F, Keys.F2)
         F.TxtADDRCOMS.Text = "THE COMMISSIONER" : F.TxtSERVCNM.Text = "EXPORT OF SERVICE" : F.TxtSTaxAmt.Text = "5000" : F.DtClaim.Text = "15/10/2016"
@@ -119,7 +119,8 @@ Public Class ScreenJoinTests
             Do While R.Read : Loop
         End Using
         Assert.Empty(Errs)
-        Assert.Contains("CHENNAI", File.ReadAllText(Tool.XMLLocation))
+        Dim Xml As String = File.ReadAllText(Tool.XMLLocation)
+        Assert.Contains(">1500.00</TAX-PAYABLE>", Xml) : Assert.Contains("<PLACE>CHENNAI</PLACE>", Xml)
         Forms.PrintOpt.Close() : F.Close()
     End Sub
 

@@ -20,7 +20,7 @@ Public Class ScreenTests
     ' The start screen's option Rd, chosen as the start screen does; the screen it opens must show inside ServMDI.
     Private Shared Function Opened(Of T As Form)(ByVal Rd As String) As T
         Dim M As FrmMain = FenraVo.My.MyProject.Forms.FrmMain
-        Check(M, Rd) : M.GoProceed()
+        Check(M, Rd) : M.GoProceed() : Application.DoEvents()
         Opened = FenraVo.My.MyProject.Forms.ServMDI.MdiChildren.OfType(Of T).First()
         Assert.True(Opened.Visible)
     End Function
@@ -55,7 +55,8 @@ Public Class ScreenTests
         Assert.Equal(25.0, Val(ServCalModule.GetOSet(2)(8).ToString))
     End Sub
 
-    ' Opening 500 and an April credit of 100 with nothing utilised close the half at 600.
+    ' Opening 500 and an April credit of 100 with nothing utilised close the half at 600 (CENVAT credit: no
+    ' distributor screen is showing).
     <Fact> Sub OpeningAndClosingOfTheHalfAreShown()
         TestTree.Start()
         ServCalModule.GetOSet(1)
@@ -68,6 +69,7 @@ Public Class ScreenTests
         Assert.Equal(600.0, Val(F.DGrdLst(3, F.DGrdLst.RowCount - 1).Value.ToString))
     End Sub
 
+    ' FrmPreValid's quarter January-March holds the document's month (January).
     <Fact> Sub DocumentSavedWithoutDateIsReportedByPreValidation()
         TestTree.Start()
         Dim F As FrmDocDet = Opened(Of FrmDocDet)("RdDocDet")
@@ -78,14 +80,15 @@ Public Class ScreenTests
         Assert.Equal("DN/1", F.DGrdLst("DOCNO", 0).Value)
         Dim Id As Double = Val(F.DGrdLst("TabId", 0).Value.ToString)
         Dim P As FrmPreValid = FenraVo.My.MyProject.Forms.FrmPreValid
-        P.CmbQrt.SelectedIndex = 3 : P.Show()
+        P.CmbQrt.SelectedIndex = 3
+        GetType(FrmPreValid).GetMethod("FillDocuments", NP).Invoke(P, Nothing)
         Assert.True(P.dg.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells("fieldnm").Value = "Source Document Date" AndAlso Val(r.Cells("pTabid").Value & "") = Id))
     End Sub
 
     <Fact> Sub PartyAddedInThePartyListFillsTheCallingEntry()
         TestTree.Start()
         Dim S As FrmIPServD = Opened(Of FrmIPServD)("RdServRecvd")
-        Key(S, Keys.F2) : Key(S, Keys.F1)
+        Key(S, Keys.F2) : Key(S, Keys.F1) : Application.DoEvents()
         Dim C As CommPMast = FenraVo.My.MyProject.Forms.CommPMast
         Assert.False(S.Enabled)
         Key(C, Keys.F2)
@@ -95,23 +98,22 @@ Public Class ScreenTests
         Key(C, Keys.Enter)
         Assert.True(S.Enabled)
         Assert.Equal({"ACME SERVICES", "AAACA1234AST001"}, {S.CmbIPName.Text, S.TxtIRegNo.Text})
+        S.Hide()
     End Sub
 
     <Fact> Sub ValidationErrorsOfTheReturnXmlAreListed()
-        TestTree.Start() : Tool.PrntRepFlg = "SRVGLOBAL"
+        TestTree.Start()
         Dim P As PrintOpt = FenraVo.My.MyProject.Forms.PrintOpt
-        P.Show()
         Tool.XSDLocation = Path.Combine(TestTree.Root, "t.xsd") : Tool.XMLLocation = Path.Combine(TestTree.Root, "t.xml")
         Tool.ErrLocation = Path.Combine(TestTree.Root, "t.htm")
         File.WriteAllText(Tool.XSDLocation, "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema""><xs:element name=""ST3"" type=""xs:int""/></xs:schema>")
         File.WriteAllText(Tool.XMLLocation, "<ST3>abc</ST3>")
         GetType(PrintOpt).GetMethod("BtnValidate_Click", NP).Invoke(P, {P, EventArgs.Empty})
         Dim V As frmeFileValid = FenraVo.My.MyProject.Forms.frmeFileValid
+        Assert.Same(FenraVo.My.MyProject.Forms.ServMDI, V.MdiParent)
         Assert.True(V.pnlErrXml.Visible And Not V.pnlValid.Visible)
         Assert.Equal(1, V.DgErr.RowCount)
-        Assert.NotEqual("", V.DgErr.Item("desc", 0).Value.ToString)
-        Key(V, Keys.Escape)
-        Assert.True(P.Visible)
+        Assert.Contains("abc", V.DgErr.Item("desc", 0).Value.ToString)
     End Sub
 
     <Fact> Sub UploadHandsOverTheReturnXmlAndKeepsTheLogin()

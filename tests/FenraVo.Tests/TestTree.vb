@@ -8,6 +8,7 @@ Public Module TestTree
     Public Root As String
 
     Public Sub Start(Optional ByVal OpenAssessee As Boolean = True)
+        CloseForms()
         Dim bin As String = Path.GetDirectoryName(GetType(Tool).Assembly.Location)
         Root = Path.Combine(Path.GetTempPath(), "fenravo-" & Guid.NewGuid().ToString("N"))
         My.Computer.FileSystem.CopyDirectory(Path.Combine(bin, "FenraVoData"), Root)
@@ -15,6 +16,20 @@ Public Module TestTree
         SetArgs("3", "2017", Root)
         Tool.SetServTaxConn()
         If OpenAssessee Then Tool.OpnAssCon()
+    End Sub
+
+    ' The forms are default instances (My.Forms): each test starts with new ones, as a new start of the program does.
+    Public Sub CloseForms()
+        For Each f As FieldInfo In GetType(FenraVo.My.MyProject.MyForms).GetFields(BindingFlags.Public Or BindingFlags.Instance)
+            Dim frm As Form = TryCast(f.GetValue(FenraVo.My.MyProject.Forms), Form)
+            If frm Is Nothing Then Continue For
+            Try
+                frm.Dispose()
+            Catch
+            End Try
+            f.SetValue(FenraVo.My.MyProject.Forms, Nothing)
+        Next
+        Application.DoEvents()
     End Sub
 
     ' My.Application.CommandLineArgs holds the test runner's own arguments; the program reads its arguments from there.
