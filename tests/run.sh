@@ -4,4 +4,4 @@ set -e
 cd "$(dirname "$0")/.."
 dotnet build tests/FenraVo.Tests/FenraVo.Tests.vbproj -c Release -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
-MONO_IOMAP=all xvfb-run -a mono "$runner" tests/FenraVo.Tests/bin/Release/net48/FenraVo.Tests.dll -noshadow -parallel none "$@"
+MONO_IOMAP=all xvfb-run -a mono "$runner" tests/FenraVo.Tests/bin/Release/net48/FenraVo.Tests.dll -noshadow -appdomains denied -parallel none "$@"

@@ -98,7 +98,6 @@ Public Class ScreenTests
         Key(C, Keys.Enter)
         Assert.True(S.Enabled)
         Assert.Equal({"ACME SERVICES", "AAACA1234AST001"}, {S.CmbIPName.Text, S.TxtIRegNo.Text})
-        S.Hide()
     End Sub
 
     <Fact> Sub ValidationErrorsOfTheReturnXmlAreListed()
@@ -108,7 +107,7 @@ Public Class ScreenTests
         Tool.ErrLocation = Path.Combine(TestTree.Root, "t.htm")
         File.WriteAllText(Tool.XSDLocation, "<xs:schema xmlns:xs=""http://www.w3.org/2001/XMLSchema""><xs:element name=""ST3"" type=""xs:int""/></xs:schema>")
         File.WriteAllText(Tool.XMLLocation, "<ST3>abc</ST3>")
-        GetType(PrintOpt).GetMethod("BtnValidate_Click", NP).Invoke(P, {P, EventArgs.Empty})
+        GetType(PrintOpt).GetMethod("BtnValidate_Click", NP).Invoke(P, {P, EventArgs.Empty}) : Application.DoEvents()
         Dim V As frmeFileValid = FenraVo.My.MyProject.Forms.frmeFileValid
         Assert.Same(FenraVo.My.MyProject.Forms.ServMDI, V.MdiParent)
         Assert.True(V.pnlErrXml.Visible And Not V.pnlValid.Visible)
