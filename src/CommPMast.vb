@@ -33,8 +33,6 @@ Public Class CommPMast
   Private Sub CommPMast_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     SetMdiChild(Me)
     If FrmTop > 0 Then Me.Top = FrmTop
-    ' The party columns of IMAST are added the first time; afterwards the ALTER fails unseen.
-    DBQuery(StructAss.con, "ALTER TABLE IMAST ADD COLUMN [NAME] TEXT(100), [REGNO] TEXT(50), [IADDR] TEXT(255)", False)
     GrdColAdd(DGrdLst, "NAME", "PARTY NAME", 280)
     GrdColAdd(DGrdLst, "REGNO", "REGISTRATION NO.", 150)
     GrdColAdd(DGrdLst, "IADDR", "ADDRESS", 250)

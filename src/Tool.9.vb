@@ -13,11 +13,11 @@ Partial Module Tool
         Return False
     End Function
 
-    ''' <summary>Closes the reader, disposes the command and, when one is given, closes the connection.</summary>
-    Public Sub DisposeCmd(ByVal cmd As OleDbCommand, ByVal dr As OleDbDataReader, Optional ByVal con As OleDbConnection = Nothing)
+    ''' <summary>Closes the reader, disposes the command (both left Nothing) and, when one is given, closes the connection.</summary>
+    Public Sub DisposeCmd(ByRef cmd As OleDbCommand, ByRef dr As OleDbDataReader, Optional ByVal con As OleDbConnection = Nothing)
         Try
-            If Not IsNothing(dr) Then dr.Close()
-            If Not IsNothing(cmd) Then cmd.Dispose()
+            If Not IsNothing(dr) Then dr.Close() : dr = Nothing
+            If Not IsNothing(cmd) Then cmd.Dispose() : cmd = Nothing
             If Not IsNothing(con) Then con.Close() : con.Dispose()
         Catch
         End Try

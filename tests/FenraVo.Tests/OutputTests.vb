@@ -1,9 +1,7 @@
-Imports System.Linq
 Imports System.Reflection
 
 ' OUTPUT SERVICES (FrmOutPut) and its invoice screen FrmOPutEnt, driven through their own buttons and events.
 Public Class OutputTests
-    Implements IDisposable
     Private F As FrmOutPut, E As FrmOPutEnt, Svc As Integer
 
     ' Raises a control's event (Click, Leave, LostFocus, FormClosing) as Windows would, so the form's Handles clauses run.
@@ -97,25 +95,8 @@ Public Class OutputTests
             "20/04/" & Tool.FinYear & ",PARTY B,INV2,20000,0,0,0,0,20000,2800,0,0,2800,0"})
         Fire(E.BtnImp, "Click")
         E.TxtImpPath.Text = Csv
-        Dim T As New Timer With {.Interval = 200}
-        AddHandler T.Tick, Sub()
-                               For Each m As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If m.Modal Then m.Close()
-                               Next
-                           End Sub
-        T.Start()
-        Fire(E.BtnImport, "Click")
-        T.Dispose()
+        Assert.Equal(1, TestTree.Answering(Sub() Fire(E.BtnImport, "Click")))
         Assert.Equal(2, E.DGrdLst.Rows.Count)
         Assert.Equal(30000.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT SUM(TOTAMT) FROM OPUTDET WHERE OPTABID = " & E.OPTabId, False)))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ' Hidden, left alive and no longer the default instances: under Mono a disposed MDI child still gets the messages
-        ' of the window it had before SetMdiChild re-parented it, and the exception ends the message loop.
-        If E IsNot Nothing Then E.Hide()
-        If F IsNot Nothing Then F.Hide()
-        FenraVo.My.MyProject.Forms.m_FrmOPutEnt = Nothing
-        FenraVo.My.MyProject.Forms.m_FrmOutPut = Nothing
     End Sub
 End Class

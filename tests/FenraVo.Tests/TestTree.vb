@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Collections.ObjectModel
 Imports System.Reflection
 
@@ -8,15 +9,33 @@ Public Module TestTree
     Public Root As String
 
     Public Sub Start(Optional ByVal OpenAssessee As Boolean = True)
+        Lay()
+        Tool.SetServTaxConn()
+        If OpenAssessee Then Tool.OpnAssCon()
+    End Sub
+
+    ' The fresh tree and the start's arguments, without the start itself.
+    Public Sub Lay()
         CloseForms()
         Dim bin As String = Path.GetDirectoryName(GetType(Tool).Assembly.Location)
         Root = Path.Combine(Path.GetTempPath(), "fenravo-" & Guid.NewGuid().ToString("N"))
         My.Computer.FileSystem.CopyDirectory(Path.Combine(bin, "FenraVoData"), Root)
         File.WriteAllText(Path.Combine(Application.StartupPath, "SoftPath.Tax"), Root)
         SetArgs("3", "2017", Root)
-        Tool.SetServTaxConn()
-        If OpenAssessee Then Tool.OpnAssCon()
     End Sub
+
+    ' Runs Action; each modal window it opens meanwhile (a message box) is answered with Answer. Gives their count.
+    Public Function Answering(ByVal Action As Action, Optional ByVal Answer As DialogResult = DialogResult.OK) As Integer
+        Using T As New Timer With {.Interval = 100}
+            AddHandler T.Tick, Sub()
+                                   For Each M As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToArray()
+                                       M.DialogResult = Answer : M.Close() : Answering += 1
+                                   Next
+                               End Sub
+            T.Start()
+            Action()
+        End Using
+    End Function
 
     ' The forms are default instances (My.Forms): each test starts with new ones, as a new start of the program does.
     Public Sub CloseForms()
