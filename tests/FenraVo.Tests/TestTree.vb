@@ -26,15 +26,17 @@ Public Module TestTree
 
     ' Runs Action; each modal window it opens meanwhile (a message box) is answered with Answer. Gives their count.
     Public Function Answering(ByVal Action As Action, Optional ByVal Answer As DialogResult = DialogResult.OK) As Integer
+        Dim Count As Integer = 0
         Using T As New Timer With {.Interval = 100}
             AddHandler T.Tick, Sub()
                                    For Each M As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToArray()
-                                       M.DialogResult = Answer : M.Close() : Answering += 1
+                                       M.DialogResult = Answer : M.Close() : Count += 1
                                    Next
                                End Sub
             T.Start()
             Action()
         End Using
+        Return Count
     End Function
 
     ' The forms are default instances (My.Forms): each test starts with new ones, as a new start of the program does.
