@@ -183,10 +183,10 @@ Partial Public Class FrmMain
                 FrmPreValid.Show() : ServMDI.tStripFrmNm.Text = "RETURN PRE-VALIDATION"
             ElseIf rdSTaxGlobal.Checked Then
                 PrntRepFlg = "SRVGLOBAL"
-                PrintOpt.Show() : ServMDI.tStripFrmNm.Text = "SERVICE TAX SUMMARY REPORT"
+                PrintOpt.Show() : ServMDI.tStripFrmNm.Text = "SERVICE TAX GLOBAL REPORT"
             ElseIf rdSTaxSummary.Checked Then
                 PrntRepFlg = "SRVSUMMARY"
-                PrintOpt.Show() : ServMDI.tStripFrmNm.Text = "SERVICE TAX GLOBAL REPORT"
+                PrintOpt.Show() : ServMDI.tStripFrmNm.Text = "SERVICE TAX SUMMARY REPORT"
             ElseIf rdState.Checked Then
                 PrntRepFlg = "SRVSTATE"
                 FrmStatement.Show() : ServMDI.tStripFrmNm.Text = "SERVICE TAX STATEMENT"
