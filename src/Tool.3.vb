@@ -44,23 +44,16 @@ Partial Module Tool
     End Function
 
     ''' <summary>
-    ''' Opens a report cell Width % wide. Align is J(ustify), R(ight), C(entre) or L(eft); FontSize is the HTML
-    ''' font size 1-7. With a FontName the text goes in a font tag that TdEnd(True) closes.
+    ''' Opens a report cell Width % wide. Align is R(ight) or J(ustify); FontSize is the HTML font size 1-7.
+    ''' With a FontName the text goes in a font tag that TdEnd(True) closes.
     ''' </summary>
     Public Function TdStart(ByVal Width As Integer, ByVal ColSpan As Integer, ByVal RowSpan As Integer, ByVal Align As String, _
             ByVal FontSize As Integer, Optional ByVal FontName As String = "", Optional ByVal BgColor As String = "", _
             Optional ByVal Height As Integer = 0) As String
         TdStart = "<td width=""" & Width & "%"""
         If ColSpan > 0 Then TdStart &= " colspan=""" & ColSpan & """"
-        If RowSpan > 0 Then TdStart &= " rowspan=""" & RowSpan & """"
-        Select Case UCase(Align)
-            Case "J" : TdStart &= " align=""justify"""
-            Case "R" : TdStart &= " align=""right"""
-            Case "C" : TdStart &= " align=""center"""
-            Case Else : TdStart &= " align=""left"""
-        End Select
+        TdStart &= " align=""" & IIf(UCase(Align) = "R", "right", "justify") & """"
         If BgColor <> "" Then TdStart &= " bgcolor=""" & BgColor & """"
-        If Height > 0 Then TdStart &= " height=""" & Height & """"
         If FontName = "" Then
             TdStart &= " style=""font-size:" & FontSize * 2 + 6 & "pt"">"
         Else

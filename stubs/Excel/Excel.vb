@@ -1,7 +1,8 @@
 ' Stand-in for Microsoft Excel automation (Microsoft.Office.Interop.Excel): a plain in-memory workbook with the
 ' members FenraVo calls. SaveCopyAs writes it as text and Workbooks.Add reads that text back: a line "[Sheet name]"
 ' starts a sheet, "A1<Tab>value" sets a cell ('\\', '\r', '\n' escaped; a leading ' keeps a number as text),
-' "Hidden<Tab>row" hides a row. A file not in this form opens as an empty workbook. Macros (Run) do nothing.
+' "Hidden<Tab>row" hides a row. A file not in this form opens as an empty workbook. Macros (Run) and sheet
+' protection do nothing.
 Imports System.Globalization
 Imports System.IO
 Imports System.Linq
@@ -21,7 +22,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Public Function Run(Macro As Object) As Object
             Return Nothing
         End Function
-        Public Sub SendKeys(Keys As Object, Optional Wait As Object = Nothing)
+        Public Sub SendKeys(Keys As Object)
         End Sub
         Public Sub Quit()
             Workbooks.List.Clear()
@@ -104,7 +105,8 @@ Namespace Global.Microsoft.Office.Interop.Excel
         End Sub
     End Class
 
-    ' Worksheets by position (1-based) or name; a sheet not yet in the workbook is added empty.
+    ' Worksheets by position (1-based) or name. A name not in the workbook is added empty: the e-return asks for
+    ' numbered payable sheets, "Payable-Service (1)" etc., that the templates lack.
     Public Class Sheets
         Friend ReadOnly List As New List(Of Worksheet), Book As Workbook
         Friend Sub New(xBook As Workbook)
@@ -117,9 +119,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
                     If Ws Is Nothing Then Ws = New Worksheet(Book, CStr(Index)) : List.Add(Ws)
                     Return Ws
                 End If
-                Do While List.Count < CInt(Index)
-                    List.Add(New Worksheet(Book, "Sheet" & (List.Count + 1)))
-                Loop
                 Return List(CInt(Index) - 1)
             End Get
         End Property
@@ -128,8 +127,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
     Public Class _Worksheet
         Friend ReadOnly Book As Workbook, Values As New Dictionary(Of Long, Object), HiddenRows As New SortedSet(Of Integer)
         Friend ReadOnly Interiors As New Dictionary(Of Long, Interior)
-        Public Property Name As String
-        Public Property ProtectContents As Boolean
+        Public ReadOnly Property Name As String
         Friend Sub New(xBook As Workbook, xName As String)
             Book = xBook : Name = xName
         End Sub
@@ -158,58 +156,25 @@ Namespace Global.Microsoft.Office.Interop.Excel
             Book.Activate()
         End Sub
         Public Sub Protect(Optional Password As Object = Nothing)
-            ProtectContents = True
         End Sub
         Public Sub Unprotect(Optional Password As Object = Nothing)
-            ProtectContents = False
         End Sub
     End Class
 
     Public Class Worksheet
         Inherits _Worksheet
-        Private ReadOnly Box() As OLEObject = {New OLEObject, New OLEObject, New OLEObject, New OLEObject, New OLEObject}
+        Private ReadOnly Box1 As New OLEObject
+        Public ReadOnly Checkbox2 As New OLEObject, Checkbox3 As New OLEObject, Checkbox4 As New OLEObject, Checkbox5 As New OLEObject
         Friend Sub New(xBook As Workbook, xName As String)
             MyBase.New(xBook, xName)
         End Sub
-        ' The sheet's ActiveX check boxes; assigning to one sets its Value.
+        ' The sheet's ActiveX check boxes; assigning to Checkbox1 sets its Value.
         Public Property Checkbox1 As Object
             Get
-                Return Box(0)
+                Return Box1
             End Get
             Set(v As Object)
-                Box(0).Value = v
-            End Set
-        End Property
-        Public Property Checkbox2 As Object
-            Get
-                Return Box(1)
-            End Get
-            Set(v As Object)
-                Box(1).Value = v
-            End Set
-        End Property
-        Public Property Checkbox3 As Object
-            Get
-                Return Box(2)
-            End Get
-            Set(v As Object)
-                Box(2).Value = v
-            End Set
-        End Property
-        Public Property Checkbox4 As Object
-            Get
-                Return Box(3)
-            End Get
-            Set(v As Object)
-                Box(3).Value = v
-            End Set
-        End Property
-        Public Property Checkbox5 As Object
-            Get
-                Return Box(4)
-            End Get
-            Set(v As Object)
-                Box(4).Value = v
+                Box1.Value = v
             End Set
         End Property
     End Class
@@ -283,15 +248,10 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 Return Ws.Interiors(R1 * 100000L + C1)
             End Get
         End Property
-        Public Property Hidden As Boolean
+        Public ReadOnly Property Hidden As Boolean
             Get
                 Return Ws.HiddenRows.Contains(R1)
             End Get
-            Set(v As Boolean)
-                For R As Integer = R1 To R2
-                    If v Then Ws.HiddenRows.Add(R) Else Ws.HiddenRows.Remove(R)
-                Next
-            End Set
         End Property
         Public Sub Activate()
             Ws.Activate()

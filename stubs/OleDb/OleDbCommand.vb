@@ -5,9 +5,8 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbCommand
-        Implements IDisposable
         Public Property CommandText As String = ""
-        Public Property Connection As OleDbConnection
+        Private Connection As OleDbConnection
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
         Public Sub New()
@@ -32,12 +31,7 @@ Namespace Global.System.Data.OleDb
             Return r
         End Function
 
-        Public Function ExecuteScalar() As Object
-            Dim r = ExecuteReader()
-            Return If(r.Read() AndAlso r.FieldCount > 0, r(0), Nothing)
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
+        Public Sub Dispose()
         End Sub
     End Class
 
@@ -45,14 +39,13 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbParameterCollection
         Inherits List(Of OleDbParameter)
         Public Function AddWithValue(parameterName As String, value As Object) As OleDbParameter
-            Dim p As New OleDbParameter With {.ParameterName = parameterName, .Value = value}
+            Dim p As New OleDbParameter With {.Value = value}
             Add(p)
             Return p
         End Function
     End Class
 
     Public Class OleDbParameter
-        Public Property ParameterName As String = ""
         Public Property Value As Object
     End Class
 
@@ -103,12 +96,6 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Public ReadOnly Property IsClosed As Boolean
-            Get
-                Return closed
-            End Get
-        End Property
-
         Public Function Read() As Boolean
             If closed Then Throw New InvalidOperationException("Invalid attempt to call Read when reader is closed.")
             If pos < rows.Count Then pos += 1
@@ -145,7 +132,7 @@ Namespace Global.System.Data.OleDb
 
     ' Fill gives the columns, with their Jet types, even when there are no rows.
     Public Class OleDbDataAdapter
-        Public Property SelectCommand As OleDbCommand
+        Private SelectCommand As OleDbCommand
 
         Public Sub New()
         End Sub

@@ -9,8 +9,7 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
-        Implements IDisposable
-        Public Property ConnectionString As String = ""
+        Private ConnectionString As String = ""
         Private Db As SqliteConnection
 
         Shared Sub New()
@@ -44,7 +43,7 @@ Namespace Global.System.Data.OleDb
             Db = Nothing
         End Sub
 
-        Public Sub Dispose() Implements IDisposable.Dispose
+        Public Sub Dispose()
             Close()
         End Sub
 

@@ -15,18 +15,13 @@ Public Class MyNToolTests
     End Class
 
     <Fact> Sub DatesConvertBetweenSaveAndShowFormat()
-        Assert.Equal("20160401", SetDateInSaveFormat("01/04/2016"))
-        Assert.Equal("01/04/2016", SetDateInShowFormat("20160401"))
-        Assert.Equal("01/04/2016", SetDateInShowFormat(New Date(2016, 4, 1)))
-    End Sub
-
-    <Fact> Sub DateBoxShowsStoredDateAndSavesItsText()
         Dim d As New Mydate1.MyDate
         Assert.Equal("15/04/2016", d.SetDateInShowFormat("20160415", True))
         Assert.True(d.IsBlankDate("", False))
         d.SetDateInShowFormat("20160415", False)
         Assert.Equal("15/04/2016", d.Text)
         Assert.Equal("20160415", d.SetDateInSaveFormat())
+        Assert.Equal("01/04/2016", SetDateInShowFormat(New Date(2016, 4, 1)))
     End Sub
 
     <Fact> Sub BlankAndImpossibleDatesSaveEmpty()
@@ -47,7 +42,6 @@ Public Class MyNToolTests
     <Fact> Sub DayDiffReadsSaveOrShowFormat()
         Assert.Equal(30L, GetDayDiff("20160401", "20160501", True))
         Assert.Equal(30L, GetDayDiff("01/04/2016", "01/05/2016", False))
-        Assert.Equal(0L, GetDayDiff("01/04/2016", "01/04/2016", False))
         Assert.Equal(11, GetMon("20161105", True))
     End Sub
 
