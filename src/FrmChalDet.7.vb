@@ -144,17 +144,9 @@ Partial Public Class FrmChalDet
     End Sub
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
-        If GetSetComboId(CmbChlServ.Text, True, 0) <= 0 Then
-            MsgBox("Please Insert Service Category !", MsgBoxStyle.Information)
-            CmbChlServ.Focus()
-        ElseIf TxtChlDate.IsBlankDate("", False) Then
-            MsgBox("Please Insert Challan Date !", MsgBoxStyle.Information)
-            TxtChlDate.Focus()
-        Else
-            ' SaveDetail also reloads the list, which BtnBack then shows.
-            SaveDetail(True)
-            BtnBack_Click(sender, e)
-        End If
+        ' SaveDetail also reloads the list, which BtnBack then shows.
+        SaveDetail(True)
+        BtnBack_Click(sender, e)
     End Sub
 
     Private Sub BtnRule63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRule63.Click
@@ -218,12 +210,8 @@ Partial Public Class FrmChalDet
     End Sub
 
     Private Sub rdSpecial_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdSpecial.CheckedChanged
-        ' ShowTaxIn built both views; the choice only changes which one is shown.
-        If Not PnlViewState.Visible Then Exit Sub
-        RtbView.Visible = Not rdSpecial.Checked
-        WebBrowser1.Visible = rdSpecial.Checked
-        BtnSPayDetPrnt.Visible = rdSpecial.Checked
-        If rdSpecial.Checked Then WebBrowser1.BringToFront() Else RtbView.BringToFront()
+        ' ShowTaxIn shows the view that rdSpecial chooses.
+        If PnlViewState.Visible Then BtnTaxPayDet_Click(sender, e)
     End Sub
 
     ''' <summary>

@@ -48,8 +48,6 @@ Partial Public Class FrmChalDet
                 Case Keys.Escape, Keys.F10, Keys.F6
                     e.Handled = True
                     BtnViewBack_Click(sender, e)
-                Case Keys.F8
-                    Button2_Click(sender, e)
                 Case Else
             End Select
 
@@ -341,8 +339,8 @@ Partial Public Class FrmChalDet
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        ' e-Payment on the department's site for this assessee's registration number.
-        eOption.AssSTCode = IIf(STAXRegNo.ToString.Trim <> "", STAXRegNo, STAXNO)
+        ' e-Payment on the department's site for the assessee's code (else its registration number), as CompMast verifies.
+        eOption.AssSTCode = IIf(STAXNO.ToString.Trim = "", STAXRegNo, STAXNO)
         eOption.OptionFlag = eOption.eCHALLAN
         eOption.Show()
     End Sub

@@ -270,18 +270,16 @@ Partial Public Class FrmOutPut
     End Sub
 
     ''' <summary>
-    ''' Fills Target with the serial numbers NOTIF holds for the notification in Cbo. When Target has none chosen, it takes
-    ''' the one whose categories (SCATID, e.g. "12,40,") include this entry's service.
+    ''' Fills Target with the serial numbers NOTIF holds for the notification in Cbo, keeping the one chosen.
     ''' </summary>
     Sub SetNotifications(ByVal Cbo As ComboBox, ByVal Target As ComboBox)
-        Dim SrNo As String = Target.Text, ServId As String = "," & GetSetComboId(CmbOServLst.Text, True) & ","
-        Dim cmd As New OleDbCommand("SELECT NOTSRNO, SCATID FROM NOTIF WHERE NOTNO = ?", StructSM.con), dr As OleDbDataReader
+        Dim SrNo As String = Target.Text
+        Dim cmd As New OleDbCommand("SELECT NOTSRNO FROM NOTIF WHERE NOTNO = ?", StructSM.con), dr As OleDbDataReader
         cmd.Parameters.AddWithValue("@NOTNO", Cbo.Text.Trim)
         Target.Items.Clear()
         dr = cmd.ExecuteReader
         While dr.Read
             If Not Target.Items.Contains(dr("NOTSRNO").ToString) Then Target.Items.Add(dr("NOTSRNO").ToString)
-            If SrNo = "" And ("," & dr("SCATID").ToString & ",").Contains(ServId) Then SrNo = dr("NOTSRNO").ToString
         End While
         DisposeCmd(cmd, dr)
         Target.Text = SrNo

@@ -237,11 +237,6 @@ Partial Public Class FrmOutPut
     ''' SaveRecord will take for a new entry) and, when closed, writes their totals into DGrdOpPercDet and enables this form.
     ''' </summary>
     Private Sub BtnOputDet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOputDet.Click, BtnRevCharg.Click
-        If GetSetComboId(CmbOServLst.Text, True) <= 0 Then
-            MsgBox("SELECT SERVICE CATEGORY !")
-            CmbOServLst.Focus()
-            Exit Sub
-        End If
         Me.Enabled = False
         FrmOPutEnt.IsReverseCharge = sender Is BtnRevCharg
         FrmOPutEnt.OPTabId = If(AddFlg, GetNextId(StructAss.con, "OPUT"), DGrdLst.CurrentRow.Cells("TABID").Value)
@@ -255,9 +250,9 @@ Partial Public Class FrmOutPut
     End Sub
 
     Private Sub BtnExmpNotif_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnExmpNotif.Click
-        FillNotifList(CboOExmpNotifNo1, 2)
-        CboOExmpNotifNo1.Focus()
-        CboOExmpNotifNo1.DroppedDown = True
+        ' The notification library, where the exemption notifications are kept (FrmMain opens it the same way).
+        FrmNotif.OptFlag = FrmNotif.NOTIFICATION
+        FrmNotif.Show()
     End Sub
 
     Private Sub CboOExmpNotifNo1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CboOExmpNotifNo1.GotFocus, CboOExmpNotifNo2.GotFocus, CboOExmpNotifNo3.GotFocus
@@ -335,7 +330,7 @@ Partial Public Class FrmOutPut
     End Sub
 
     Private Sub TxtChlSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtChlSearch.TextChanged
-        check4Search(DGrdLst, DGrdLst.Columns("ServName").Index, TxtChlSearch)
+        check4Search(DGrdLst, colindex, TxtChlSearch, False, False)
     End Sub
 #End Region
 End Class

@@ -119,6 +119,8 @@ Partial Public Class FrmRule6Chl
     Sub FillGrd()
         Dim i As Integer = 0
         DGrdLst.Rows.Clear()
+        ' ShowRec also reads the KKC rate and amount from the list, which the designer gives no columns.
+        If IsNothing(DGrdLst.Columns("KCCRATE")) Then DGrdLst.Columns.Add("KCCRATE", "KKC Rate") : DGrdLst.Columns.Add("KCCVAL", "KKC")
         With StructAss
             .cmd = New OleDb.OleDbCommand("SELECT * FROM RULE6CHL WHERE ENTFLG = ? AND [MONTH] = ?", .con)
             .cmd.Parameters.AddWithValue("?", EntFlg)
@@ -127,7 +129,7 @@ Partial Public Class FrmRule6Chl
             Do While .dr.Read
                 Try
                     DGrdLst.Rows.Add(1)
-                    For Each Col As String In New String() {"DOCNO", "IVAL", "ICR", "TAXVAL", "CESSVAL", "SHEVAL", "REGNO", "CNCESS", "IADDR", "TAXR", "CESSR", "SHERATE", "CCessR", "ISERV", "TABID"}
+                    For Each Col As String In New String() {"DOCNO", "IVAL", "ICR", "TAXVAL", "CESSVAL", "SHEVAL", "REGNO", "CNCESS", "IADDR", "TAXR", "CESSR", "SHERATE", "CCessR", "ISERV", "TABID", "KCCRATE", "KCCVAL"}
                         DGrdLst.Rows(i).Cells(Col).Value = .dr.Item(Col).ToString
                     Next
                     DGrdLst.Rows(i).Cells("DCrDate").Value = SetDateInShowFormat(.dr.Item("DATE").ToString)

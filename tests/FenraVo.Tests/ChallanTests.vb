@@ -46,7 +46,7 @@ Public Class ChallanTests
     End Sub
 
     ' Output of 1530 (ST 1500, EC 30) in the month and the saved challan of 1020 leave 510 due (ST 500, EC 10): F5
-    ' shows it, F8 takes it into a new challan.
+    ' shows it, Transfer Dues takes it into a new challan.
     <Fact> Public Sub TaxPayableViewShowsTheAmountDue()
         NewChallan()
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,STPAY,TCESS,HSECESS,CESS,KCCESS,TADJ) VALUES (1,1," & Tool.SCatgArr(1) & ",1530,1500,30,0,0,0,0)", False)
@@ -57,35 +57,36 @@ Public Class ChallanTests
         Key(F, Keys.F5)
         Assert.True(F.PnlViewState.Visible)
         Assert.Matches("Tax Payable +1530[\s\S]*1020 +0 +510", F.RtbView.Text)
-        Key(F, Keys.F8)
+        Fire(F.Button2, "Click")
         Assert.True(F.PnlEntr.Visible)
         Assert.Equal({500.0, 10.0}, {Val(F.TxtChlTxCash.Text), Val(F.TxtChlEduCash.Text)})
     End Sub
 
     <Fact> Public Sub Rule63EntryIsSavedForTheChallanAndTotalledIntoIt()
         NewChallan()
-        Key(F, Keys.F3)
+        Fire(F.BtnRule63, "Click")
         R = FenraVo.My.MyProject.Forms.FrmRule6Chl
         Assert.False(F.Enabled)
         R.TxtICrdDate.Text = "10/05/" & Tool.FinYear : R.TxtIDocNo.Text = "B1" : R.CmbIPName.Text = "PARTY"
-        R.TxtIBillVal.Text = "10000" : R.TxtSRate.Text = "15" : Fire(R.TxtSRate, "LostFocus")
+        R.TxtIBillVal.Text = "10000" : R.TxtSRate.Text = "15" : R.txtKCCRate.Text = "0.5" : Fire(R.TxtSRate, "LostFocus")
         Key(R, Keys.F10)
         Assert.Equal(1, R.DGrdLst.Rows.Count)
         Dim E() As Object = Tool.GetValue(Tool.StructAss.con, "SELECT ENTFLG,CHALID,TAXVAL,[MONTH] FROM RULE6CHL", False)
         Assert.Equal({CDbl(FrmRule6Chl.RULE63), Val(Tool.GetValue(Tool.StructAss.con, "SELECT TABID FROM CHAL", False)), 1500.0, 1.0}, E.Select(Function(x) CDbl(Val(x))))
+        Key(R, Keys.F3) : Key(R, Keys.F10) ' modified and saved again, the entry keeps its KKC
         ' Mono makes the window of a form that joins ServMDI in its Load only when messages are pumped; without it Close
         ' would dispose the form without FormClosing.
         Dim H As IntPtr = R.Handle
         Key(R, Keys.F10)
         Assert.True(R.IsDisposed And F.Enabled)
-        Assert.Equal(1500.0, Val(F.TxtChlTxR63.Text))
+        Assert.Equal({1500.0, 50.0}, {Val(F.TxtChlTxR63.Text), Val(F.TxtChlKCCR63.Text)})
     End Sub
 
     <Fact> Public Sub PdfChallanHoldsTheChallanFigures()
         NewChallan()
         Key(F, Keys.F10)
         Tool.Acrobat = "/bin/true"
-        Key(F, Keys.F7)
+        Fire(F.btnPDF, "Click")
         Dim Pdf As New iTextSharp.text.pdf.PdfReader(CStr(Tool.ASSPATH & "\C" & Tool.FinYear & "_" & Tool.AssId & "_" & Tool.AssPAN & ".pdf"))
         Dim S As String = Text.Encoding.GetEncoding(1252).GetString(Pdf.GetPageContent(1))
         Pdf.Close()

@@ -65,6 +65,7 @@ Public Class OutputTests
         F.ChkAbtApl.Checked = True
         F.CboOAbatNotifNo1.SelectedIndex = F.CboOAbatNotifNo1.Items.IndexOf("26/2012-ST")
         Fire(F.CboOAbatNotifNo1, "Leave")
+        F.TxtOAbtNotifNo.SelectedIndex = F.TxtOAbtNotifNo.Items.IndexOf("7") ' its serial numbers are offered beside it
         Dim R() As Object = SaveAndRead("ABATNTNO,N1,ABATEYN")
         Assert.Equal("26/2012-ST", R(0))
         Assert.Equal("7", R(1))
