@@ -26,9 +26,14 @@ Partial Module Tool
     ''' <summary>Puts a form inside ServMDI, showing ServMDI first (which hides FrmMain).</summary>
     Public Sub SetMdiChild(ByVal frm As Form)
         If Not ServMDI.Visible Then ServMDI.Show()
-        ' Under Mono a form whose window exists (as in its Load) is made a child once Load is over: set there, the
-        ' window is made again and Load runs twice.
-        If frm.IsHandleCreated Then frm.BeginInvoke(New MethodInvoker(Sub() frm.MdiParent = ServMDI)) Else frm.MdiParent = ServMDI
+        ' Under Mono a form whose window exists (as in its Load) gets a new window when it becomes a child, and that
+        ' raises Load again: its Load handlers are held back meanwhile.
+        Dim Key As Object = GetType(Form).GetField("LoadEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing)
+        Dim Handlers As System.ComponentModel.EventHandlerList = GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+        Dim Load As [Delegate] = If(Key Is Nothing, Nothing, Handlers(Key))
+        If Load IsNot Nothing Then Handlers.RemoveHandler(Key, Load)
+        frm.MdiParent = ServMDI
+        If Load IsNot Nothing Then Handlers.AddHandler(Key, Load)
     End Sub
 
     ''' <summary>Enter moves the focus on to the next control in tab order.</summary>
