@@ -247,8 +247,6 @@ Partial Public Class CompMast
     ''' writes.
     ''' </summary>
     Private Sub CompMast_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Under Mono, making the form an MDI child loads it again; that second Load has nothing to do.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.Hide()
         Tool.SetMdiChild(Me)
         ServMDI.tStripFrmNm.Text = "ASSESSEE DETAIL"
@@ -301,7 +299,6 @@ Partial Public Class CompMast
         Tool.DisposeCmd(Cmd, Dr)
         Dim Ef() As Object = Tool.GetValue(Tool.StructAss.con, "SELECT E1,E2,E6 FROM SRET", False)
         ChkExmpServ.Checked = (Ef(0) = "Y") : ChkMfgExmGds.Checked = (Ef(1) = "Y") : ChkMantSepAcCVAT.Checked = (Ef(2) = "Y")
-        Me.Show()
     End Sub
 
     Private Sub CompMast_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown

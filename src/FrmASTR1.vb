@@ -241,8 +241,8 @@ Partial Public Class FrmASTR1
         SetMdiChild(Me)
         LblTitle.Text = ServMDI.tStripFrmNm.Text
         PnlASTR12Ent.Visible = (FormFlag = FORMASTR1 OrElse FormFlag = FORMASTR2)
-        PnlASTR2.Visible = (FormFlag = FORMASTR2) : TxtDUTYAMT.Visible = PnlASTR2.Visible : Label7.Visible = PnlASTR2.Visible
-        PnlFSTEnt.Visible = Not PnlASTR12Ent.Visible
+        PnlASTR2.Visible = (FormFlag = FORMASTR2) : TxtDUTYAMT.Visible = (FormFlag = FORMASTR2) : Label7.Visible = (FormFlag = FORMASTR2)
+        PnlFSTEnt.Visible = Not (FormFlag = FORMASTR1 OrElse FormFlag = FORMASTR2)
         BtnSTOthDet.Visible = (FormFlag = FORMST5 Or FormFlag = FORMST6 Or FormFlag = FORMST7)
         FillGrd()
     End Sub

@@ -488,7 +488,7 @@ Partial Public Class PrintOpt
     End Sub
 
     Private Sub BtnMail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMail.Click
-        PnlSel.Visible = False : PnlEmail.Visible = True : PnlEmail.BringToFront() : TxtAttach.Text = LblFlName.Text : txtFrom.Focus()
+        PnlSel.Visible = False : PnlEmail.Visible = True : PnlEmail.BringToFront() : TxtAttach.Text = LblFlName.Text : txtFrom.Text = AssEmail : TxtCC.Focus()
     End Sub
 
     Private Sub BtnFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnFile.Click

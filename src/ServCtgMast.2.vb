@@ -26,8 +26,6 @@ Partial Public Class ServCtgMast
 
     Private Sub ServCtgMast_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Under Mono, making the form an MDI child loads it again; that second Load has nothing to do.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.Hide()
         Call SetMdiChild(Me)
         ' The removal prompt reads this column as "Name", so it depends on this rename having run
@@ -52,7 +50,6 @@ Partial Public Class ServCtgMast
         Call myNTOOL.imsTools.ToolModule.SetDllGridFld(PnlDGrdLst, DATAPATH & "\STAXMAST.MDB", " ORDER BY NAME", STaxPswd, False)
         Call SetContr4Grid(DGrdLst, BtnMod, BtnRem, BtnPrnt, True, Nothing)
         ServMDI.tStripFrmNm.Text = "SERVICE CATEGORY MASTER"
-        Me.Show()
 
     End Sub
 
@@ -186,12 +183,6 @@ Partial Public Class ServCtgMast
     ''' back, then reloads the list.
     ''' </summary>
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
-
-        If TxtCatgName.Text.Trim = "" Then
-            MsgBox("Please enter Service Category Name !", MsgBoxStyle.Information)
-            TxtCatgName.Focus()
-            Exit Sub
-        End If
 
         Dim Cmd As New OleDb.OleDbCommand("UPDATE PAY SET [NAME] = ?,[EFILETEXT] = ?,[FROMDATE] = ?,[AMENT] = ?,[SRNOTIF] = ?,[CLAUSE65] = ?,[MHCODE] = ?,[SHCODE1] = ?,[SHCODE2] = ?,[SHCODE3] = ?," &
                                           "[ACCODE] = ?,[ACCODE1] = ?,[ACCODE2] = ?,[ACCODE3] = ?,[SCCD1] = ?,[SCCD2] = ?,[SCCD3] = ?,[SPCRTAVAIL] = ?,[STRATE] = ?,[ECRATE] = ?,[SHERATE] = ?," &

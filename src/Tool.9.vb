@@ -27,13 +27,14 @@ Partial Module Tool
     Public Sub SetMdiChild(ByVal frm As Form)
         If Not ServMDI.Visible Then ServMDI.Show()
         ' Under Mono a form whose window exists (as in its Load) gets a new window when it becomes a child, and that
-        ' raises Load again: its Load handlers are held back meanwhile.
+        ' window raises Load again, at once or when the form shows: its Load handlers are held back until the Load
+        ' under way is over.
         Dim Key As Object = GetType(Form).GetField("LoadEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing)
         Dim Handlers As System.ComponentModel.EventHandlerList = GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
         Dim Load As [Delegate] = If(Key Is Nothing, Nothing, Handlers(Key))
         If Load IsNot Nothing Then Handlers.RemoveHandler(Key, Load)
         frm.MdiParent = ServMDI
-        If Load IsNot Nothing Then Handlers.AddHandler(Key, Load)
+        If Load IsNot Nothing Then ServMDI.BeginInvoke(New MethodInvoker(Sub() Handlers.AddHandler(Key, Load)))
     End Sub
 
     ''' <summary>Enter moves the focus on to the next control in tab order.</summary>

@@ -1,5 +1,4 @@
 Imports System.Drawing.Printing
-Imports System.Linq
 Imports System.Net
 Imports System.Reflection
 
@@ -14,12 +13,9 @@ Public Class PrintOptTests
         Open.Show() : Application.DoEvents()
     End Function
 
-    ' A key on the dialog; a question the report asks meanwhile (ST-1: acknowledgement on its own page?) is closed.
+    ' A key on the dialog; a question the report asks meanwhile (ST-1: acknowledgement on its own page?) is answered.
     Private Sub Key(ByVal F As PrintOpt, ByVal K As Keys)
-        Using T As New Timer With {.Interval = 200, .Enabled = True}
-            AddHandler T.Tick, Sub() Array.ForEach(Application.OpenForms.Cast(Of Form).Where(Function(M) M.Modal).ToArray(), Sub(M) M.Close())
-            GetType(PrintOpt).GetMethod("PrintOpt_KeyDown", NP).Invoke(F, {F, New KeyEventArgs(K)})
-        End Using
+        TestTree.Answering(Sub() GetType(PrintOpt).GetMethod("PrintOpt_KeyDown", NP).Invoke(F, {F, New KeyEventArgs(K)}))
     End Sub
 
     <Fact> Sub GenerateWritesTheDosTextUnderStaxFile()
@@ -60,8 +56,8 @@ Public Class PrintOptTests
         Dim Box As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")), L As New Sockets.TcpListener(IPAddress.Loopback, 0)
         L.Start() : Threading.ThreadPool.QueueUserWorkItem(Sub() MailServer.MailServer.Serve(L, Box))
         Global.FenraVo.My.MySettings.Default.MailServer = "127.0.0.1:" & CType(L.LocalEndpoint, IPEndPoint).Port
-        Dim F As PrintOpt = Open("SRVGLOBAL")
-        Key(F, Keys.F4) : F.txtFrom.Text = "office@example.in" : F.TxtCC.Text = "client@example.in" : F.TxtEmailSub.Text = "Global report"
+        Dim F As PrintOpt = Open("SRVGLOBAL") : Tool.AssEmail = "office@example.in"
+        Key(F, Keys.F4) : F.TxtCC.Text = "client@example.in" : F.TxtEmailSub.Text = "Global report"
         Key(F, Keys.F10)
         Dim Mail As String = File.ReadAllText(Directory.GetFiles(Box)(0))
         Assert.Contains("Subject: Global report", Mail)

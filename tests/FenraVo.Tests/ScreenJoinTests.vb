@@ -30,16 +30,6 @@ Public Class ScreenJoinTests
         Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
     End Function
 
-    ' Answers the next message box with R, as its reader would.
-    Private Shared Sub Answer(R As DialogResult)
-        Dim T As New Timer With {.Interval = 100}
-        AddHandler T.Tick, Sub()
-                               Dim M As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = "MessageBoxForm")
-                               If M IsNot Nothing Then T.Stop() : M.DialogResult = R
-                           End Sub
-        T.Start()
-    End Sub
-
     ' The assessee's one service, April's output tax 1500 and input credit 400.
     Private Shared Function MonthWithData() As Integer
         TestTree.Start()
@@ -98,6 +88,7 @@ Public Class ScreenJoinTests
         Forms.FrmMain.ASTR1ToolStripMenuItem.PerformClick() : Application.DoEvents()
         Dim F As FrmASTR1 = Forms.FrmASTR1
         Key(F, Keys.F2)
+        Assert.True(F.PnlASTR12Ent.Visible And Not F.PnlFSTEnt.Visible)
         F.TxtADDRCOMS.Text = "THE COMMISSIONER" : F.TxtSERVCNM.Text = "EXPORT OF SERVICE" : F.TxtSTaxAmt.Text = "5000" : F.DtClaim.Text = "15/10/2016"
         Key(F, Keys.F10)
         Assert.Equal(1, F.DGrdLst.Rows.Count)
@@ -111,7 +102,7 @@ Public Class ScreenJoinTests
     <Fact> Sub DirectXmlReturnPassesTheSchema()
         MonthWithData()
         Dim F As FrmPrntDet = NewReturn()
-        Answer(DialogResult.Yes) : Fire(F.BtnXMLFile, "Click")
+        TestTree.Answering(Sub() Fire(F.BtnXMLFile, "Click"), DialogResult.Yes)
         Dim S As New XmlReaderSettings With {.ValidationType = ValidationType.Schema}, Errs As New List(Of String)
         S.Schemas.Add(Nothing, Tool.XSDLocation)
         AddHandler S.ValidationEventHandler, Sub(o, e) Errs.Add(e.Message)
@@ -142,7 +133,7 @@ Public Class ScreenJoinTests
                                  "", "", "", "", "", ",,,,,,,,,,,,,,,,,,STEEL," & Svc})
         Dim F As FrmImport = Opened(Of FrmImport)("rdXlsImp")
         F.TxtImpPath.Text = Csv
-        Answer(DialogResult.OK) : Key(F, Keys.F5)
+        TestTree.Answering(Sub() Key(F, Keys.F5))
         Assert.Equal(1.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM IPUT WHERE ENTFLG = 1", False)))
         Assert.Equal(1500.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT] FROM CRED WHERE [MONTH] = 1", False)))
         F.Close()
