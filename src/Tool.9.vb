@@ -26,15 +26,26 @@ Partial Module Tool
     ''' <summary>Puts a form inside ServMDI, showing ServMDI first (which hides FrmMain).</summary>
     Public Sub SetMdiChild(ByVal frm As Form)
         If Not ServMDI.Visible Then ServMDI.Show()
-        ' Under Mono a form whose window exists (as in its Load) gets a new window when it becomes a child, and that
-        ' window raises Load again, at once or when the form shows: its Load handlers are held back until the Load
-        ' under way is over.
-        Dim Key As Object = GetType(Form).GetField("LoadEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing)
-        Dim Handlers As System.ComponentModel.EventHandlerList = GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
-        Dim Load As [Delegate] = If(Key Is Nothing, Nothing, Handlers(Key))
-        If Load IsNot Nothing Then Handlers.RemoveHandler(Key, Load)
-        frm.MdiParent = ServMDI
-        If Load IsNot Nothing Then ServMDI.BeginInvoke(New MethodInvoker(Sub() Handlers.AddHandler(Key, Load)))
+        ' ServMDI takes the focus back when the child closes, so that Esc reaches it.
+        AddHandler frm.FormClosed, Sub() ServMDI.Focus()
+        If Not frm.IsHandleCreated Then frm.MdiParent = ServMDI : Exit Sub
+        ' Under Mono a form whose window exists (as in its Load) gets a new window when it becomes a child; made a
+        ' child before it is shown, its old window lingers on after it closes. So it becomes one once it has been
+        ' shown: hidden meanwhile, so that its new window takes the focus, with the Load its new window raises held
+        ' back, and below ServMDI's header, which lies over the MDI area.
+        AddHandler frm.Shown, Sub() frm.BeginInvoke(New MethodInvoker(
+            Sub()
+                If frm.IsDisposed Then Exit Sub
+                Dim Key As Object = GetType(Form).GetField("LoadEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+                Dim Handlers As System.ComponentModel.EventHandlerList = GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+                Dim Load As [Delegate] = Handlers(Key)
+                Handlers(Key) = Nothing
+                Dim Vis As Boolean = frm.Visible
+                frm.Hide() : frm.MdiParent = ServMDI : frm.Top = Math.Max(frm.Top, frm.Parent.PointToClient(ServMDI.lblRegNo.PointToScreen(New Point(0, ServMDI.lblRegNo.Height))).Y) : frm.Visible = Vis
+                Handlers(Key) = Load
+                ' Shown again as the active child, it is activated again (Mono raises no Activated for it then).
+                If Vis Then GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {EventArgs.Empty})
+            End Sub))
     End Sub
 
     ''' <summary>Enter moves the focus on to the next control in tab order.</summary>

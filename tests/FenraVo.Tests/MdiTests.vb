@@ -1,0 +1,46 @@
+Imports System.Linq
+Imports System.Reflection
+Imports System.Drawing
+
+' Screens put in ServMDI by SetMdiChild, opened from the start screen and closed with ServMDI's Esc, one after another.
+Public Class MdiTests
+    Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
+
+    Private Shared Sub Open(Rd As String)
+        For Each x As RadioButton In Forms.FrmMain.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of RadioButton)()
+            x.Checked = (x.Name = Rd)
+        Next
+        Forms.FrmMain.GoProceed() : Application.DoEvents()
+    End Sub
+
+    ' The controls that own a window Mono still sends input to.
+    Private Shared Function WindowOwners() As IEnumerable(Of Control)
+        Dim Table As Hashtable = GetType(NativeWindow).GetField("window_collection", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        SyncLock Table
+            Return Table.Values.Cast(Of Object).SelectMany(Function(v) If(TypeOf v Is ArrayList, CType(v, ArrayList).Cast(Of Object), {v})) _
+                .Select(Function(w) TryCast(w.GetType().GetProperty("Owner")?.GetValue(w), Control)).Where(Function(c) c IsNot Nothing).ToList()
+        End SyncLock
+    End Function
+
+    <Fact> Sub AClosedScreenLeavesNoWindowAndTheNextOneLoadsOnceBelowTheHeader()
+        TestTree.Start()
+        Dim Raised As New List(Of Exception)
+        Dim Catch_ As Threading.ThreadExceptionEventHandler = Sub(s, e) Raised.Add(e.Exception)
+        AddHandler Application.ThreadException, Catch_
+        Open("RdServRate")
+        Dim First As ServRateMast = Forms.ServMDI.MdiChildren.OfType(Of ServRateMast).Single()
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.ServMDI, {New KeyEventArgs(Keys.Escape)})
+        Application.DoEvents()
+        Assert.True(First.IsDisposed)
+        Dim Loads As Integer = 0
+        AddHandler Forms.ServRateMast.Load, Sub() Loads += 1
+        Open("RdIntRate")
+        Dim Second As ServRateMast = Forms.ServMDI.MdiChildren.OfType(Of ServRateMast).Single()
+        Assert.Equal("INTEREST RATE", Second.LblTitle.Text)
+        Assert.Equal(1, Loads)
+        Assert.DoesNotContain(WindowOwners(), Function(c) c.IsDisposed OrElse c.FindForm() Is First)
+        Assert.True(Second.PointToScreen(Point.Empty).Y >= Forms.ServMDI.lblRegNo.PointToScreen(New Point(0, Forms.ServMDI.lblRegNo.Height)).Y)
+        RemoveHandler Application.ThreadException, Catch_
+        Assert.Empty(Raised)
+    End Sub
+End Class
