@@ -236,7 +236,7 @@ Partial Module ServCalModule
                         Case Else
                             ReDt = CalNewDiffInterest(SVal, DT6, D2, 0, ArryRate, DaysinYr)
                             ' Days from DT6 to D1 are charged at ArryRate(8).
-                            ReDt = ReDt + SVal * ToolModule.GetDayDiff(D2, D1, True) * ArryRate(8) / DaysinYr
+                            ReDt = ReDt + SVal * ToolModule.GetDayDiff(DT6, D1, True) * ArryRate(8) / DaysinYr
                     End Select
                 Case Else
                     ' When the start is after DT6, the whole span uses the single rate in

@@ -1,0 +1,43 @@
+Imports System.Linq
+Imports System.Reflection
+
+' Figures and fields of the challan, its Rule 6 entries and the ST-4 to ST-7 forms, driven through their own keys.
+Public Class FiguresTests
+    Implements IDisposable
+    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
+    Private F As FrmChalDet
+
+    Private Shared Sub Key(f As Form, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
+    End Sub
+
+    Private Shared Sub Fire(c As Control, ev As String)
+        c.GetType().GetMethod("On" & ev, NP, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' A new challan of April for the assessee's only service, dated Dt.
+    Private Sub NewChallan(Dt As String)
+        F = Forms.FrmChalDet
+        F.Show()
+        F.CmbMonQtr.SelectedIndex = 0
+        Key(F, Keys.F5)
+        F.CmbChlServ.SelectedIndex = 0
+        F.TxtChlDate.Text = Dt : Fire(F.TxtChlDate, "Leave")
+    End Sub
+
+    ' April's tax 16800 (ST 16200, SBC 600), due 05/05/2016 and paid 20/05/2016: 8 days at 18% to 13/05, then 7 at 15%.
+    <Fact> Sub InterestAcrossTheRateChangeOf14May2016()
+        TestTree.Start()
+        Tool.SCatgArr = New Object() {0, Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))}
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,STPAY,TCESS,HSECESS,CESS,KCCESS,TADJ) VALUES (1,1," & Tool.SCatgArr(1) & ",16800,16200,0,0,600,0,0)", False)
+        NewChallan("20/05/2016")
+        Assert.Equal("05/05/2016", F.TxtChlDueDt.Text)
+        Key(F, Keys.F5)
+        Assert.Matches("Interest on +16800 +116 \(ST: +111 EC: +0 SHE: +0 SBC: +5 KKC: +0\)", F.RtbView.Text)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
+    End Sub
+End Class
