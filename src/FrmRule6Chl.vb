@@ -89,13 +89,13 @@ Partial Public Class FrmRule6Chl
     Private Sub FrmRule6Chl_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         FrmChalDet.Enabled = True
         If DGrdLst.Rows.Count = 0 Then Exit Sub
-        Dim Tot(3) As Double
-        StructAss.cmd = New OleDb.OleDbCommand("SELECT SUM(TAXVAL),SUM(CESSVAL),SUM(SHEVAL),SUM(KCCVAL) FROM RULE6CHL WHERE ENTFLG = ? AND [MONTH] = ?", StructAss.con)
+        Dim Tot(4) As Double
+        StructAss.cmd = New OleDb.OleDbCommand("SELECT SUM(TAXVAL),SUM(CESSVAL),SUM(SHEVAL),SUM(KCCVAL),SUM(CNCESS) FROM RULE6CHL WHERE ENTFLG = ? AND [MONTH] = ?", StructAss.con)
         StructAss.cmd.Parameters.AddWithValue("?", EntFlg)
         StructAss.cmd.Parameters.AddWithValue("?", CmbMonQtr.SelectedIndex + 1)
         StructAss.dr = StructAss.cmd.ExecuteReader
         If StructAss.dr.Read Then
-            For I As Integer = 0 To 3
+            For I As Integer = 0 To 4
                 Tot(I) = Val(StructAss.dr(I).ToString)
             Next
         End If
@@ -103,9 +103,9 @@ Partial Public Class FrmRule6Chl
         With FrmChalDet
             Select Case EntFlg
                 Case RULE63
-                    .TxtChlTxR63.Text = Tot(0) : .TxtChlEduR63.Text = Tot(1) : .TxtChlSheR63.Text = Tot(2) : .TxtChlKCCR63.Text = Tot(3)
+                    .TxtChlTxR63.Text = Tot(0) : .TxtChlEduR63.Text = Tot(1) : .TxtChlSheR63.Text = Tot(2) : .TxtChlKCCR63.Text = Tot(3) : .TxtChlCCR63.Text = Tot(4)
                 Case RULE64A
-                    .TxtChlTxR64a.Text = Tot(0) : .TxtChlEduR64a.Text = Tot(1) : .TxtChlSheR64a.Text = Tot(2) : .TxtChlKCCR64a.Text = Tot(3)
+                    .TxtChlTxR64a.Text = Tot(0) : .TxtChlEduR64a.Text = Tot(1) : .TxtChlSheR64a.Text = Tot(2) : .TxtChlKCCR64a.Text = Tot(3) : .TxtChlCCR64a.Text = Tot(4)
                 Case RULE64C
                     .TxtChlTxR64c.Text = Tot(0) : .TxtChlEduR64c.Text = Tot(1) : .TxtChlSheR64c.Text = Tot(2)
             End Select

@@ -37,6 +37,29 @@ Public Class FiguresTests
         Assert.Matches("Interest on +16800 +116 \(ST: +111 EC: +0 SHE: +0 SBC: +5 KKC: +0\)", F.RtbView.Text)
     End Sub
 
+    ' Rule 6(3) and 6(4A) entries with SB cess 75 and 40 (bills of 15000 and 8000 at 0.5%) go to the challan's SB cess.
+    <Fact> Sub Rule6SbCessIsCarriedToTheChallan()
+        TestTree.Start()
+        Tool.SCatgArr = New Object() {0, Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))}
+        NewChallan("05/05/2016")
+        F.TxtBSRCd.Text = "0510308" : Fire(F.TxtBSRCd, "Leave")
+        F.TxtChlNo1.Text = "123" : Fire(F.TxtChlNo1, "Leave")
+        Dim Btn() As Button = {F.BtnRule63, F.BtnRule64A}, Bill() As String = {"15000", "8000"}
+        For I As Integer = 0 To 1
+            Fire(Btn(I), "Click")
+            Dim R As FrmRule6Chl = Forms.FrmRule6Chl
+            R.TxtICrdDate.Text = "10/05/2016" : R.TxtIDocNo.Text = "B1" : R.CmbIPName.Text = "PARTY"
+            R.TxtIBillVal.Text = Bill(I) : R.TxtSRate.Text = "15" : R.TxtCCEssRate.Text = "0.5" : Fire(R.TxtSRate, "LostFocus")
+            Key(R, Keys.F10)
+            Dim H As IntPtr = R.Handle ' as in ChallanTests: the window must exist for Close to raise FormClosing
+            Key(R, Keys.F10)
+            Assert.True(R.IsDisposed)
+        Next
+        Assert.Equal({75.0, 40.0}, {Val(F.TxtChlCCR63.Text), Val(F.TxtChlCCR64a.Text)})
+        Key(F, Keys.F10)
+        Assert.Equal({75.0, 40.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT CC63,CC63A FROM CHAL", False), Object()).Select(Function(x) CDbl(Val(x))))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
     End Sub
