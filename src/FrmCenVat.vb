@@ -162,6 +162,10 @@ Partial Public Class FrmCenVat
 		SetMdiChild(Me)
 		FillMonQtr(1, CmbMonQtr)
 		CmbMonQtr.SelectedIndex = 0
+		' KKC credit from the year it began, as the invoice screens show it.
+		If FinYear >= 2016 Then
+			For Each C As Control In New Control() {lblKCCTop, TxtKCCIput, TxtKCCCapG, TxtKCCIPutServ, TxtKCCDistr, TxtKCCLTU, TxtKCCOth, TxtKCCTot} : C.Visible = True : Next
+		End If
 	End Sub
 
 	Private Sub FrmCenVat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
