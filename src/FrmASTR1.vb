@@ -244,6 +244,11 @@ Partial Public Class FrmASTR1
         PnlASTR2.Visible = (FormFlag = FORMASTR2) : TxtDUTYAMT.Visible = (FormFlag = FORMASTR2) : Label7.Visible = (FormFlag = FORMASTR2)
         PnlFSTEnt.Visible = Not (FormFlag = FORMASTR1 OrElse FormFlag = FORMASTR2)
         BtnSTOthDet.Visible = (FormFlag = FORMST5 Or FormFlag = FORMST6 Or FormFlag = FORMST7)
+        ' The fields each form's print reads: relief on ST-4 to ST-7 (the panel of these forms), the order and parties
+        ' on ST-5 to ST-7, the cross objection on ST-6.
+        TxtRelfClm.Visible = True : LblRelfClm.Visible = True
+        For Each C As Control In New Control() {TxtNODTORD, LblNODTORD, TxtCOMMSTATE, LblCOMMSTATE, TxtDESGADRAUT, LblDESGADRAUT, TxtRSPADDR, LblRSPADDR, ChkISDECORD} : C.Visible = (FormFlag = FORMST5 Or FormFlag = FORMST6 Or FormFlag = FORMST7) : Next
+        For Each C As Control In New Control() {TxtOBJCTNO, LblOBJCTNO, TxtOBJCTYR, LblOBJCTYR} : C.Visible = (FormFlag = FORMST6) : Next
         FillGrd()
     End Sub
 

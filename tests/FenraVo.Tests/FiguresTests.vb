@@ -60,6 +60,25 @@ Public Class FiguresTests
         Assert.Equal({75.0, 40.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT CC63,CC63A FROM CHAL", False), Object()).Select(Function(x) CDbl(Val(x))))
     End Sub
 
+    ' Each field the print of the form reads (FORMST4..7.HTM) is shown on its entry panel; the others stay hidden.
+    <Fact> Sub St4ToSt7ShowTheFieldsTheirPrintsRead()
+        TestTree.Start()
+        Dim Fields() As String = {"TxtOBJCTNO", "LblOBJCTNO", "TxtOBJCTYR", "LblOBJCTYR", "TxtNODTORD", "LblNODTORD", "TxtCOMMSTATE", "LblCOMMSTATE",
+                                  "TxtDESGADRAUT", "LblDESGADRAUT", "TxtRSPADDR", "LblRSPADDR", "ChkISDECORD", "TxtRelfClm", "LblRelfClm"}
+        Dim Appeal As String = "TxtNODTORD LblNODTORD TxtCOMMSTATE LblCOMMSTATE TxtDESGADRAUT LblDESGADRAUT TxtRSPADDR LblRSPADDR ChkISDECORD TxtRelfClm LblRelfClm"
+        Dim Shown As New Dictionary(Of ToolStripMenuItem, String) From {
+            {Forms.FrmMain.ST4ToolStripMenuItem, "TxtRelfClm LblRelfClm"}, {Forms.FrmMain.ST5ToolStripMenuItem, Appeal},
+            {Forms.FrmMain.ST6ToolStripMenuItem, "TxtOBJCTNO LblOBJCTNO TxtOBJCTYR LblOBJCTYR " & Appeal}, {Forms.FrmMain.ST7ToolStripMenuItem, Appeal}}
+        For Each M In Shown
+            M.Key.PerformClick() : Application.DoEvents()
+            Dim A As FrmASTR1 = Forms.FrmASTR1
+            Key(A, Keys.F2)
+            Assert.True(A.PnlFSTEnt.Visible)
+            Assert.Equal(M.Value, String.Join(" ", Fields.Where(Function(n) CType(GetType(FrmASTR1).GetProperty(n, NP Or BindingFlags.Public).GetValue(A), Control).Visible)))
+            A.Close()
+        Next
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
     End Sub
