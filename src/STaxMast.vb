@@ -336,6 +336,11 @@ Public Class STaxMast
 
         If HelpType = BANKS Then
             Try
+                ' The list panel is hidden rather than disabled; BtnBackBank shows it again. The bank
+                ' panel shows before the grid is filled: Mono makes bound columns again when it shows.
+                PnlDGrdLst.Visible = False
+                PnlBank.Visible = True
+                PnlBank.BringToFront()
                 ' The bank master is read only while the grid is empty, so later openings reuse
                 ' the rows already loaded.
                 If DgBank.RowCount = 0 Then
@@ -346,10 +351,6 @@ Public Class STaxMast
                     GridBHeader()
                 End If
 
-                ' The list panel is hidden rather than disabled; BtnBackBank shows it again.
-                PnlDGrdLst.Visible = False
-                PnlBank.Visible = True
-                PnlBank.BringToFront()
                 DgBank.Focus()
 
             Catch

@@ -1,0 +1,42 @@
+Imports System.Linq
+Imports System.Reflection
+
+' The masters as the start screen opens them: the bank picker of BANKS, the service categories of ASSESSEE DETAIL, and
+' the service names of the challans shown on ALT+D.
+Public Class MastersTests
+    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
+
+    Private Shared Sub Key(f As Form, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
+    End Sub
+
+    Private Shared Sub Click(c As Control)
+        c.GetType().GetMethod("OnClick", NP).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub Check(c As Control, Rd As String)
+        For Each x As Control In c.Controls
+            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = (x.Name = Rd)
+            Check(x, Rd)
+        Next
+    End Sub
+
+    Private Shared Function Opened(Of T As Form)(Rd As String) As T
+        Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed() : Application.DoEvents()
+        Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
+    End Function
+
+    <Fact> Sub BankPickedFillsItsCodeAndName()
+        TestTree.Start()
+        Dim Bank As New Tool.myDatabase()
+        Bank.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\BANKMASTER.mdb")
+        Tool.DBQuery(Bank.con, "INSERT INTO BSRCODE (BANKCODE,BANKNAME,BRANCH,ADDRESS) VALUES ('0510308','STATE BANK','FORT','MUMBAI')", False)
+        Bank.con.Close()
+        Dim F As STaxMast = Opened(Of STaxMast)("RdBanks")
+        Key(F, Keys.F2) : Click(F.btnbankhelp) : Application.DoEvents()
+        Key(F, Keys.F10)
+        Assert.Equal({"0510308", "STATE BANK"}, {F.TxtCode.Text, F.TxtName.Text})
+        F.Close()
+    End Sub
+End Class
