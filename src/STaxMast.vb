@@ -463,9 +463,9 @@ Public Class STaxMast
         Dim TreeType As Integer = IIf(TreeView1.SelectedNode.Level = 1, DIVISION, _
                                 IIf(TreeView1.SelectedNode.Level = 2, RANGE, COLLECTORATE))
 
-        ' For "ABC [X1]" IndexOf returns 4, so Mid keeps the first four characters, the space
-        ' before the bracket included, and that text is matched against NAME.
-        Dim TreeName As String = Mid(TreeView1.SelectedNode.Text, 1, TreeView1.SelectedNode.Text.IndexOf("["))
+        ' For "ABC [X1]" IndexOf returns 4, so Mid keeps the first four characters; RTrim drops
+        ' the space before the bracket, and that text is matched against NAME.
+        Dim TreeName As String = RTrim(Mid(TreeView1.SelectedNode.Text, 1, TreeView1.SelectedNode.Text.IndexOf("[")))
 
         LblAddress.Text = GetValue(StructSM.con, "SELECT  ADDR FROM CMAST WHERE TYPE = " & TreeType & " AND NAME = '" & Replace(TreeName, "'", "''") & "'", True)
         LblJurisd.Text = GetValue(StructSM.con, "SELECT JURISD FROM CMAST WHERE TYPE = " & TreeType & " AND NAME = '" & Replace(TreeName, "'", "''") & "'", True)
