@@ -259,7 +259,7 @@ Partial Public Class CompMast
         ' SaveDetails reads the ten category rows CAT01 to CAT10.
         DGrdServCatg.Columns.Add("CATG", "")
         DGrdServCatg.Columns(0).Width = DGrdServCatg.Width - 30
-        DGrdServCatg.Rows.Add(10)
+        For i As Integer = 1 To 10 : DGrdServCatg.Rows.Add("") : Next ' empty rows hold "", as BtnServBack_Click expects
 
         Dim Cmd As New OleDb.OleDbCommand("SELECT * FROM SASS WHERE TABID = ?", Tool.StructM.con)
         Cmd.Parameters.AddWithValue("?", Tool.AssId)

@@ -39,4 +39,12 @@ Public Class MastersTests
         Assert.Equal({"0510308", "STATE BANK"}, {F.TxtCode.Text, F.TxtName.Text})
         F.Close()
     End Sub
+
+    <Fact> Sub AddStaysOnAfterOneCategoryIsAdded()
+        TestTree.Start()
+        Dim F As CompMast = Opened(Of CompMast)("RdAssessee")
+        Click(F.btnSrvAdd) : Click(F.btnServSave)
+        Assert.True(F.btnSrvAdd.Enabled)
+        F.Close()
+    End Sub
 End Class
