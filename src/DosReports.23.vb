@@ -91,9 +91,9 @@ Partial Module DosReports
 					PrnLine = Tool.padright(Recno + 1, 4, " "c)
 					PrnLine = PrnLine + (SetDateInShowFormat(Tool.StructAss.dr("Date")) & "-" & Tool.padright(Tool.StructAss.dr("DocNo"), 7, " "c) & " ")
 					PrnLine = PrnLine + (Tool.padright(Tool.StructAss.dr("Name").ToString, 10, " "c) & " ")
-					' The service name comes from PAY through the StructM connection, not the
+					' The service name comes from PAY through the StructSM connection, not the
 					' OPUTDET connection.
-					ServNm = Tool.GetValue(Tool.StructM.con, "SELECT NAME FROM PAY WHERE TABID = " & Tool.StructAss.dr("ISERV"), True)
+					ServNm = Tool.GetValue(Tool.StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Tool.StructAss.dr("ISERV"), True)
 					PrnLine = PrnLine + Tool.padright(ServNm, 10, " "c)
 					If RCM = 0 Then
 						PrnLine = PrnLine + TrForm(Tool.StructAss.dr("TOTAMT"), "9999999999 ", 2)

@@ -86,9 +86,9 @@ Partial Module DosReports
                         Sline = padright(j + 1, 4, " ")
                         Sline = Sline & SetDateInShowFormat(StructAss.dr!Date) & "-" & padright(StructAss.dr!DocNo, 15, " ") & " "
                         Sline = Sline & padright(RegNo, 33, " ") & " "
-                        ' The service name comes from the PAY table on StructM.con, not on the
+                        ' The service name comes from the PAY table on StructSM.con, not on the
                         ' connection being read.
-                        Servnam = GetValue(StructM.con, "SELECT NAME FROM PAY WHERE TABID = " & StructAss.dr!ISERV, True)
+                        Servnam = GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & StructAss.dr!ISERV, True)
                         Sline = Sline & padright(Servnam, 29, " ")
                         Sline = Sline & TrForm(StructAss.dr!IVal, "9999999999 ", 2)
                         Sline = Sline & TrForm(StructAss.dr!TaxVal, "99999999999", 2)

@@ -74,7 +74,7 @@ Public Class FrmRectify
                 DGrdLst.Rows(RowInd).Cells("PENLAMT").Value = StructAss.dr("PENLAMT").ToString
                 ' This runs one lookup per row against the other connection. Val turns a
                 ' non-numeric SERV into 0.
-                DGrdLst.Rows(RowInd).Cells("SERVNAME").Value = Tool.GetValue(StructM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(StructAss.dr("SERV").ToString), True)
+                DGrdLst.Rows(RowInd).Cells("SERVNAME").Value = Tool.GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(StructAss.dr("SERV").ToString), True)
                 DGrdLst.Rows(RowInd).Cells("CHLTYPE").Value = StructAss.dr("CTYPE").ToString
                 DGrdLst.Rows(RowInd).Cells("SERV").Value = StructAss.dr("SERV").ToString
                 DGrdLst.Rows(RowInd).Cells("TABID").Value = StructAss.dr("TABID").ToString

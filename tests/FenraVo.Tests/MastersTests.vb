@@ -47,4 +47,13 @@ Public Class MastersTests
         Assert.True(F.btnSrvAdd.Enabled)
         F.Close()
     End Sub
+
+    <Fact> Sub RectifyShowsTheChallansServiceName()
+        TestTree.Start()
+        Dim Serv As Object() = Tool.GetValue(Tool.StructSM.con, "SELECT TABID,NAME FROM PAY ORDER BY TABID", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,[MONTH],CHALDATE,CHALNO,SERV,CTYPE) VALUES (1,1,'20160406','1'," & Serv(0) & ",1)", False)
+        Key(Forms.FrmMain, Keys.Alt Or Keys.D) : Application.DoEvents()
+        Assert.Equal(Serv(1).ToString, Forms.FrmRectify.DGrdLst("SERVNAME", 0).Value.ToString)
+        Forms.FrmRectify.Close()
+    End Sub
 End Class
