@@ -336,6 +336,11 @@ Public Class STaxMast
 
         If HelpType = BANKS Then
             Try
+                ' The list panel is hidden rather than disabled; BtnBackBank shows it again. The bank
+                ' panel shows before the grid is filled: Mono makes bound columns again when it shows.
+                PnlDGrdLst.Visible = False
+                PnlBank.Visible = True
+                PnlBank.BringToFront()
                 ' The bank master is read only while the grid is empty, so later openings reuse
                 ' the rows already loaded.
                 If DgBank.RowCount = 0 Then
@@ -346,10 +351,6 @@ Public Class STaxMast
                     GridBHeader()
                 End If
 
-                ' The list panel is hidden rather than disabled; BtnBackBank shows it again.
-                PnlDGrdLst.Visible = False
-                PnlBank.Visible = True
-                PnlBank.BringToFront()
                 DgBank.Focus()
 
             Catch
@@ -462,9 +463,9 @@ Public Class STaxMast
         Dim TreeType As Integer = IIf(TreeView1.SelectedNode.Level = 1, DIVISION, _
                                 IIf(TreeView1.SelectedNode.Level = 2, RANGE, COLLECTORATE))
 
-        ' For "ABC [X1]" IndexOf returns 4, so Mid keeps the first four characters, the space
-        ' before the bracket included, and that text is matched against NAME.
-        Dim TreeName As String = Mid(TreeView1.SelectedNode.Text, 1, TreeView1.SelectedNode.Text.IndexOf("["))
+        ' For "ABC [X1]" IndexOf returns 4, so Mid keeps the first four characters; RTrim drops
+        ' the space before the bracket, and that text is matched against NAME.
+        Dim TreeName As String = RTrim(Mid(TreeView1.SelectedNode.Text, 1, TreeView1.SelectedNode.Text.IndexOf("[")))
 
         LblAddress.Text = GetValue(StructSM.con, "SELECT  ADDR FROM CMAST WHERE TYPE = " & TreeType & " AND NAME = '" & Replace(TreeName, "'", "''") & "'", True)
         LblJurisd.Text = GetValue(StructSM.con, "SELECT JURISD FROM CMAST WHERE TYPE = " & TreeType & " AND NAME = '" & Replace(TreeName, "'", "''") & "'", True)
