@@ -547,7 +547,7 @@ Public Class FrmSTReturn
             ' shown and loading continues.
             If My.Computer.FileSystem.FileExists(XLSReturnPath) Then
                 Try
-                    My.Computer.FileSystem.DeleteFile(XLSReturnPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                    My.Computer.FileSystem.DeleteFile(XLSReturnPath)
                 Catch
                     MsgBox("Excel File " & XLSReturnPath & " is already open ! Please close it and after that Press OK button", MsgBoxStyle.Information)
                 End Try
@@ -822,7 +822,7 @@ Public Class FrmSTReturn
                     ' in LblXmlFlNm.
                     xPartTime = ASSPATH & "\STaxXml\" & My.Computer.FileSystem.GetFileInfo(xPartFlName).Name
                     My.Computer.FileSystem.CopyFile(xPartFlName, xPartTime, True)
-                    My.Computer.FileSystem.DeleteFile(xPartFlName, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                    My.Computer.FileSystem.DeleteFile(xPartFlName)
                     ' GetFileInfo works from the path alone, so DirectoryName still gives the
                     ' source folder after the file has been deleted.
                     xPmPath = My.Computer.FileSystem.GetFileInfo(xPartFlName).DirectoryName
@@ -836,7 +836,7 @@ Public Class FrmSTReturn
                     ' When neither companion file exists, only the XML file is moved.
                     If My.Computer.FileSystem.FileExists(xPmPath & "\" & xFlName) Then
                         My.Computer.FileSystem.CopyFile(xPmPath & "\" & xFlName, ASSPATH & "\STaxXml\" & xFlName, True)
-                        My.Computer.FileSystem.DeleteFile(xPmPath & "\" & xFlName, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                        My.Computer.FileSystem.DeleteFile(xPmPath & "\" & xFlName)
                     End If
                     PnlXmlFl.Visible = True
                     LblXmlFlNm.Text = xPartTime

@@ -153,7 +153,7 @@ Partial Module XMLFile
             XMLLocation = XMLpath & "\" & TFileName & ".XML"
             ' Uses the same year, id and PAN parts as the XML name, so the two files pair up.
             ErrLocation = XMLpath & "\" & "Err_" & AssYear.ToString.Substring(3, 1) & "_" & AssId.ToString.PadLeft(4, "0") & "_" & AssPAN & ".htm"
-            If My.Computer.FileSystem.FileExists(XMLLocation) Then My.Computer.FileSystem.DeleteFile(XMLLocation, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            If My.Computer.FileSystem.FileExists(XMLLocation) Then My.Computer.FileSystem.DeleteFile(XMLLocation)
             ' Must run before XMLSetReturnDet, which reads the module-level ReturnArr.
             ReturnArr = getReturnArr()
 
