@@ -16,7 +16,7 @@ Partial Public Class FrmIPutCrdt
             TotVal(2) += Val(DGrdLst.Rows(i).Cells("SHEVAL").Value)
             ' The KCC column is summed in every year. It only holds values when the KCC condition
             ' in FillGrd was met, so otherwise it adds 0.
-            TotVal(3) += Val(DGrdLst.Rows(i).Cells("KCCVAL").Value)
+            TotVal(3) += Val(DGrdLst.Rows(i).Cells("KCCVal").Value)
         Next
         Dim ValLock As Boolean = False
         With StructAss
@@ -167,8 +167,8 @@ Partial Public Class FrmIPutCrdt
                     DGrdLst.Rows.Add(1)
                     ' The date is kept twice: once formatted for display and once as stored, for
                     ' later use.
-                    DGrdLst.Rows(i).Cells("DCrDATE").Value = SetDateInShowFormat(.dr.Item("DATE").ToString)
-                    DGrdLst.Rows(i).Cells("CrDATE").Value = .dr.Item("DATE").ToString
+                    DGrdLst.Rows(i).Cells("DCrDate").Value = SetDateInShowFormat(.dr.Item("DATE").ToString)
+                    DGrdLst.Rows(i).Cells("CrDate").Value = .dr.Item("DATE").ToString
                     DGrdLst.Rows(i).Cells("DOCNO").Value = .dr.Item("DOCNO").ToString
                     DGrdLst.Rows(i).Cells("IVAL").Value = .dr.Item("IVAL").ToString
                     DGrdLst.Rows(i).Cells("ICR").Value = .dr.Item("ICR").ToString
@@ -195,18 +195,18 @@ Partial Public Class FrmIPutCrdt
                         ' Inputs and capital goods store the typed name itself. Other categories
                         ' store a PAY id, and the name is looked up from it.
                         If (EntFlg = CREDITINPUT) Or (EntFlg = CREDITCAPGOODS) Then
-                            DGrdLst.Rows(i).Cells("IPSERVNAME").Value = .dr.Item("ISERVNAME").ToString.Trim
+                            DGrdLst.Rows(i).Cells("IPServName").Value = .dr.Item("ISERVNAME").ToString.Trim
                         Else
-                            DGrdLst.Rows(i).Cells("IPSERVNAME").Value = GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(.dr.Item("ISERV").ToString), True)
+                            DGrdLst.Rows(i).Cells("IPServName").Value = GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(.dr.Item("ISERV").ToString), True)
                         End If
                     Catch
                         ' If ISERVNAME cannot be read, the name falls back to the PAY lookup by
                         ' id.
-                        DGrdLst.Rows(i).Cells("IPSERVNAME").Value = GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(.dr.Item("ISERV").ToString), True)
+                        DGrdLst.Rows(i).Cells("IPServName").Value = GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(.dr.Item("ISERV").ToString), True)
                     End Try
                     Try
-                        DGrdLst.Rows(i).Cells("SBCRate").Value = .dr.Item("SBCRate").ToString
-                        DGrdLst.Rows(i).Cells("SBCVal").Value = Val(.dr.Item("SBCVal").ToString)
+                        DGrdLst.Rows(i).Cells("SBCRATE").Value = .dr.Item("SBCRATE").ToString
+                        DGrdLst.Rows(i).Cells("SBCVAL").Value = Val(.dr.Item("SBCVAL").ToString)
                     Catch ex As Exception
 
                     End Try

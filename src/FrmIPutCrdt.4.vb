@@ -3,14 +3,14 @@ Partial Public Class FrmIPutCrdt
 
     Sub ShowRec()
         If DGrdLst.Rows.Count > 0 Then
-            TxtICrdDate.Text = DGrdLst.CurrentRow.Cells("DCrDATE").Value
+            TxtICrdDate.Text = DGrdLst.CurrentRow.Cells("DCrDate").Value
             TxtIDocNo.Text = DGrdLst.CurrentRow.Cells("DOCNO").Value
             CmbIPName.Text = DGrdLst.CurrentRow.Cells("PNAME").Value
             TxtIRegNo.Text = DGrdLst.CurrentRow.Cells("REGNO").Value
             TxtIPAddr.Text = DGrdLst.CurrentRow.Cells("IADDR").Value
             ' The service id is appended after the name padded to 150 characters, the same width
             ' the saved service name is cut to.
-            CmbIAllServ.Text = Tool.padright(DGrdLst.CurrentRow.Cells("IPSERVNAME").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("ISERV").Value
+            CmbIAllServ.Text = Tool.padright(DGrdLst.CurrentRow.Cells("IPServName").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("ISERV").Value
             TxtIBillDt.Text = DGrdLst.CurrentRow.Cells("BDATE").Value
             TxtIBillVal.Text = DGrdLst.CurrentRow.Cells("IVAL").Value
             TxtSRate.Text = DGrdLst.CurrentRow.Cells("TAXR").Value
@@ -24,7 +24,7 @@ Partial Public Class FrmIPutCrdt
             RdInclTax.Checked = IIf(Val(DGrdLst.CurrentRow.Cells("TAXES").Value) = 1, True, False)
             RdExclTax.Checked = Not RdInclTax.Checked
             TxtIBillValI.Text = DGrdLst.CurrentRow.Cells("IVALI").Value
-            txtIName.Text = DGrdLst.CurrentRow.Cells("IPSERVNAME").Value
+            txtIName.Text = DGrdLst.CurrentRow.Cells("IPServName").Value
 
             ' Rows without the SBC columns raise on Cells and leave these boxes as they were.
             Try
@@ -35,8 +35,8 @@ Partial Public Class FrmIPutCrdt
 
             ' Same for rows without the KCC columns.
             Try
-                txtKCCRate.Text = DGrdLst.CurrentRow.Cells("KCCRATE").Value
-                txtKCC.Text = DGrdLst.CurrentRow.Cells("KCCVAL").Value
+                txtKCCRate.Text = DGrdLst.CurrentRow.Cells("KCCRate").Value
+                txtKCC.Text = DGrdLst.CurrentRow.Cells("KCCVal").Value
             Catch
 
             End Try

@@ -254,7 +254,7 @@ Partial Public Class FrmMain
             StructAss.CloseConnection(StructAss)
             ' With an empty grid CurrentRow is Nothing. The error goes to the message box and the
             ' grid is still hidden below.
-            AssId = dg.CurrentRow.Cells("ID").Value
+            AssId = dg.CurrentRow.Cells("id").Value
             OpnAssCon()
             ShowAssInfo()
             BtnOpnFld.Text = AssId.ToString

@@ -24,11 +24,11 @@ Partial Public Class FrmOPutEnt
                     If Val(FrmOutPut.DGrdOpPercDet.Rows(j).Cells("OpRate").Value) > 0 AndAlso (DGrdLst.Rows(i).Cells("TAXR").Value & "%") = FrmOutPut.DGrdOpPercDet.Rows(j).Cells("OpRate").Value Then
                         ' Dates are compared as numbers in save format. The entry date must be on
                         ' or after the row's FROMDATE.
-                        IsValid = Val(DGrdLst.Rows(i).Cells("CrDATE").Value) >= Val(SetDateInSaveFormat(FrmOutPut.DGrdOpPercDet.Rows(j).Cells("FROMDATE").Value))
+                        IsValid = Val(DGrdLst.Rows(i).Cells("CrDate").Value) >= Val(SetDateInSaveFormat(FrmOutPut.DGrdOpPercDet.Rows(j).Cells("FromDate").Value))
                         If IsValid = True Then
                             ' A zero or blank TODATE leaves the rate row open-ended, so only the
                             ' lower bound applies.
-                            If Val(SetDateInSaveFormat(FrmOutPut.DGrdOpPercDet.Rows(j).Cells("TODATE").Value)) > 0 Then IsValid = Val(DGrdLst.Rows(i).Cells("CrDATE").Value) <= Val(SetDateInSaveFormat(FrmOutPut.DGrdOpPercDet.Rows(j).Cells("TODATE").Value))
+                            If Val(SetDateInSaveFormat(FrmOutPut.DGrdOpPercDet.Rows(j).Cells("ToDate").Value)) > 0 Then IsValid = Val(DGrdLst.Rows(i).Cells("CrDate").Value) <= Val(SetDateInSaveFormat(FrmOutPut.DGrdOpPercDet.Rows(j).Cells("ToDate").Value))
                             If IsValid = True Then
                                 ' Leaving early keeps j on the matched row. Without a match, j
                                 ' ends one past the last row, which is why the other branch uses

@@ -13,11 +13,11 @@ Partial Public Class FrmOPutEnt
                 DGrdLst.Rows.Add(1)
                 ' The service name comes from PAY through StructSM.con, a different connection
                 ' from the one the entries are read on.
-                DGrdLst.Rows(TmpLnCnt).Cells("SERVNAME").Value = GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(StructAss.dr("ISERV").ToString), True)
-                DGrdLst.Rows(TmpLnCnt).Cells("DCrDATE").Value = SetDateInShowFormat(StructAss.dr("DATE").ToString)
+                DGrdLst.Rows(TmpLnCnt).Cells("ServName").Value = GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(StructAss.dr("ISERV").ToString), True)
+                DGrdLst.Rows(TmpLnCnt).Cells("DCrDate").Value = SetDateInShowFormat(StructAss.dr("DATE").ToString)
                 ' CrDATE keeps the date as stored and DCrDATE the display form, so the stored
                 ' value never has to be parsed back from the display text.
-                DGrdLst.Rows(TmpLnCnt).Cells("CrDATE").Value = StructAss.dr("DATE").ToString
+                DGrdLst.Rows(TmpLnCnt).Cells("CrDate").Value = StructAss.dr("DATE").ToString
                 DGrdLst.Rows(TmpLnCnt).Cells("DOCNO").Value = StructAss.dr("DOCNO").ToString
                 DGrdLst.Rows(TmpLnCnt).Cells("PNAME").Value = StructAss.dr("NAME").ToString
                 DGrdLst.Rows(TmpLnCnt).Cells("TOTAMT").Value = StructAss.dr("TOTAMT").ToString
@@ -44,7 +44,7 @@ Partial Public Class FrmOPutEnt
                 End Try
                 Try
                     DGrdLst.Rows(TmpLnCnt).Cells("CCessR").Value = StructAss.dr("CCessR")
-                    DGrdLst.Rows(TmpLnCnt).Cells("CNCess").Value = StructAss.dr("CNCess")
+                    DGrdLst.Rows(TmpLnCnt).Cells("CNCESS").Value = StructAss.dr("CNCess")
                 Catch
                 End Try
                 ' KCC values are shown only from AssYear 2017, or 2016 with CmbMonQtr index 2 or
@@ -85,7 +85,7 @@ Partial Public Class FrmOPutEnt
         If DGrdLst.Rows.Count > 0 Then
             ' The service id follows the name padded to 150 characters; GetPTRate reads the id
             ' back out of this text through GetSetComboId.
-            CmbOAllServ.Text = padright(DGrdLst.CurrentRow.Cells("SERVNAME").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("ISERV").Value
+            CmbOAllServ.Text = padright(DGrdLst.CurrentRow.Cells("ServName").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("ISERV").Value
             TxtODate.Text = DGrdLst.CurrentRow.Cells("DCrDate").Value
             TxtIDocNo.Text = DGrdLst.CurrentRow.Cells("DOCNO").Value
             CmbOPName.Text = DGrdLst.CurrentRow.Cells("PNAME").Value
@@ -108,7 +108,7 @@ Partial Public Class FrmOPutEnt
             End Try
             Try
                 TxtCCessRate.Text = DGrdLst.CurrentRow.Cells("CCessR").Value
-                TxtCCess.Text = DGrdLst.CurrentRow.Cells("CNCess").Value
+                TxtCCess.Text = DGrdLst.CurrentRow.Cells("CNCESS").Value
             Catch
             End Try
             ' KCC is zeroed first so periods before the KCC test, or rows without KCC cells, show
@@ -117,8 +117,8 @@ Partial Public Class FrmOPutEnt
             txtKCCVal.Text = 0
             If (AssYear >= 2017) Or (AssYear = 2016 And CmbMonQtr.SelectedIndex >= 2) Then
                 Try
-                    txtKCCRate.Text = DGrdLst.CurrentRow.Cells("KCCRATE").Value
-                    txtKCCVal.Text = DGrdLst.CurrentRow.Cells("KCCVAL").Value
+                    txtKCCRate.Text = DGrdLst.CurrentRow.Cells("KCCRate").Value
+                    txtKCCVal.Text = DGrdLst.CurrentRow.Cells("KCCVal").Value
                 Catch
                 End Try
             End If

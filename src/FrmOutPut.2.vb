@@ -125,9 +125,9 @@ Partial Public Class FrmOutPut
                 DGrdLst.Rows.Add(1)
                 DGrdLst.Rows(I).Cells("ServName").Value = GetValue(StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Val(StructAss.dr("SERV").ToString), True)
                 DGrdLst.Rows(I).Cells("NETRCV").Value = StructAss.dr("NETRCV").ToString
-                DGrdLst.Rows(I).Cells("STPAY").Value = StructAss.dr("STPAY").ToString
-                DGrdLst.Rows(I).Cells("TCESS").Value = StructAss.dr("TCESS").ToString
-                DGrdLst.Rows(I).Cells("HSECESS").Value = StructAss.dr("HSECESS").ToString
+                DGrdLst.Rows(I).Cells("STPay").Value = StructAss.dr("STPAY").ToString
+                DGrdLst.Rows(I).Cells("TCess").Value = StructAss.dr("TCESS").ToString
+                DGrdLst.Rows(I).Cells("HSECess").Value = StructAss.dr("HSECESS").ToString
                 DGrdLst.Rows(I).Cells("SERV").Value = StructAss.dr("SERV").ToString
                 DGrdLst.Rows(I).Cells("TABID").Value = StructAss.dr("TABID").ToString
 

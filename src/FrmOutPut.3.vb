@@ -58,8 +58,8 @@ Partial Public Class FrmOutPut
                         DGrdOpPercDet.Rows(indRowDGOpPercDet).Cells("OpKCCRate").Value = CatgDtRateArr(indRowDGOpPercDet)(8) & "%"
                         DGrdOpPercDet.Rows(indRowDGOpPercDet).Cells("OpRateId").Value = CatgDtRateArr(indRowDGOpPercDet)(6)
                         DGrdOpPercDet.Rows(indRowDGOpPercDet).ReadOnly = False
-                        DGrdOpPercDet.Rows(indRowDGOpPercDet).Cells("FROMDATE").Value = SetDateInShowFormat(CatgDtRateArr(indRowDGOpPercDet)(0))
-                        DGrdOpPercDet.Rows(indRowDGOpPercDet).Cells("TODATE").Value = SetDateInShowFormat(CatgDtRateArr(indRowDGOpPercDet)(1))
+                        DGrdOpPercDet.Rows(indRowDGOpPercDet).Cells("FromDate").Value = SetDateInShowFormat(CatgDtRateArr(indRowDGOpPercDet)(0))
+                        DGrdOpPercDet.Rows(indRowDGOpPercDet).Cells("ToDate").Value = SetDateInShowFormat(CatgDtRateArr(indRowDGOpPercDet)(1))
                     Else
                         DGrdOpPercDet.Rows(indRowDGOpPercDet).Cells("OpRate").Value = 0
                         DGrdOpPercDet.Rows(indRowDGOpPercDet).ReadOnly = True
@@ -190,7 +190,7 @@ Partial Public Class FrmOutPut
                 ChkCompSchm.Visible = ChkCompSchm.Checked
                 ' The service name is padded to 150 characters and the service id is appended
                 ' after it.
-                CmbOServLst.Text = padright(DGrdLst.CurrentRow.Cells("SERVNAME").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("SERV").Value
+                CmbOServLst.Text = padright(DGrdLst.CurrentRow.Cells("ServName").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("SERV").Value
                 ' FillCatgGrid reads ChkCompSchm.Checked, so the compensation-scheme flag must be
                 ' loaded above before this call. The grid must also be filled before the
                 ' totals-row sums below.

@@ -199,7 +199,7 @@ Partial Public Class FrmOutPut
             ' leaves the grid. SendKeys input is handled after this handler returns.
             If DGrdOpPercDet.CurrentRow.Index = DGrdOpPercDet.Rows.Count - 2 Then
                 SendKeys.Send("{Tab}")
-                If DGrdOpPercDet.CurrentCell.ColumnIndex <> DGrdOpPercDet.Columns("OPPAGENT").Index Then
+                If DGrdOpPercDet.CurrentCell.ColumnIndex <> DGrdOpPercDet.Columns("OpPAgent").Index Then
                     SendKeys.Send("{PGUP}")
                 Else
                     TxtOAbtRt1.Focus()

@@ -45,7 +45,7 @@ Public Class FrmPreValid
         dg.Rows(dg.Rows.Count - 1).Cells("fielddesc").Value = pDesc
         dg.Rows(dg.Rows.Count - 1).Cells("fieldopt").Value = pOption
         dg.Rows(dg.Rows.Count - 1).Cells("ColBtn").Value = "Edit"
-        dg.Rows(dg.Rows.Count - 1).Cells("formid").Value = Formid
+        dg.Rows(dg.Rows.Count - 1).Cells("FormId").Value = Formid
         dg.Rows(dg.Rows.Count - 1).Cells("idcntrl").Value = CntrId
         dg.Rows(dg.Rows.Count - 1).Cells("pTabid").Value = pRecTabid
     End Sub
@@ -65,7 +65,7 @@ Public Class FrmPreValid
         dg.Rows(dg.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Maroon
         dg.Rows(dg.Rows.Count - 1).DefaultCellStyle.SelectionForeColor = Color.Maroon
         dg.Rows(dg.Rows.Count - 1).Cells("ColBtn").Value = ""
-        dg.Rows(dg.Rows.Count - 1).Cells("formid").Value = 0
+        dg.Rows(dg.Rows.Count - 1).Cells("FormId").Value = 0
         dg.Rows(dg.Rows.Count - 1).Cells("idcntrl").Value = 0
         dg.Rows(dg.Rows.Count - 1).Cells("pTabid").Value = 0
     End Sub
@@ -437,7 +437,7 @@ Public Class FrmPreValid
                 If dg.Columns("ColBtn").Index = e.ColumnIndex Then
                     ' Heading rows have an empty ColBtn, so only problem rows open a form.
                     If dg("ColBtn", e.RowIndex).Value <> "" Then
-                        FormId1 = dg("formid", e.RowIndex).Value
+                        FormId1 = dg("FormId", e.RowIndex).Value
                         IdCntrl = dg("idcntrl", e.RowIndex).Value
                         Tabid = dg("pTabid", e.RowIndex).Value
 
@@ -464,7 +464,7 @@ Public Class FrmPreValid
                                     ' clicked. If none matches, BtnMod runs with the current
                                     ' selection.
                                     For I = 0 To FrmPrntDet.DGrdLst.RowCount - 1
-                                        If (FrmPrntDet.DGrdLst("TabId", I).Value = Tabid) Then
+                                        If (FrmPrntDet.DGrdLst("TABID", I).Value = Tabid) Then
                                             FrmPrntDet.DGrdLst("RETHALF", I).Selected = True
                                             Exit For
                                         End If
@@ -485,7 +485,7 @@ Public Class FrmPreValid
                                 FrmOutPut.BtnMonSel.PerformClick()
                                 Try
                                     For I = 0 To FrmOutPut.DGrdLst.RowCount - 1
-                                        If (FrmOutPut.DGrdLst("TabId", I).Value = Tabid) Then
+                                        If (FrmOutPut.DGrdLst("TABID", I).Value = Tabid) Then
                                             FrmOutPut.DGrdLst("ServName", I).Selected = True
                                             Exit For
                                         End If
@@ -503,7 +503,7 @@ Public Class FrmPreValid
                                 FrmChalDet.BtnMonSel.PerformClick()
                                 Try
                                     For I = 0 To FrmChalDet.DGrdLst.RowCount - 1
-                                        If (FrmChalDet.DGrdLst("TabId", I).Value = Tabid) Then
+                                        If (FrmChalDet.DGrdLst("TABID", I).Value = Tabid) Then
                                             FrmChalDet.DGrdLst("DCHALDATE", I).Selected = True
                                             Exit For
                                         End If
@@ -586,9 +586,9 @@ Public Class FrmPreValid
         Try
             Tool.SetMdiChild(Me)
             FillGrid()
-            dg.Columns("formid").Visible = False
+            dg.Columns("FormId").Visible = False
             dg.Columns("idcntrl").Visible = False
-            dg.Columns("ptabid").Visible = False
+            dg.Columns("pTabid").Visible = False
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try

@@ -167,14 +167,14 @@ Partial Public Class FrmRule6Chl
 
     Public Sub ShowRec()
         If DGrdLst.Rows.Count > 0 Then
-            TxtICrdDate.Text = DGrdLst.CurrentRow.Cells("DCrDATE").Value
+            TxtICrdDate.Text = DGrdLst.CurrentRow.Cells("DCrDate").Value
             TxtIDocNo.Text = DGrdLst.CurrentRow.Cells("DOCNO").Value
             CmbIPName.Text = DGrdLst.CurrentRow.Cells("PNAME").Value
             TxtIRegNo.Text = DGrdLst.CurrentRow.Cells("REGNO").Value
             TxtIPAddr.Text = DGrdLst.CurrentRow.Cells("IADDR").Value
             ' The service name is padded to 150 characters and followed by the service id.
             ' GetSetComboId receives this same text in GetPTRate and on save.
-            CmbIAllServ.Text = padright(DGrdLst.CurrentRow.Cells("IPSERVNAME").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("ISERV").Value
+            CmbIAllServ.Text = padright(DGrdLst.CurrentRow.Cells("IPServName").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("ISERV").Value
             TxtIBillDt.Text = DGrdLst.CurrentRow.Cells("BDATE").Value
             TxtIBillVal.Text = DGrdLst.CurrentRow.Cells("IVAL").Value
 
@@ -190,7 +190,7 @@ Partial Public Class FrmRule6Chl
             ' previous field values in place.
             Try
                 TxtCCEssRate.Text = DGrdLst.CurrentRow.Cells("CCessR").Value
-                TxtCCEss.Text = DGrdLst.CurrentRow.Cells("CNCess").Value
+                TxtCCEss.Text = DGrdLst.CurrentRow.Cells("CNCESS").Value
             Catch
             End Try
             Try

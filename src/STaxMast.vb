@@ -191,7 +191,7 @@ Public Class STaxMast
         If DGrdLst.Rows.Count > 0 Then
 
 
-            If MsgBox("Would you like to remove " & DGrdLst.CurrentRow.Cells("CName").Value & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
+            If MsgBox("Would you like to remove " & DGrdLst.CurrentRow.Cells("CNAME").Value & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
 
                 DBQuery(StructSM.con, "DELETE * FROM CMAST WHERE TABID = " & DGrdLst.CurrentRow.Cells("TABID").Value, True)
                 DGrdLst.Rows.Remove(DGrdLst.CurrentRow)

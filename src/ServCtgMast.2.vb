@@ -87,7 +87,7 @@ Partial Public Class ServCtgMast
         ' loading a record.
         If DGrdLst.Rows.Count > 0 Then
             StructM.cmd = New OleDb.OleDbCommand("Select * from Pay where TabId = ?", StructSM.con)
-            StructM.cmd.Parameters.AddWithValue("?", DGrdLst.CurrentRow.Cells("TabId").Value)
+            StructM.cmd.Parameters.AddWithValue("?", DGrdLst.CurrentRow.Cells("TABID").Value)
             StructM.dr = StructM.cmd.ExecuteReader
 
             ' Only the first row with this TabId is shown.
@@ -166,7 +166,7 @@ Partial Public Class ServCtgMast
                       DGrdLst.CurrentRow.Cells("Name").Value & " ?", MsgBoxStyle.DefaultButton2 + _
                       MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                Call DBQuery(StructSM.con, "Delete * from Pay where TabId = " & DGrdLst.CurrentRow.Cells("TabId").Value, True)
+                Call DBQuery(StructSM.con, "Delete * from Pay where TabId = " & DGrdLst.CurrentRow.Cells("TABID").Value, True)
                 ' The grid row is removed in place instead of reloading the list from the
                 ' database.
                 DGrdLst.Rows.Remove(DGrdLst.CurrentRow)

@@ -34,4 +34,16 @@ Public Class ReturnTests
         Assert.DoesNotContain("first", File.ReadAllText(Tool.XMLLocation))
     End Sub
 
+    ' A return with no place: pre-validation lists it, and its Edit opens the return screen on it.
+    <Fact> Sub PreValidationOpensAndItsEditOpensTheScreen()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO SRET (TABID, HALF) VALUES (1, 1)", False)
+        TestTree.Answering(Sub() Open("rdPreValidate"))
+        Dim V As FrmPreValid = Forms.FrmPreValid
+        Assert.False(V.dg.Columns("FormId").Visible Or V.dg.Columns("pTabid").Visible)
+        Dim Row As Integer = V.dg.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("fieldnm").Value = "Place of Return").Index
+        Assert.Equal(0, TestTree.Answering(Sub() Fire(V.dg, "CellClick", New DataGridViewCellEventArgs(V.dg.Columns("ColBtn").Index, Row))))
+        Assert.True(Forms.FrmPrntDet.Visible And Forms.FrmPrntDet.PnlEntr.Visible)
+    End Sub
+
 End Class
