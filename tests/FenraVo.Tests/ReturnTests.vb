@@ -46,4 +46,13 @@ Public Class ReturnTests
         Assert.True(Forms.FrmPrntDet.Visible And Forms.FrmPrntDet.PnlEntr.Visible)
     End Sub
 
+    ' The demo assessee has no premises code and no verifier: pre-validation lists both.
+    <Fact> Sub PreValidationListsTheAssesseesMissingDetails()
+        TestTree.Start()
+        TestTree.Answering(Sub() Open("rdPreValidate"))
+        Dim Names = Forms.FrmPreValid.dg.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("fieldnm").Value))
+        Assert.Contains("Premises Code Number", Names)
+        Assert.Contains("Verification Person Name", Names)
+    End Sub
+
 End Class
