@@ -402,6 +402,7 @@ Partial Public Class XmlImport
                         ' exactly once. The loop at 631 reads slots 9 and 10 under that
                         ' assumption.
                         ReDim Preserve ARRDOCA(YRTABId)(c)(25)
+                        ARRDOCA(YRTABId)(c)(18) = New Object() {} ' no periods until its block is found
                         sSTAX_CP = ""
                         ' Tag names are matched literally, so "RECEPIENT" must stay as spelled in
                         ' the XML.

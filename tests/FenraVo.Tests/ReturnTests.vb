@@ -55,4 +55,28 @@ Public Class ReturnTests
         Assert.Contains("Verification Person Name", Names)
     End Sub
 
+    ' April and May output of a provider-only assessee (LSTAX 2): e-RETURN's XML has no recipient part and imports back.
+    <Fact> Sub ProviderOnlyReturnXmlImportsOk()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructM.con, "UPDATE SASS SET LSTAX = 2 WHERE TABID = 3", False) : Tool.GetAssMastVal()
+        Dim F As FrmOutPut = Forms.FrmOutPut
+        F.Show()
+        For m As Integer = 0 To 1
+            F.CmbMonQtr.SelectedIndex = m : Fire(F.BtnMonSel, "Click") : Fire(F.BtnNew, "Click")
+            F.CmbOServLst.SelectedIndex = 0
+            F.DGrdOpPercDet.Rows(0).Cells("OpProv").Value = 100000 : F.CalOPutDet()
+            Fire(F.BtnSave, "Click") : Fire(F.BtnSave, "Click")
+        Next
+        F.Close() : Application.DoEvents()
+        DirectXml().Close()
+        Assert.DoesNotContain("RECEPIENT>", File.ReadAllText(Tool.XMLLocation))
+        Open("rdXmlImp")
+        Dim X As XmlImport = Forms.XmlImport
+        X.dg.Rows.Add(False, Tool.XMLLocation)
+        X.OptUpdtData.Checked = True : X.BtnImport.Enabled = True
+        TestTree.Answering(Sub() Fire(X.BtnImport, "Click"))
+        Assert.EndsWith("|OK", File.ReadAllLines(Tool.EXEPATH & "\SXMLIState.sts").Last())
+        Assert.Equal("2", Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM OPUT WHERE SERVTYPE = 1", False).ToString)
+    End Sub
+
 End Class
