@@ -397,6 +397,7 @@ Partial Public Class FrmMain
             actform.ShowDialog()
             actform.BringToFront()
             actform.Close()
+            Me.Enabled = True : Me.Close() ' Exit closes the start screen; Mono left it open while disabled under the dialog
         Else
             Me.Enabled = True
             RdAssessee.Focus()

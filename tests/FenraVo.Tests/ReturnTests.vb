@@ -79,4 +79,30 @@ Public Class ReturnTests
         Assert.Equal("2", Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM OPUT WHERE SERVTYPE = 1", False).ToString)
     End Sub
 
+    ' REG unlicensed and without a key: Esc on the activation screen closes the start screen, whose closing ends the
+    ' program (its FormClosing handler, which calls End, is held back here).
+    <Fact> Sub ExitOnTheActivationScreenEndsTheProgram()
+        TestTree.Lay()
+        Using C As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(TestTree.Root, "winoff.sys"))
+            C.Open()
+            Using Cmd As New Mono.Data.Sqlite.SqliteCommand("UPDATE REG SET USRTYPE = 2", C) : Cmd.ExecuteNonQuery() : End Using
+        End Using
+        Dim App As Object = FenraVo.My.MyProject.Application
+        App.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(App, Nothing)
+        Dim M As FrmMain = Forms.FrmMain, Closing As Integer = 0
+        GetType(Form).GetEvent("FormClosing").RemoveEventHandler(M, [Delegate].CreateDelegate(GetType(FormClosingEventHandler), M, "FrmMain_FormClosing"))
+        AddHandler M.FormClosing, Sub() Closing += 1
+        Dim Act As actform = Nothing
+        Using T As New Timer With {.Interval = 100}
+            AddHandler T.Tick, Sub()
+                                   Act = Application.OpenForms.OfType(Of actform).FirstOrDefault(Function(f) f.Modal)
+                                   If Act IsNot Nothing Then GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Act, {New KeyEventArgs(Keys.Escape)})
+                               End Sub
+            T.Start()
+            M.Show() : Application.DoEvents()
+        End Using
+        Assert.NotNull(Act)
+        Assert.Equal(1, Closing)
+        Assert.True(M.IsDisposed)
+    End Sub
 End Class
