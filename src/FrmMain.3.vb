@@ -254,7 +254,7 @@ Partial Public Class FrmMain
             StructAss.CloseConnection(StructAss)
             ' With an empty grid CurrentRow is Nothing. The error goes to the message box and the
             ' grid is still hidden below.
-            AssId = dg.CurrentRow.Cells("ID").Value
+            AssId = dg.CurrentRow.Cells("id").Value
             OpnAssCon()
             ShowAssInfo()
             BtnOpnFld.Text = AssId.ToString
@@ -397,6 +397,7 @@ Partial Public Class FrmMain
             actform.ShowDialog()
             actform.BringToFront()
             actform.Close()
+            Me.Enabled = True : Me.Close() ' Exit closes the start screen; Mono left it open while disabled under the dialog
         Else
             Me.Enabled = True
             RdAssessee.Focus()

@@ -1,0 +1,108 @@
+Imports System.Linq
+Imports System.Reflection
+
+' e-RETURN's direct XML, XML import, return pre-validation and the activation screen (issue 22), driven as a user
+' drives them from the start screen.
+Public Class ReturnTests
+    Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
+
+    Private Shared Sub Open(Rd As String)
+        For Each x As RadioButton In Forms.FrmMain.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of RadioButton)()
+            x.Checked = (x.Name = Rd)
+        Next
+        Forms.FrmMain.GoProceed() : Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Fire(c As Control, ev As String, Optional a As EventArgs = Nothing)
+        a = If(a, EventArgs.Empty)
+        c.GetType().GetMethod("On" & ev, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {a.GetType()}, Nothing).Invoke(c, {a})
+    End Sub
+
+    ' e-RETURN ST-3, Direct XML answered Yes: PrintOpt opens and writes the return's XML (Tool.XMLLocation).
+    Private Shared Function DirectXml() As PrintOpt
+        Open("RdeRetST3")
+        Assert.Equal(1, TestTree.Answering(Sub() Fire(Forms.FrmPrntDet.BtnXMLFile, "Click"), DialogResult.Yes))
+        Assert.True(File.Exists(Tool.XMLLocation))
+        Return Forms.PrintOpt
+    End Function
+
+    <Fact> Sub SecondDirectXmlReplacesTheFirst()
+        TestTree.Start()
+        Dim P As PrintOpt = DirectXml()
+        File.AppendAllText(Tool.XMLLocation, "<!-- first -->")
+        Assert.Equal(0, TestTree.Answering(Sub() Fire(P.BtnGnrt, "Click")))
+        Assert.DoesNotContain("first", File.ReadAllText(Tool.XMLLocation))
+    End Sub
+
+    ' A return with no place: pre-validation lists it, and its Edit opens the return screen on it.
+    <Fact> Sub PreValidationOpensAndItsEditOpensTheScreen()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO SRET (TABID, HALF) VALUES (1, 1)", False)
+        TestTree.Answering(Sub() Open("rdPreValidate"))
+        Dim V As FrmPreValid = Forms.FrmPreValid
+        Assert.False(V.dg.Columns("FormId").Visible Or V.dg.Columns("pTabid").Visible)
+        Dim Row As Integer = V.dg.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("fieldnm").Value = "Place of Return").Index
+        Assert.Equal(0, TestTree.Answering(Sub() Fire(V.dg, "CellClick", New DataGridViewCellEventArgs(V.dg.Columns("ColBtn").Index, Row))))
+        Assert.True(Forms.FrmPrntDet.Visible And Forms.FrmPrntDet.PnlEntr.Visible)
+    End Sub
+
+    ' The demo assessee has no premises code and no verifier: pre-validation lists both.
+    <Fact> Sub PreValidationListsTheAssesseesMissingDetails()
+        TestTree.Start()
+        TestTree.Answering(Sub() Open("rdPreValidate"))
+        Dim Names = Forms.FrmPreValid.dg.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("fieldnm").Value))
+        Assert.Contains("Premises Code Number", Names)
+        Assert.Contains("Verification Person Name", Names)
+    End Sub
+
+    ' April and May output of a provider-only assessee (LSTAX 2): e-RETURN's XML has no recipient part and imports back.
+    <Fact> Sub ProviderOnlyReturnXmlImportsOk()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructM.con, "UPDATE SASS SET LSTAX = 2 WHERE TABID = 3", False) : Tool.GetAssMastVal()
+        Dim F As FrmOutPut = Forms.FrmOutPut
+        F.Show()
+        For m As Integer = 0 To 1
+            F.CmbMonQtr.SelectedIndex = m : Fire(F.BtnMonSel, "Click") : Fire(F.BtnNew, "Click")
+            F.CmbOServLst.SelectedIndex = 0
+            F.DGrdOpPercDet.Rows(0).Cells("OpProv").Value = 100000 : F.CalOPutDet()
+            Fire(F.BtnSave, "Click") : Fire(F.BtnSave, "Click")
+        Next
+        F.Close() : Application.DoEvents()
+        DirectXml().Close()
+        Assert.DoesNotContain("RECEPIENT>", File.ReadAllText(Tool.XMLLocation))
+        Open("rdXmlImp")
+        Dim X As XmlImport = Forms.XmlImport
+        X.dg.Rows.Add(False, Tool.XMLLocation)
+        X.OptUpdtData.Checked = True : X.BtnImport.Enabled = True
+        TestTree.Answering(Sub() Fire(X.BtnImport, "Click"))
+        Assert.EndsWith("|OK", File.ReadAllLines(Tool.EXEPATH & "\SXMLIState.sts").Last())
+        Assert.Equal("2", Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM OPUT WHERE SERVTYPE = 1", False).ToString)
+    End Sub
+
+    ' REG unlicensed and without a key: Esc on the activation screen closes the start screen, whose closing ends the
+    ' program (its FormClosing handler, which calls End, is held back here).
+    <Fact> Sub ExitOnTheActivationScreenEndsTheProgram()
+        TestTree.Lay()
+        Using C As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(TestTree.Root, "winoff.sys"))
+            C.Open()
+            Using Cmd As New Mono.Data.Sqlite.SqliteCommand("UPDATE REG SET USRTYPE = 2", C) : Cmd.ExecuteNonQuery() : End Using
+        End Using
+        Dim App As Object = FenraVo.My.MyProject.Application
+        App.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(App, Nothing)
+        Dim M As FrmMain = Forms.FrmMain, Closing As Integer = 0
+        GetType(Form).GetEvent("FormClosing").RemoveEventHandler(M, [Delegate].CreateDelegate(GetType(FormClosingEventHandler), M, "FrmMain_FormClosing"))
+        AddHandler M.FormClosing, Sub() Closing += 1
+        Dim Act As actform = Nothing
+        Using T As New Timer With {.Interval = 100}
+            AddHandler T.Tick, Sub()
+                                   Act = Application.OpenForms.OfType(Of actform).FirstOrDefault(Function(f) f.Modal)
+                                   If Act IsNot Nothing Then GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Act, {New KeyEventArgs(Keys.Escape)})
+                               End Sub
+            T.Start()
+            M.Show() : Application.DoEvents()
+        End Using
+        Assert.NotNull(Act)
+        Assert.Equal(1, Closing)
+        Assert.True(M.IsDisposed)
+    End Sub
+End Class
