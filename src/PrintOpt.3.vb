@@ -488,7 +488,7 @@ Partial Public Class PrintOpt
     End Sub
 
     Private Sub BtnMail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMail.Click
-        PnlSel.Visible = False : PnlEmail.Visible = True : PnlEmail.BringToFront() : TxtAttach.Text = LblFlName.Text : txtFrom.Text = AssEmail : TxtCC.Focus()
+        PnlSel.Visible = False : PnlEmail.Visible = True : PnlEmail.BringToFront() : TxtAttach.Text = LblFlName.Text : txtFrom.Text = OwnerEmail : TxtCC.Focus()
     End Sub
 
     Private Sub BtnFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnFile.Click
@@ -589,11 +589,6 @@ Partial Public Class PrintOpt
 
     Private Sub Preview_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Preview.KeyDown
         If e.KeyCode = Keys.Escape Then Preview.Close()
-    End Sub
-
-    Private Sub WebBrowser1_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles WebBrowser1.PreviewKeyDown
-        If e.KeyCode = Keys.Escape Or e.KeyCode = Keys.F10 Then Call BtnViewBack_Click(sender, e)
-        If e.KeyCode = Keys.F8 Then Call btnPrintPrev_Click(sender, e)
     End Sub
 #End Region
 

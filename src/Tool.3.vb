@@ -309,6 +309,7 @@ Partial Module Tool
                 '1 Contact Info
                 RPhone = .Item("RPHONE").ToString
                 AssEmail = .Item("EMAIL").ToString
+                OwnerEmail = .Item("PEMAIL").ToString.Trim
                 FaxNo = .Item("FAX").ToString
                 Mobile = .Item("MOBILE").ToString
 

@@ -44,14 +44,11 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
-        Public Property MailServer() As String
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property MailServer() As String
             Get
                 Return CType(Me("MailServer"), String)
             End Get
-            Set(ByVal value As String)
-                Me("MailServer") = value
-            End Set
         End Property
     End Class
 End Namespace

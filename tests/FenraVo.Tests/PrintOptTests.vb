@@ -55,11 +55,21 @@ Public Class PrintOptTests
     <Fact> Sub MailPanelSendsTheReportWithItsAttachment()
         Dim Box As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")), L As New Sockets.TcpListener(IPAddress.Loopback, 0)
         L.Start() : Threading.ThreadPool.QueueUserWorkItem(Sub() MailServer.MailServer.Serve(L, Box))
-        Global.FenraVo.My.MySettings.Default.MailServer = "127.0.0.1:" & CType(L.LocalEndpoint, IPEndPoint).Port
-        Dim F As PrintOpt = Open("SRVGLOBAL") : Tool.AssEmail = "office@example.in"
+        ' The server: set as the README says, in a copy of the shipped FenraVo.exe.config. The settings read the entry exe's
+        ' config, which under the test runner is xunit's, so they are pointed at that copy.
+        Dim Cfg As String = Path.GetTempFileName(), Prv As Object = FenraVo.My.MySettings.Default.Properties("MailServer").Provider
+        Dim Impl As Object = Prv.GetType().GetField("impl", NP).GetValue(Prv)
+        File.WriteAllText(Cfg, File.ReadAllText(GetType(Tool).Assembly.Location & ".config").Replace("<value />", "<value>127.0.0.1:" & CType(L.LocalEndpoint, IPEndPoint).Port & "</value>"))
+        Impl.GetType().GetMethod("CreateExeMap", NP).Invoke(Impl, Nothing) : Impl.GetType().GetField("exeMapCurrent", NP).GetValue(Impl).ExeConfigFilename = Cfg
+        FenraVo.My.MySettings.Default.Reload()
+        ' The sender: the e-mail that ASSESSEE DETAIL saves.
+        TestTree.Start() : Tool.DBQuery(Tool.StructM.con, "UPDATE SASS SET PEMAIL = 'office@example.in' WHERE TABID = 3", False)
+        Tool.PrntRepFlg = "SRVGLOBAL" : Dim F As PrintOpt = FenraVo.My.MyProject.Forms.PrintOpt
+        F.Show() : Application.DoEvents()
         Key(F, Keys.F4) : F.TxtCC.Text = "client@example.in" : F.TxtEmailSub.Text = "Global report"
         Key(F, Keys.F10)
         Dim Mail As String = File.ReadAllText(Directory.GetFiles(Box)(0))
+        Assert.Contains("From: office@example.in", Mail)
         Assert.Contains("Subject: Global report", Mail)
         Assert.Contains("filename=stglobal3.Html", Mail)
         Assert.True(F.PnlSel.Visible)
