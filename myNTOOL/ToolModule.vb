@@ -84,8 +84,15 @@ Namespace Global.myNTOOL.imsTools
             End Try
         End Sub
 
-        ''' <summary>Clears the list panels' query conditions; none are kept between fills.</summary>
+        ' The lists a query (F9 of a list panel) has filtered.
+        Friend QryViews As New List(Of DataView)
+
+        ''' <summary>Clears the list panels' queries: their lists show all rows again.</summary>
         Public Sub ClearAllConditions()
+            For Each View As DataView In QryViews
+                View.RowFilter = ""
+            Next
+            QryViews.Clear()
         End Sub
     End Module
 End Namespace

@@ -1,0 +1,69 @@
+Imports System.Linq
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+
+' The list panel of the list screens (myNTOOL MyPnlDGrdLst): F8 prints the list on the PDF print queue, F9 queries it.
+Public Class ListPanelTests
+    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
+
+    Private Shared Sub Key(f As Form, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
+    End Sub
+
+    Private Shared Sub Check(c As Control, Rd As String)
+        For Each x As Control In c.Controls
+            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = (x.Name = Rd)
+            Check(x, Rd)
+        Next
+    End Sub
+
+    ' The start screen's option Rd, chosen as the start screen does.
+    Private Shared Function Opened(Of T As Form)(Rd As String) As T
+        Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed() : Application.DoEvents()
+        Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
+    End Function
+
+    ' Runs Action, answering the input boxes it asks with Answers, one by one.
+    Private Shared Sub Typing(Action As Action, ParamArray Answers() As String)
+        Dim Left As New Queue(Of String)(Answers)
+        Using T As New Timer With {.Interval = 100}
+            AddHandler T.Tick, Sub()
+                                   For Each M As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToArray()
+                                       M.Controls.OfType(Of TextBox).First().Text = Left.Dequeue() : M.DialogResult = DialogResult.OK : M.Close()
+                                   Next
+                               End Sub
+            T.Start()
+            Action()
+        End Using
+    End Sub
+
+    <Fact> Sub F8PrintsTheCollectoratesAsAPdf()
+        Dim Since As DateTime = DateTime.Now.AddSeconds(-1), Mark As String = "C" & Guid.NewGuid().ToString("N").Substring(0, 10).ToUpper
+        TestTree.Start()
+        ' Two collectorates named after this test's mark (FenraVo's OleDb types, late bound: System.Data's share their names).
+        For i As Integer = 1 To 2
+            Dim Cmd As Object = Activator.CreateInstance(GetType(Tool).Assembly.GetType("System.Data.OleDb.OleDbCommand"), "INSERT INTO CMAST (TABID, TYPE, NAME, CODE) VALUES (?, 1, ?, ?)", Tool.StructSM.con)
+            Cmd.Parameters.AddWithValue("?", 9000 + i) : Cmd.Parameters.AddWithValue("?", Mark & " COLLECTORATE " & i) : Cmd.Parameters.AddWithValue("?", "CC0" & i)
+            Cmd.ExecuteNonQuery()
+        Next
+        Dim F As STaxMast = Opened(Of STaxMast)("RdCollectorate")
+        Key(F, Keys.F8)
+        Dim Txt As String = PrintQueueTests.PdfText(Since, Mark)
+        Assert.Matches("NAME\s+CODE\s+ADDRESS\s+JURISDICTIONS", Txt)
+        Assert.Matches(Mark & " COLLECTORATE 1\s+CC01", Txt)
+        Assert.Matches(Mark & " COLLECTORATE 2\s+CC02", Txt)
+        F.Close()
+    End Sub
+
+    <Fact> Sub F9ShowsTheCategoriesThatStartWithTheValueThenAllAgain()
+        TestTree.Start()
+        Dim F As ServCtgMast = Opened(Of ServCtgMast)("RdServCatg"), All As Integer = F.DGrdLst.Rows.Count
+        Typing(Sub() Key(F, Keys.F9), "1", "REST")
+        Assert.Equal({"RESTAURANT SERVICE"}, F.DGrdLst.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("NAME").Value.ToString))
+        Typing(Sub() Key(F, Keys.F9), "1", "")
+        Assert.Equal(All, F.DGrdLst.Rows.Count)
+        Assert.True(All > 1)
+        F.Close()
+    End Sub
+End Class
