@@ -43,6 +43,13 @@ Partial Module Tool
                 Dim Vis As Boolean = frm.Visible
                 frm.Hide() : frm.MdiParent = ServMDI : frm.Top = Math.Max(frm.Top, frm.Parent.PointToClient(ServMDI.lblRegNo.PointToScreen(New Point(0, ServMDI.lblRegNo.Height))).Y) : frm.Visible = Vis
                 Handlers(Key) = Load
+                ' Its controls' windows, made again one by one, each on top of the last: restacked as the controls stand.
+                Dim Restack As Action(Of Control) = Nothing
+                Restack = Sub(c)
+                              GetType(Control).GetMethod("UpdateChildrenZOrder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, Nothing)
+                              For Each x As Control In c.Controls : Restack(x) : Next
+                          End Sub
+                Restack(frm)
                 ' Shown again as the active child, it is activated again (Mono raises no Activated for it then).
                 If Vis Then GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {EventArgs.Empty})
             End Sub))
