@@ -145,6 +145,10 @@ Partial Public Class CompMast
         PrintOpt.Show()
     End Sub
 
+    Private Sub BtnPartner_Click(sender As Object, e As EventArgs) Handles BtnPartner.Click
+        PartMast.Show()
+    End Sub
+
     Private Sub btnSrvAdd_Click(sender As Object, e As EventArgs) Handles btnSrvAdd.Click
         PnlServLst.Visible = True
         PnlServLst.BringToFront()
@@ -305,6 +309,7 @@ Partial Public Class CompMast
         Dim i As Integer = Array.IndexOf(New Keys() {Keys.F2, Keys.F3, Keys.F5, Keys.F7, Keys.F9}, e.KeyCode)
         If i >= 0 Then BtnServCatg_Click((New Button() {BtnServCatg, BtnContPers, BtnPrntDet, BtnChlDet, BtnPremise})(i), e)
         Select Case e.KeyCode
+            Case Keys.F8 : BtnPartner_Click(sender, e)
             Case Keys.F10 : BtnSave_Click(sender, e)
             Case Keys.F11 : BtnRetST1_Click(sender, e)
             Case Keys.Escape
