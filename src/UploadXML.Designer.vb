@@ -26,6 +26,7 @@ Partial Class UploadXML
         Me.LblStatus = New System.Windows.Forms.Label
         Me.BtnUpload = New System.Windows.Forms.Button
         Me.BtnBack = New System.Windows.Forms.Button
+        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser
         Me.SuspendLayout()
         '
         'LblTitle
@@ -83,6 +84,12 @@ Partial Class UploadXML
         Me.LblStatus.Name = "LblStatus"
         Me.LblStatus.Size = New System.Drawing.Size(754, 60)
         '
+        'WebBrowser1: the department's site
+        '
+        Me.WebBrowser1.Location = New System.Drawing.Point(20, 265)
+        Me.WebBrowser1.Name = "WebBrowser1"
+        Me.WebBrowser1.Size = New System.Drawing.Size(754, 200)
+        '
         'BtnUpload
         '
         Me.BtnUpload.Location = New System.Drawing.Point(606, 475)
@@ -105,7 +112,7 @@ Partial Class UploadXML
         Me.ClientSize = New System.Drawing.Size(796, 526)
         Me.ControlBox = False
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.LblTitle, Me.LblUserName, Me.TxtUserName, Me.LblPassword, Me.TxtPassword, Me.ChkRemember, _
-            Me.LblXmlFl, Me.TxtXmlFl, Me.BtnBrowse, Me.LblStatus, Me.BtnUpload, Me.BtnBack})
+            Me.LblXmlFl, Me.TxtXmlFl, Me.BtnBrowse, Me.LblStatus, Me.WebBrowser1, Me.BtnUpload, Me.BtnBack})
         Me.Font = New System.Drawing.Font("Arial", 9.0!)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.KeyPreview = True
@@ -127,4 +134,5 @@ Partial Class UploadXML
     Friend WithEvents LblStatus As System.Windows.Forms.Label
     Friend WithEvents BtnUpload As System.Windows.Forms.Button
     Friend WithEvents BtnBack As System.Windows.Forms.Button
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
 End Class

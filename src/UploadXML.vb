@@ -59,9 +59,9 @@ Public Class UploadXML
   End Sub
 
   ''' <summary>
-  ''' Keeps the login (the password only when it is to be remembered) and hands the file over:
-  ''' XMLLocation names it and its folder is opened, since the department's site can't be
-  ''' reached from here.
+  ''' Keeps the login (the password only when it is to be remembered), hands the file over
+  ''' (XMLLocation names it and its folder is opened) and sends the browser to the department's
+  ''' site, as eOption does for its sites; the upload itself is left to the user there.
   ''' </summary>
   Private Sub BtnUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpload.Click
     If TxtUserName.Text.Trim = "" Then
@@ -86,11 +86,34 @@ Public Class UploadXML
     End Try
     cmd.Dispose()
     XMLLocation = TxtXmlFl.Text
-    LblStatus.Text = "The department's site can't be reached from here. Upload this file there:" & vbCrLf & XMLLocation
+    DeptWebSite = "http://www.aces.gov.in"
+    WebBrowser1.ScriptErrorsSuppressed = True
+    WebBrowser1.Navigate(DeptWebSite)
+    If WebBrowser1.Document Is Nothing Then LblStatus.Text = "The browser has no page from " & DeptWebSite & " (" & WebBrowser1.ReadyState.ToString & "). Upload this file there:" & vbCrLf & XMLLocation
     Try
       Shell("Explorer.exe /select,""" & XMLLocation & """", AppWinStyle.NormalFocus)
     Catch
     End Try
+  End Sub
+
+  ''' <summary>
+  ''' On a page with a password box (the site's login page), fills the user name into the text box
+  ''' before it and the password into it, as eOption fills the assessee code; any other page is
+  ''' named on the screen.
+  ''' </summary>
+  Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
+    Dim User As HtmlElement = Nothing
+    LblStatus.Text = "The browser shows " & e.Url.ToString & " (" & WebBrowser1.DocumentTitle & "). Upload this file there:" & vbCrLf & XMLLocation
+    For Each El As HtmlElement In WebBrowser1.Document.GetElementsByTagName("input")
+      If LCase(El.GetAttribute("type")) = "password" Then
+        If User IsNot Nothing Then User.SetAttribute("value", TxtUserName.Text.Trim)
+        El.SetAttribute("value", TxtPassword.Text)
+        LblStatus.Text = "Login filled in on " & e.Url.ToString & ". Log in there and upload this file:" & vbCrLf & XMLLocation
+        Exit For
+      ElseIf LCase(El.GetAttribute("type")) = "text" Then
+        User = El
+      End If
+    Next
   End Sub
 
   Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBack.Click
