@@ -123,7 +123,7 @@ Public Class ScreenTests
         Dim U As UploadXML = Opened(Of UploadXML)("rdLogin")
         Assert.EndsWith("ST3.xml", U.TxtXmlFl.Text)
         U.TxtUserName.Text = "user1"
-        Key(U, Keys.F10)
+        WinShellTests.Started("Explorer.exe", Sub() Key(U, Keys.F10))
         Assert.Equal(U.TxtXmlFl.Text, Tool.XMLLocation)
         Assert.Equal("user1", Tool.GetValue(Tool.StructM.con, "SELECT USERNAME FROM SASS WHERE TABID = 3", False))
     End Sub

@@ -43,7 +43,7 @@ Public Class UploadTests
         Assert.Equal(1, TestTree.Answering(F10))
         Assert.Empty(Recorder.Urls)
         U.TxtUserName.Text = "user1"
-        F10()
+        WinShellTests.Started("Explorer.exe", F10)
         Assert.Equal({"http://www.aces.gov.in"}, Recorder.Urls)
     End Sub
 End Class
