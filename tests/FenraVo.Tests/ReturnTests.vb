@@ -74,7 +74,7 @@ Public Class ReturnTests
         Dim X As XmlImport = Forms.XmlImport
         X.dg.Rows.Add(False, Tool.XMLLocation)
         X.OptUpdtData.Checked = True : X.BtnImport.Enabled = True
-        TestTree.Answering(Sub() Fire(X.BtnImport, "Click"))
+        WinShellTests.Started("notepad", Sub() TestTree.Answering(Sub() Fire(X.BtnImport, "Click")))
         Assert.EndsWith("|OK", File.ReadAllLines(Tool.EXEPATH & "\SXMLIState.sts").Last())
         Assert.Equal("2", Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM OPUT WHERE SERVTYPE = 1", False).ToString)
     End Sub
