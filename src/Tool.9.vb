@@ -44,9 +44,10 @@ Partial Module Tool
                 frm.Hide() : frm.MdiParent = ServMDI : frm.Top = Math.Max(frm.Top, frm.Parent.PointToClient(ServMDI.lblRegNo.PointToScreen(New Point(0, ServMDI.lblRegNo.Height))).Y) : frm.Visible = Vis
                 Handlers(Key) = Load
                 ' Its controls' windows, made again one by one, each on top of the last: restacked as the controls stand.
+                Dim ZOrder As Reflection.MethodInfo = GetType(Control).GetMethod("UpdateChildrenZOrder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Dim Restack As Action(Of Control) = Nothing
                 Restack = Sub(c)
-                              GetType(Control).GetMethod("UpdateChildrenZOrder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, Nothing)
+                              ZOrder.Invoke(c, Nothing)
                               For Each x As Control In c.Controls : Restack(x) : Next
                           End Sub
                 Restack(frm)
