@@ -452,9 +452,9 @@ Public Class FrmNotif
           ' Files already present are skipped, so running again fetches only the missing ones.
           If Not My.Computer.FileSystem.FileExists(lcCurrFileName) Then
             Try
-              ' Unlike the grid preview, the name is not upper-cased here, so only a lower-case
-              ' ".es" is replaced.
-              My.Computer.Network.DownloadFile(NCOPlace & lcSQLrdr.Item("FILENM").ToString.Trim.Replace(".es", ".txt"), lcCurrFileName, "", "", False, 1000000, True)
+              ' The name asked for is the grid preview's: upper-cased, with ".ES" replaced by
+              ' ".txt", so "n25.es" and "N25.ES" both ask for "N25.txt".
+              My.Computer.Network.DownloadFile(NCOPlace & lcSQLrdr.Item("FILENM").ToString.ToUpper.Trim.Replace(".ES", ".txt"), lcCurrFileName, "", "", False, 1000000, True)
             Catch
               My.Computer.FileSystem.DeleteFile(lcCurrFileName)
               My.Computer.FileSystem.WriteAllText(lcSLIBDestPath & "\slib" & CmbFY.Text.Trim & ".txt", lcSQLrdr.Item("FILENM").ToString, True)

@@ -184,6 +184,11 @@ Partial Public Class ServCtgMast
     ''' </summary>
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
 
+        If TxtCatgName.Text.Trim = "" Then
+            MsgBox("Please enter Name !", MsgBoxStyle.Information) : TxtCatgName.Focus()
+            Exit Sub
+        End If
+
         Dim Cmd As New OleDb.OleDbCommand("UPDATE PAY SET [NAME] = ?,[EFILETEXT] = ?,[FROMDATE] = ?,[AMENT] = ?,[SRNOTIF] = ?,[CLAUSE65] = ?,[MHCODE] = ?,[SHCODE1] = ?,[SHCODE2] = ?,[SHCODE3] = ?," &
                                           "[ACCODE] = ?,[ACCODE1] = ?,[ACCODE2] = ?,[ACCODE3] = ?,[SCCD1] = ?,[SCCD2] = ?,[SCCD3] = ?,[SPCRTAVAIL] = ?,[STRATE] = ?,[ECRATE] = ?,[SHERATE] = ?," &
                                           "[C1] = ?,[C2] = ?,[C3] = ?,[C4] = ?,[C5] = ?,[PENACCD] = ?,[SBC] = ?,[KC] = ? WHERE TABID = ?", StructSM.con)

@@ -39,7 +39,7 @@ Partial Module SpecialRep
             sHtm = sHtm.Replace("?stxamt?", StructAss.dr("STAXAMT").ToString())
             sHtm = sHtm.Replace("?rfndamt?", StructAss.dr("RFNDAMT").ToString())
             sHtm = sHtm.Replace("?intamt?", StructAss.dr("INTRAMT").ToString())
-            sHtm = sHtm.Replace("?pnltamt?", StructAss.dr("ISSTXDEP").ToString())
+            sHtm = sHtm.Replace("?pnltamt?", StructAss.dr("PNLTAMT").ToString())
             sHtm = sHtm.Replace("?txblamt?", StructAss.dr("TXABLEAMT").ToString())
             sHtm = sHtm.Replace("?isdecord?", StructAss.dr("ISDECORD").ToString())
             sHtm = sHtm.Replace("?isstdep?", StructAss.dr("ISSTXDEP").ToString())

@@ -102,8 +102,7 @@ Partial Module XMLFile
                                 ' at 160 writes only groups whose element 0 is set.
                                 Case 25 To 31
                                     Dim GrpSerTotal As Double = 0
-                                    ' This sums every element, starting at 0. The older layout at
-                                    ' 209 adds only elements 1 to 6.
+                                    ' This sums every element, starting at 0.
                                     For b = 0 To Helparr(a).Length - 1 '' calculating group serial
                                         GrpSerTotal += Helparr(a)(b)
                                     Next b
@@ -264,16 +263,18 @@ Partial Module XMLFile
                         ReDim cArr(Helparr.Length - 2)
                         For a = 1 To Helparr.Length - 2
                             Erase IndArr
-                            Dim GrpSerTotal As Double
+                            Dim GrpSerTotal As Double = 0
                             Select Case a
                                 ' The older layout skips 9 to 13, so those cArr entries stay
                                 ' Nothing.
                                 Case 9 To 13
                                     Continue For
                                 Case 25 To 31
-                                    ' Only elements 1 to 6 are added, so each group array must
-                                    ' have at least 7 elements.
-                                    GrpSerTotal = Helparr(a)(1) + Helparr(a)(2) + Helparr(a)(3) + Helparr(a)(4) + Helparr(a)(5) + Helparr(a)(6)
+                                    ' Every element is added, as in the newer layout, so a
+                                    ' quarter's three months are summed as well as a half's six.
+                                    For b As Integer = 0 To Helparr(a).Length - 1
+                                        GrpSerTotal += Helparr(a)(b)
+                                    Next b
                                     If GrpSerTotal <> 0 Then
                                         Dim AdvTaxArr() = New Object() {0.0, 0.0, 0.0}
                                         IndArr = AdvTaxArr

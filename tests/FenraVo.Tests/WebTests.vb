@@ -8,7 +8,7 @@ Public Class WebTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
     ' A stand-in serving Files (URL without "http://", text) from a new folder.
-    Private Shared Sub Serve(ParamArray Files() As String)
+    Friend Shared Sub Serve(ParamArray Files() As String)
         Dim Folder As String = Path.Combine(TestTree.Root, "web")
         Directory.CreateDirectory(Folder)
         For i As Integer = 0 To Files.Length - 1 Step 2
@@ -41,7 +41,8 @@ Public Class WebTests
         For i As Integer = 1 To 3
             Tool.DBQuery(Tool.StructSM.con, "INSERT INTO NOTIF (TABID,FLAG,FYEAR,FILENM,NOTEFDATE) VALUES (" & 900 + i & ",1,'" & Yr & "','n" & i & ".es','2016040" & i & "')", False)
         Next
-        Serve("www.vendor.example/ncs/n1.txt", "first", "www.vendor.example/ncs/n2.txt", "second")
+        ' The server's names, as both the row's preview and the download ask for them: upper-cased, ".ES" as ".txt".
+        Serve("www.vendor.example/ncs/N1.txt", "first", "www.vendor.example/ncs/N2.txt", "second")
         N.Show() : Application.DoEvents()
         TestTree.Answering(Sub() N.btnDownload.PerformClick())
         Dim Dir As String = Tool.LanFilePath & "\STAXLIB\NOTIFICATION\" & Yr
