@@ -33,9 +33,18 @@ Partial Module Tool
         ' child before it is shown, its old window lingers on after it closes. So it becomes one once it has been
         ' shown: hidden meanwhile, so that its new window takes the focus, with the Load its new window raises held
         ' back, and below ServMDI's header, which lies over the MDI area.
-        AddHandler frm.Shown, Sub() frm.BeginInvoke(New MethodInvoker(
-            Sub()
+        Dim Make As MethodInvoker = Nothing
+        Make = Sub()
                 If frm.IsDisposed Then Exit Sub
+                ' A Load that asks something (InputBox) runs its box's messages, this one too, while the form's first
+                ' window is still being made; remade then, the form would keep that window's handle. It waits for it.
+                If GetType(Control).GetField("creator_thread", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm) Is Nothing Then
+                    Dim Wait As New Timer With {.Interval = 100, .Enabled = True}
+                    AddHandler Wait.Tick, Sub()
+                                              Wait.Dispose() : Make()
+                                          End Sub
+                    Exit Sub
+                End If
                 Dim Key As Object = GetType(Form).GetField("LoadEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
                 Dim Handlers As System.ComponentModel.EventHandlerList = GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
                 Dim Load As [Delegate] = Handlers(Key)
@@ -53,7 +62,8 @@ Partial Module Tool
                 Restack(frm)
                 ' Shown again as the active child, it is activated again (Mono raises no Activated for it then).
                 If Vis Then GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {EventArgs.Empty})
-            End Sub))
+            End Sub
+        AddHandler frm.Shown, Sub() frm.BeginInvoke(Make)
     End Sub
 
     ''' <summary>Enter moves the focus on to the next control in tab order.</summary>

@@ -43,4 +43,28 @@ Public Class MdiTests
         RemoveHandler Application.ThreadException, Catch_
         Assert.Empty(Raised)
     End Sub
+    ' The summary asks its questions inside PrintOpt's Load; once it is closed, the next screen still paints and takes keys.
+    <Fact> Sub AfterTheSummaryIsClosedTheNextScreenPaints()
+        TestTree.Start()
+        Dim Raised As New List(Of Exception)
+        Dim Catch_ As Threading.ThreadExceptionEventHandler = Sub(s, e) Raised.Add(e.Exception)
+        AddHandler Application.ThreadException, Catch_
+        TestTree.Answering(Sub() Open("rdSTaxSummary"))
+        Dim Summary As PrintOpt = Forms.PrintOpt
+        For i As Integer = 1 To 50
+            If Summary.IsMdiChild Then Exit For
+            Threading.Thread.Sleep(20) : Application.DoEvents()
+        Next
+        Assert.True(Summary.IsMdiChild)
+        For Each k In {Keys.Escape, Keys.Escape}
+            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.ServMDI, {New KeyEventArgs(k)})
+            Application.DoEvents()
+        Next
+        Assert.True(Summary.IsDisposed)
+        Assert.DoesNotContain(WindowOwners(), Function(c) c.IsDisposed OrElse c.FindForm() Is Summary)
+        Open("RdServCatg")
+        Forms.ServMDI.Refresh() : Application.DoEvents()
+        RemoveHandler Application.ThreadException, Catch_
+        Assert.Empty(Raised)
+    End Sub
 End Class
