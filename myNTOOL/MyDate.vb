@@ -22,6 +22,16 @@ Namespace Global.myNTOOL.imsTools.Mydate1
             TextMaskFormat = MaskFormat.IncludePromptAndLiterals
         End Sub
 
+        ''' <summary>Nothing clears the box, as on .NET (Mono's MaskedTextBox throws on it).</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = If(value, "")
+            End Set
+        End Property
+
         ''' <summary>yyyymmdd of DateStr (default: this box's text); "" when blank or not a date.</summary>
         Public Function SetDateInSaveFormat(Optional ByVal DateStr As String = Nothing) As String
             Return ToolModule.SetDateInSaveFormat(If(DateStr Is Nothing, Text, DateStr))

@@ -93,7 +93,7 @@ Namespace Global.myNTOOL.imsTools
         End Sub
 
         ''' <summary>F9: asks for a column of the list (DbFieldNames where given, else the visible columns) and a value, and
-        ''' shows only the rows whose value in that column starts with it; an empty value shows all rows again.</summary>
+        ''' shows only the rows whose value in that column starts with it; an empty value shows all rows again. The list then has the focus.</summary>
         Private Sub BtnQry_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnQry.Click
             Dim Flds As New List(Of String), Names As New List(Of String), Prompt As String = "Query on column:", No As Integer, Vl As String
             If DbFieldNames IsNot Nothing AndAlso DbFieldNames.Length > 0 Then
@@ -107,7 +107,7 @@ Namespace Global.myNTOOL.imsTools
                 Prompt &= vbCrLf & (i + 1) & "  " & Names(i)
             Next
             No = Val(InputBox(Prompt, "QUERY", "1"))
-            If No < 1 Or No > Flds.Count Then Exit Sub
+            If No < 1 Or No > Flds.Count Then Grid().Focus() : Exit Sub
             Vl = InputBox(Names(No - 1) & " starts with (empty: all rows)", "QUERY")
             Try
                 ' The list is the table SetDllGridFld binds; LIKE's wildcards in the value are taken as they are.
@@ -117,6 +117,7 @@ Namespace Global.myNTOOL.imsTools
             Catch
                 MsgBox(Err.Description, vbCritical)
             End Try
+            Grid().Focus()
         End Sub
     End Class
 End Namespace

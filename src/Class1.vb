@@ -25,7 +25,9 @@ Public Class Class1
         Next
         If Pages.Count = 0 Then Exit Sub
         If PrintOpt.View = 1 Then
-            PrintOpt.Preview.Document = pd : PrintOpt.Preview.ShowDialog()
+            ' Esc reaches Preview_KeyDown through the dialog's KeyPreview; Mono gives no focus back on closing, so VIEW takes it.
+            PrintOpt.Preview.Document = pd : PrintOpt.Preview.KeyPreview = True
+            PrintOpt.Preview.ShowDialog() : PrintOpt.BtnView.Focus()
         Else
             pd.Print()
         End If
@@ -43,5 +45,10 @@ Public Class Class1
         PgInd += 1
         e.HasMorePages = PgInd < Pages.Count
         If Not e.HasMorePages Then PgInd = 0
+    End Sub
+
+    ' The preview's status box takes the focus while the pages are drawn; the page view gets it back, so that keys reach the preview.
+    Private Sub pd_EndPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles pd.EndPrint
+        If PrintOpt.View = 1 Then PrintOpt.Preview.PrintPreviewControl.Focus()
     End Sub
 End Class

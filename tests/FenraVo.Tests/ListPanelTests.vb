@@ -19,13 +19,13 @@ Public Class ListPanelTests
     End Sub
 
     ' The start screen's option Rd, chosen as the start screen does.
-    Private Shared Function Opened(Of T As Form)(Rd As String) As T
+    Public Shared Function Opened(Of T As Form)(Rd As String) As T
         Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed() : Application.DoEvents()
         Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
     End Function
 
     ' Runs Action, answering the input boxes it asks with Answers, one by one.
-    Private Shared Sub Typing(Action As Action, ParamArray Answers() As String)
+    Public Shared Sub Typing(Action As Action, ParamArray Answers() As String)
         Dim Left As New Queue(Of String)(Answers)
         Using T As New Timer With {.Interval = 100}
             AddHandler T.Tick, Sub()
