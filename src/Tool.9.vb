@@ -50,7 +50,13 @@ Partial Module Tool
                 Dim Load As [Delegate] = Handlers(Key)
                 Handlers(Key) = Nothing
                 Dim Vis As Boolean = frm.Visible
-                frm.Hide() : frm.MdiParent = ServMDI : frm.Top = Math.Max(frm.Top, frm.Parent.PointToClient(ServMDI.lblRegNo.PointToScreen(New Point(0, ServMDI.lblRegNo.Height))).Y) : frm.Visible = Vis
+                ' Mono draws a caption on a child that takes from its client area: the child grows back to the area its
+                ' screen was laid out in, and ServMDI grows to hold it, as far as the screen allows.
+                Dim Client As Size = frm.ClientSize
+                frm.Hide() : frm.MdiParent = ServMDI : frm.Top = Math.Max(frm.Top, frm.Parent.PointToClient(ServMDI.lblRegNo.PointToScreen(New Point(0, ServMDI.lblRegNo.Height))).Y)
+                frm.Visible = Vis : frm.Size += Client - frm.ClientSize
+                Dim Over As Size = New Size(frm.Right, frm.Bottom) - frm.Parent.ClientSize, Area As Rectangle = Screen.FromControl(ServMDI).WorkingArea
+                ServMDI.Size = New Size(Math.Min(Area.Right - ServMDI.Left, ServMDI.Width + Math.Max(0, Over.Width)), Math.Min(Area.Bottom - ServMDI.Top, ServMDI.Height + Math.Max(0, Over.Height)))
                 Handlers(Key) = Load
                 ' Its controls' windows, made again one by one, each on top of the last: restacked as the controls stand.
                 Dim ZOrder As Reflection.MethodInfo = GetType(Control).GetMethod("UpdateChildrenZOrder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)

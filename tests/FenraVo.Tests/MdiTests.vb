@@ -67,4 +67,20 @@ Public Class MdiTests
         RemoveHandler Application.ThreadException, Catch_
         Assert.Empty(Raised)
     End Sub
+    ' A screen laid out larger than ServMDI (NOTIFICATION) and one whose child caption takes from its area (OUTPUT SERVICES'
+    ' list): their bottom buttons lie inside the screen and inside ServMDI's area.
+    <Fact> Sub BottomButtonsLieInsideTheScreenAndServMDI()
+        TestTree.Start()
+        Open("rdNotification")
+        Dim Notif As FrmNotif = Forms.FrmNotif
+        Dim Outs As FrmOutPut = Forms.FrmOutPut
+        Outs.Show() : Application.DoEvents()
+        Outs.CmbMonQtr.SelectedIndex = 0
+        Outs.BtnMonSel.PerformClick() : Application.DoEvents()
+        For Each Btn As Control In {Notif.BtnNew, Outs.BtnExit}
+            Dim Frm As Form = Btn.FindForm(), Area As Control = Frm.Parent, Where As Rectangle = Btn.RectangleToScreen(Btn.ClientRectangle)
+            Assert.True(Frm.RectangleToScreen(Frm.ClientRectangle).Contains(Where), Btn.Text)
+            Assert.True(Area.RectangleToScreen(Area.ClientRectangle).Contains(Where), Btn.Text)
+        Next
+    End Sub
 End Class
