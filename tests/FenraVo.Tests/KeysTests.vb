@@ -8,7 +8,7 @@ Public Class KeysTests
     ' The keys go to the focused control: after a query, and after a cancelled one, that is the list again.
     <Fact> Sub AfterAQueryTheListHasTheFocus()
         TestTree.Start()
-        Dim F As ServCtgMast = ListPanelTests.Opened(Of ServCtgMast)("RdServCatg")
+        Dim F As ServCtgMast = TestTree.Opened(Of ServCtgMast)("RdServCatg")
         ListPanelTests.Typing(Sub() F.BtnQry.PerformClick(), "1", "REST")
         Assert.True(F.DGrdLst.Focused)
         ListPanelTests.Typing(Sub() F.BtnQry.PerformClick(), "")
@@ -21,7 +21,7 @@ Public Class KeysTests
         TestTree.Start()
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO IDIST (TABID, [TYPE], [DATE], DOCNO) VALUES (1, 1, '20161005', 'D1')", False)
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO IDIST (TABID, [TYPE], [DATE], DOCNO) VALUES (2, 1, '20161107', 'D2')", False)
-        Dim F As FrmIPServD = ListPanelTests.Opened(Of FrmIPServD)("RdServRecvd")
+        Dim F As FrmIPServD = TestTree.Opened(Of FrmIPServD)("RdServRecvd")
         Assert.Equal({"D1", "D2"}, F.DGrdLst.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("DOCNO").Value))
         F.Close()
     End Sub

@@ -11,19 +11,6 @@ Public Class ListPanelTests
         GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
     End Sub
 
-    Private Shared Sub Check(c As Control, Rd As String)
-        For Each x As Control In c.Controls
-            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = (x.Name = Rd)
-            Check(x, Rd)
-        Next
-    End Sub
-
-    ' The start screen's option Rd, chosen as the start screen does.
-    Public Shared Function Opened(Of T As Form)(Rd As String) As T
-        Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed() : Application.DoEvents()
-        Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
-    End Function
-
     ' Runs Action, answering the input boxes it asks with Answers, one by one.
     Public Shared Sub Typing(Action As Action, ParamArray Answers() As String)
         Dim Left As New Queue(Of String)(Answers)
@@ -47,7 +34,7 @@ Public Class ListPanelTests
             Cmd.Parameters.AddWithValue("?", 9000 + i) : Cmd.Parameters.AddWithValue("?", Mark & " COLLECTORATE " & i) : Cmd.Parameters.AddWithValue("?", "CC0" & i)
             Cmd.ExecuteNonQuery()
         Next
-        Dim F As STaxMast = Opened(Of STaxMast)("RdCollectorate")
+        Dim F As STaxMast = TestTree.Opened(Of STaxMast)("RdCollectorate")
         Key(F, Keys.F8)
         Dim Txt As String = PrintQueueTests.PdfText(Since, Mark)
         Assert.Matches("NAME\s+CODE\s+ADDRESS\s+JURISDICTIONS", Txt)
@@ -58,7 +45,7 @@ Public Class ListPanelTests
 
     <Fact> Sub F9ShowsTheCategoriesThatStartWithTheValueThenAllAgain()
         TestTree.Start()
-        Dim F As ServCtgMast = Opened(Of ServCtgMast)("RdServCatg"), All As Integer = F.DGrdLst.Rows.Count
+        Dim F As ServCtgMast = TestTree.Opened(Of ServCtgMast)("RdServCatg"), All As Integer = F.DGrdLst.Rows.Count
         Typing(Sub() Key(F, Keys.F9), "1", "REST")
         Assert.Equal({"RESTAURANT SERVICE"}, F.DGrdLst.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("NAME").Value.ToString))
         Typing(Sub() Key(F, Keys.F9), "1", "")

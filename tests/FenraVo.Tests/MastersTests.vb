@@ -15,25 +15,13 @@ Public Class MastersTests
         c.GetType().GetMethod("OnClick", NP).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    Private Shared Sub Check(c As Control, Rd As String)
-        For Each x As Control In c.Controls
-            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = (x.Name = Rd)
-            Check(x, Rd)
-        Next
-    End Sub
-
-    Private Shared Function Opened(Of T As Form)(Rd As String) As T
-        Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed() : Application.DoEvents()
-        Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
-    End Function
-
     <Fact> Sub BankPickedFillsItsCodeAndName()
         TestTree.Start()
         Dim Bank As New Tool.myDatabase()
         Bank.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Tool.DATAPATH & "\BANKMASTER.mdb")
         Tool.DBQuery(Bank.con, "INSERT INTO BSRCODE (BANKCODE,BANKNAME,BRANCH,ADDRESS) VALUES ('0510308','STATE BANK','FORT','MUMBAI')", False)
         Bank.con.Close()
-        Dim F As STaxMast = Opened(Of STaxMast)("RdBanks")
+        Dim F As STaxMast = TestTree.Opened(Of STaxMast)("RdBanks")
         Key(F, Keys.F2) : Click(F.btnbankhelp) : Application.DoEvents()
         Key(F, Keys.F10)
         Assert.Equal({"0510308", "STATE BANK"}, {F.TxtCode.Text, F.TxtName.Text})
@@ -42,7 +30,7 @@ Public Class MastersTests
 
     <Fact> Sub AddStaysOnAfterOneCategoryIsAdded()
         TestTree.Start()
-        Dim F As CompMast = Opened(Of CompMast)("RdAssessee")
+        Dim F As CompMast = TestTree.Opened(Of CompMast)("RdAssessee")
         Click(F.btnSrvAdd) : Click(F.btnServSave)
         Assert.True(F.btnSrvAdd.Enabled)
         F.Close()

@@ -6,13 +6,6 @@ Imports System.Drawing
 Public Class MdiTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
-    Private Shared Sub Open(Rd As String)
-        For Each x As RadioButton In Forms.FrmMain.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of RadioButton)()
-            x.Checked = (x.Name = Rd)
-        Next
-        Forms.FrmMain.GoProceed() : Application.DoEvents()
-    End Sub
-
     ' The controls that own a window Mono still sends input to.
     Private Shared Function WindowOwners() As IEnumerable(Of Control)
         Dim Table As Hashtable = GetType(NativeWindow).GetField("window_collection", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
@@ -27,14 +20,14 @@ Public Class MdiTests
         Dim Raised As New List(Of Exception)
         Dim Catch_ As Threading.ThreadExceptionEventHandler = Sub(s, e) Raised.Add(e.Exception)
         AddHandler Application.ThreadException, Catch_
-        Open("RdServRate")
+        TestTree.Choose("RdServRate")
         Dim First As ServRateMast = Forms.ServMDI.MdiChildren.OfType(Of ServRateMast).Single()
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.ServMDI, {New KeyEventArgs(Keys.Escape)})
         Application.DoEvents()
         Assert.True(First.IsDisposed)
         Dim Loads As Integer = 0
         AddHandler Forms.ServRateMast.Load, Sub() Loads += 1
-        Open("RdIntRate")
+        TestTree.Choose("RdIntRate")
         Dim Second As ServRateMast = Forms.ServMDI.MdiChildren.OfType(Of ServRateMast).Single()
         Assert.Equal("INTEREST RATE", Second.LblTitle.Text)
         Assert.Equal(1, Loads)
@@ -49,7 +42,7 @@ Public Class MdiTests
         Dim Raised As New List(Of Exception)
         Dim Catch_ As Threading.ThreadExceptionEventHandler = Sub(s, e) Raised.Add(e.Exception)
         AddHandler Application.ThreadException, Catch_
-        TestTree.Answering(Sub() Open("rdSTaxSummary"))
+        TestTree.Answering(Sub() TestTree.Choose("rdSTaxSummary"))
         Dim Summary As PrintOpt = Forms.PrintOpt
         For i As Integer = 1 To 50
             If Summary.IsMdiChild Then Exit For
@@ -62,7 +55,7 @@ Public Class MdiTests
         Next
         Assert.True(Summary.IsDisposed)
         Assert.DoesNotContain(WindowOwners(), Function(c) c.IsDisposed OrElse c.FindForm() Is Summary)
-        Open("RdServCatg")
+        TestTree.Choose("RdServCatg")
         Forms.ServMDI.Refresh() : Application.DoEvents()
         RemoveHandler Application.ThreadException, Catch_
         Assert.Empty(Raised)
@@ -71,7 +64,7 @@ Public Class MdiTests
     ' list): their bottom buttons lie inside the screen and inside ServMDI's area.
     <Fact> Sub BottomButtonsLieInsideTheScreenAndServMDI()
         TestTree.Start()
-        Open("rdNotification")
+        TestTree.Choose("rdNotification")
         Dim Notif As FrmNotif = Forms.FrmNotif
         Dim Outs As FrmOutPut = Forms.FrmOutPut
         Outs.Show() : Application.DoEvents()

@@ -6,13 +6,6 @@ Imports System.Reflection
 Public Class ReturnTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
-    Private Shared Sub Open(Rd As String)
-        For Each x As RadioButton In Forms.FrmMain.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control).Concat({c})).OfType(Of RadioButton)()
-            x.Checked = (x.Name = Rd)
-        Next
-        Forms.FrmMain.GoProceed() : Application.DoEvents()
-    End Sub
-
     Private Shared Sub Fire(c As Control, ev As String, Optional a As EventArgs = Nothing)
         a = If(a, EventArgs.Empty)
         c.GetType().GetMethod("On" & ev, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {a.GetType()}, Nothing).Invoke(c, {a})
@@ -20,7 +13,7 @@ Public Class ReturnTests
 
     ' e-RETURN ST-3, Direct XML answered Yes: PrintOpt opens and writes the return's XML (Tool.XMLLocation).
     Private Shared Function DirectXml() As PrintOpt
-        Open("RdeRetST3")
+        TestTree.Choose("RdeRetST3")
         Assert.Equal(1, TestTree.Answering(Sub() Fire(Forms.FrmPrntDet.BtnXMLFile, "Click"), DialogResult.Yes))
         Assert.True(File.Exists(Tool.XMLLocation))
         Return Forms.PrintOpt
@@ -38,7 +31,7 @@ Public Class ReturnTests
     <Fact> Sub PreValidationOpensAndItsEditOpensTheScreen()
         TestTree.Start()
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO SRET (TABID, HALF) VALUES (1, 1)", False)
-        TestTree.Answering(Sub() Open("rdPreValidate"))
+        TestTree.Answering(Sub() TestTree.Choose("rdPreValidate"))
         Dim V As FrmPreValid = Forms.FrmPreValid
         Assert.False(V.dg.Columns("FormId").Visible Or V.dg.Columns("pTabid").Visible)
         Dim Row As Integer = V.dg.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("fieldnm").Value = "Place of Return").Index
@@ -49,7 +42,7 @@ Public Class ReturnTests
     ' The demo assessee has no premises code and no verifier: pre-validation lists both.
     <Fact> Sub PreValidationListsTheAssesseesMissingDetails()
         TestTree.Start()
-        TestTree.Answering(Sub() Open("rdPreValidate"))
+        TestTree.Answering(Sub() TestTree.Choose("rdPreValidate"))
         Dim Names = Forms.FrmPreValid.dg.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("fieldnm").Value))
         Assert.Contains("Premises Code Number", Names)
         Assert.Contains("Verification Person Name", Names)
@@ -70,7 +63,7 @@ Public Class ReturnTests
         F.Close() : Application.DoEvents()
         DirectXml().Close()
         Assert.DoesNotContain("RECEPIENT>", File.ReadAllText(Tool.XMLLocation))
-        Open("rdXmlImp")
+        TestTree.Choose("rdXmlImp")
         Dim X As XmlImport = Forms.XmlImport
         X.dg.Rows.Add(False, Tool.XMLLocation)
         X.OptUpdtData.Checked = True : X.BtnImport.Enabled = True

@@ -17,19 +17,6 @@ Public Class ScreenJoinTests
         c.GetType().GetMethod("On" & ev, NP, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    Private Shared Sub Check(c As Control, Rd As String)
-        For Each x As Control In c.Controls
-            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = (x.Name = Rd)
-            Check(x, Rd)
-        Next
-    End Sub
-
-    ' The start screen's option Rd, chosen as the start screen does.
-    Private Shared Function Opened(Of T As Form)(Rd As String) As T
-        Check(Forms.FrmMain, Rd) : Forms.FrmMain.GoProceed() : Application.DoEvents()
-        Return Forms.ServMDI.MdiChildren.OfType(Of T).First()
-    End Function
-
     ' The assessee's one service, April's output tax 1500 and input credit 400.
     Private Shared Function MonthWithData() As Integer
         TestTree.Start()
@@ -38,18 +25,18 @@ Public Class ScreenJoinTests
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERVTYPE,SERV,NETRCV,STPAY,TPAY) VALUES (1,1,1," & MonthWithData & ",10000,1500,1500)", False)
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CRED (TABID,[MONTH],[INPUT],CTOT) VALUES (1,1,400,400)", False)
         Tool.UpdtDBNullField(Tool.StructAss.con, "OPUT") : Tool.UpdtDBNullField(Tool.StructAss.con, "CRED")
-        Check(Forms.FrmMain, "RdeRetST3")
+        TestTree.Check(Forms.FrmMain, "RdeRetST3")
     End Function
 
     ' The return for April-September, as F2 on the e-return screen starts it.
     Private Shared Function NewReturn() As FrmPrntDet
-        NewReturn = Opened(Of FrmPrntDet)("RdeRetST3")
+        NewReturn = TestTree.Opened(Of FrmPrntDet)("RdeRetST3")
         NewReturn.CmbHalf.SelectedIndex = 0 : NewReturn.TxtPlace.Text = "CHENNAI" : NewReturn.TxtRetDate.Text = "20/10/2016"
     End Function
 
     <Fact> Sub CategoryAddedIsReadBack()
         TestTree.Start()
-        Dim F As ServCtgMast = Opened(Of ServCtgMast)("RdServCatg")
+        Dim F As ServCtgMast = TestTree.Opened(Of ServCtgMast)("RdServCatg")
         Key(F, Keys.F2)
         F.TxtCatgName.Text = "TEST SERVICE" : F.TxtSec65.Text = "(zzzq)" : F.TxtEffDate.Text = "01/06/2016" : F.TxtAbatmt.Text = "30"
         Key(F, Keys.F10)
@@ -62,7 +49,7 @@ Public Class ScreenJoinTests
 
     <Fact> Sub AssesseeSavedIsShownByTheStartScreen()
         TestTree.Start()
-        Dim F As CompMast = Opened(Of CompMast)("RdAssessee")
+        Dim F As CompMast = TestTree.Opened(Of CompMast)("RdAssessee")
         F.TxtCompNm.Text = "SAVED NAME PVT LTD" : F.TxtSTaxReg.Text = "AAAPL1234CSD009"
         Key(F, Keys.F10)
         Assert.True(F.IsDisposed)
@@ -71,7 +58,7 @@ Public Class ScreenJoinTests
 
     <Fact> Sub InputInvoiceGivesTheMonthsCenvatCredit()
         TestTree.Start()
-        Dim F As FrmCenVat = Opened(Of FrmCenVat)("RdCenVat")
+        Dim F As FrmCenVat = TestTree.Opened(Of FrmCenVat)("RdCenVat")
         F.CmbMonQtr.SelectedIndex = 0 : Key(F, Keys.F5)
         Fire(F.BtnInput, "Click") : Application.DoEvents()
         Dim I As FrmIPutCrdt = Forms.FrmIPutCrdt
@@ -131,7 +118,7 @@ Public Class ScreenJoinTests
         Dim Svc As Integer = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY", False)), Csv As String = Path.GetTempFileName() & ".csv"
         File.WriteAllLines(Csv, {",,,,,,,,2016-17,,APRIL", "Date,Party", "12/04/2016,STEEL TRADERS,REG1,STEEL,,12/04/2016,10000,1500,0,0,1500,Inputs", ",,,,",
                                  "", "", "", "", "", ",,,,,,,,,,,,,,,,,,STEEL," & Svc})
-        Dim F As FrmImport = Opened(Of FrmImport)("rdXlsImp")
+        Dim F As FrmImport = TestTree.Opened(Of FrmImport)("rdXlsImp")
         F.TxtImpPath.Text = Csv
         TestTree.Answering(Sub() Key(F, Keys.F5))
         Assert.Equal(1.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM IPUT WHERE ENTFLG = 1", False)))

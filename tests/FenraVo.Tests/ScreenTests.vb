@@ -10,18 +10,9 @@ Public Class ScreenTests
         GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
     End Sub
 
-    Private Shared Sub Check(ByVal c As Control, ByVal Rd As String)
-        For Each x As Control In c.Controls
-            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = String.Equals(x.Name, Rd, StringComparison.OrdinalIgnoreCase)
-            Check(x, Rd)
-        Next
-    End Sub
-
     ' The start screen's option Rd, chosen as the start screen does; the screen it opens must show inside ServMDI.
     Private Shared Function Opened(Of T As Form)(ByVal Rd As String) As T
-        Dim M As FrmMain = FenraVo.My.MyProject.Forms.FrmMain
-        Check(M, Rd) : M.GoProceed() : Application.DoEvents()
-        Opened = FenraVo.My.MyProject.Forms.ServMDI.MdiChildren.OfType(Of T).First()
+        Opened = TestTree.Opened(Of T)(Rd)
         Assert.True(Opened.Visible)
     End Function
 

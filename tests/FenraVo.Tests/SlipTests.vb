@@ -17,15 +17,6 @@ Public Class SlipTests
         c.GetType().GetMethod("On" & ev, NP, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ' The start screen's option Rd, chosen as the start screen does.
-    Private Shared Sub Open(c As Control, Rd As String)
-        For Each x As Control In c.Controls
-            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = (x.Name = Rd)
-            Open(x, Rd)
-        Next
-        If c Is Forms.FrmMain Then Forms.FrmMain.GoProceed() : Application.DoEvents()
-    End Sub
-
     ' Output of 100000 in April and 50000 in May, then e-RETURN's direct XML for the first period: April-June when started
     ' on "3 2013" (FY 2012-13, the older layout with three months), April-September when started on "3 2012" (its six).
     <Fact> Sub AprilToJune2012XmlHoldsTheOutput()
@@ -40,7 +31,7 @@ Public Class SlipTests
                 Fire(F.BtnSave, "Click") : Fire(F.BtnSave, "Click")
             Next
             F.Close() : Application.DoEvents()
-            Open(Forms.FrmMain, "RdeRetST3")
+            TestTree.Choose("RdeRetST3")
             Assert.Equal(1, TestTree.Answering(Sub() Fire(Forms.FrmPrntDet.BtnXMLFile, "Click"), DialogResult.Yes))
             Forms.PrintOpt.Close()
             Dim Xml As String = File.ReadAllText(Tool.XMLLocation)
@@ -65,7 +56,7 @@ Public Class SlipTests
     ' A notification typed on NOTIFICATION with file name n25.es, which the box holds as N25.ES: Download fetches it.
     <Fact> Sub TypedNotificationIsDownloaded()
         TestTree.Start()
-        Open(Forms.FrmMain, "rdNotification")
+        TestTree.Choose("rdNotification")
         Dim N As FrmNotif = Forms.FrmNotif
         Key(N, Keys.F2)
         N.TxtNotifNo.Text = "25/2012-ST" : N.TxtFileName.Text = "N25.ES"
@@ -79,7 +70,7 @@ Public Class SlipTests
     ' SERVICE CATEGORY, F2 and F10 with the name empty: a message, the entry stays open, no PAY row is added.
     <Fact> Sub NamelessCategoryIsRefused()
         TestTree.Start()
-        Open(Forms.FrmMain, "RdServCatg")
+        TestTree.Choose("RdServCatg")
         Dim F As ServCtgMast = Forms.ServMDI.MdiChildren.OfType(Of ServCtgMast).First()
         Dim Rows As Object = Tool.GetValue(Tool.StructSM.con, "SELECT COUNT(*) FROM PAY", False)
         Key(F, Keys.F2)

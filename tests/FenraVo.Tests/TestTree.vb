@@ -39,6 +39,26 @@ Public Module TestTree
         Return Count
     End Function
 
+    ' The start screen's option Rd, chosen as the start screen does: its radio checked, then GoProceed.
+    Public Sub Choose(ByVal Rd As String)
+        Check(FenraVo.My.MyProject.Forms.FrmMain, Rd)
+        FenraVo.My.MyProject.Forms.FrmMain.GoProceed() : Application.DoEvents()
+    End Sub
+
+    ' The screen that the start screen's option Rd opens in ServMDI.
+    Public Function Opened(Of T As Form)(ByVal Rd As String) As T
+        Choose(Rd)
+        Return FenraVo.My.MyProject.Forms.ServMDI.MdiChildren.OfType(Of T).First()
+    End Function
+
+    ' Checks the radio named Rd among c's controls, at any depth, and clears the others.
+    Public Sub Check(ByVal c As Control, ByVal Rd As String)
+        For Each x As Control In c.Controls
+            If TypeOf x Is RadioButton Then CType(x, RadioButton).Checked = (x.Name = Rd)
+            Check(x, Rd)
+        Next
+    End Sub
+
     ' The forms are default instances (My.Forms): each test starts with new ones, as a new start of the program does.
     Public Sub CloseForms()
         For Each f As FieldInfo In GetType(FenraVo.My.MyProject.MyForms).GetFields(BindingFlags.Public Or BindingFlags.Instance)
