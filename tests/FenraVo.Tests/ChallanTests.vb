@@ -8,14 +8,6 @@ Public Class ChallanTests
     Private F As FrmChalDet, R As FrmRule6Chl
 
     ' A key pressed on the form (KeyPreview), as the form's KeyDown handler gets it.
-    Private Shared Sub Key(f As Form, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(k)})
-    End Sub
-
-    Private Shared Sub Fire(c As Control, ev As String)
-        c.GetType().GetMethod("On" & ev, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ' A new challan for the first period of the assessee's only service, typed in: BSR code, date and serial (from
     ' which the challan number is built), 1000 tax and 20 cess in cash.
     Private Sub NewChallan()
@@ -25,17 +17,17 @@ Public Class ChallanTests
         F = FenraVo.My.MyProject.Forms.FrmChalDet
         F.Show()
         F.CmbMonQtr.SelectedIndex = 0
-        Key(F, Keys.F5)
+        TestTree.Key(F, Keys.F5)
         F.CmbChlServ.SelectedIndex = 0
-        F.TxtBSRCd.Text = "0510308" : Fire(F.TxtBSRCd, "Leave")
-        F.TxtChlDate.Text = "05/05/" & Tool.FinYear : Fire(F.TxtChlDate, "Leave")
-        F.TxtChlNo1.Text = "123" : Fire(F.TxtChlNo1, "Leave")
+        F.TxtBSRCd.Text = "0510308" : TestTree.Fire(F.TxtBSRCd, "Leave")
+        F.TxtChlDate.Text = "05/05/" & Tool.FinYear : TestTree.Fire(F.TxtChlDate, "Leave")
+        F.TxtChlNo1.Text = "123" : TestTree.Fire(F.TxtChlNo1, "Leave")
         F.TxtChlTxCash.Text = "1000" : F.TxtChlEduCash.Text = "20"
     End Sub
 
     <Fact> Public Sub ChallanSavedWithF10IsListedAndStored()
         NewChallan()
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Dim No As String = "05103080505" & Tool.FinYear & "00123"
         Assert.True(F.PnlDGrd.Visible)
         Assert.Equal(No, F.DGrdLst.Rows(0).Cells("CHALNO").Value)
@@ -50,43 +42,43 @@ Public Class ChallanTests
     <Fact> Public Sub TaxPayableViewShowsTheAmountDue()
         NewChallan()
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,STPAY,TCESS,HSECESS,CESS,KCCESS,TADJ) VALUES (1,1," & Tool.SCatgArr(1) & ",1530,1500,30,0,0,0,0)", False)
-        Key(F, Keys.F10)
-        Key(F, Keys.F2)
+        TestTree.Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F2)
         F.CmbChlServ.SelectedIndex = 0
         F.TxtChlDate.Text = "05/05/" & Tool.FinYear
-        Key(F, Keys.F5)
+        TestTree.Key(F, Keys.F5)
         Assert.True(F.PnlViewState.Visible)
         Assert.Matches("Tax Payable +1530[\s\S]*1020 +0 +510", F.RtbView.Text)
-        Fire(F.Button2, "Click")
+        TestTree.Fire(F.Button2, "Click")
         Assert.True(F.PnlEntr.Visible)
         Assert.Equal({500.0, 10.0}, {Val(F.TxtChlTxCash.Text), Val(F.TxtChlEduCash.Text)})
     End Sub
 
     <Fact> Public Sub Rule63EntryIsSavedForTheChallanAndTotalledIntoIt()
         NewChallan()
-        Fire(F.BtnRule63, "Click")
+        TestTree.Fire(F.BtnRule63, "Click")
         R = FenraVo.My.MyProject.Forms.FrmRule6Chl
         Assert.False(F.Enabled)
         R.TxtICrdDate.Text = "10/05/" & Tool.FinYear : R.TxtIDocNo.Text = "B1" : R.CmbIPName.Text = "PARTY"
-        R.TxtIBillVal.Text = "10000" : R.TxtSRate.Text = "15" : R.txtKCCRate.Text = "0.5" : Fire(R.TxtSRate, "LostFocus")
-        Key(R, Keys.F10)
+        R.TxtIBillVal.Text = "10000" : R.TxtSRate.Text = "15" : R.txtKCCRate.Text = "0.5" : TestTree.Fire(R.TxtSRate, "LostFocus")
+        TestTree.Key(R, Keys.F10)
         Assert.Equal(1, R.DGrdLst.Rows.Count)
         Dim E() As Object = Tool.GetValue(Tool.StructAss.con, "SELECT ENTFLG,CHALID,TAXVAL,[MONTH] FROM RULE6CHL", False)
         Assert.Equal({CDbl(FrmRule6Chl.RULE63), Val(Tool.GetValue(Tool.StructAss.con, "SELECT TABID FROM CHAL", False)), 1500.0, 1.0}, E.Select(Function(x) CDbl(Val(x))))
-        Key(R, Keys.F3) : Key(R, Keys.F10) ' modified and saved again, the entry keeps its KKC
+        TestTree.Key(R, Keys.F3) : TestTree.Key(R, Keys.F10) ' modified and saved again, the entry keeps its KKC
         ' Mono makes the window of a form that joins ServMDI in its Load only when messages are pumped; without it Close
         ' would dispose the form without FormClosing.
         Dim H As IntPtr = R.Handle
-        Key(R, Keys.F10)
+        TestTree.Key(R, Keys.F10)
         Assert.True(R.IsDisposed And F.Enabled)
         Assert.Equal({1500.0, 50.0}, {Val(F.TxtChlTxR63.Text), Val(F.TxtChlKCCR63.Text)})
     End Sub
 
     <Fact> Public Sub PdfChallanHoldsTheChallanFigures()
         NewChallan()
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Tool.Acrobat = "/bin/true"
-        Fire(F.btnPDF, "Click")
+        TestTree.Fire(F.btnPDF, "Click")
         Dim Pdf As New iTextSharp.text.pdf.PdfReader(CStr(Tool.ASSPATH & "\C" & Tool.FinYear & "_" & Tool.AssId & "_" & Tool.AssPAN & ".pdf"))
         Dim S As String = Text.Encoding.GetEncoding(1252).GetString(Pdf.GetPageContent(1))
         Pdf.Close()

@@ -8,22 +8,14 @@ Public Class FiguresTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
     Private F As FrmChalDet
 
-    Private Shared Sub Key(f As Form, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
-    End Sub
-
-    Private Shared Sub Fire(c As Control, ev As String)
-        c.GetType().GetMethod("On" & ev, NP, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ' A new challan of April for the assessee's only service, dated Dt.
     Private Sub NewChallan(Dt As String)
         F = Forms.FrmChalDet
         F.Show()
         F.CmbMonQtr.SelectedIndex = 0
-        Key(F, Keys.F5)
+        TestTree.Key(F, Keys.F5)
         F.CmbChlServ.SelectedIndex = 0
-        F.TxtChlDate.Text = Dt : Fire(F.TxtChlDate, "Leave")
+        F.TxtChlDate.Text = Dt : TestTree.Fire(F.TxtChlDate, "Leave")
     End Sub
 
     ' April's tax 16800 (ST 16200, SBC 600), due 05/05/2016 and paid 20/05/2016: 8 days at 18% to 13/05, then 7 at 15%.
@@ -33,7 +25,7 @@ Public Class FiguresTests
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,STPAY,TCESS,HSECESS,CESS,KCCESS,TADJ) VALUES (1,1," & Tool.SCatgArr(1) & ",16800,16200,0,0,600,0,0)", False)
         NewChallan("20/05/2016")
         Assert.Equal("05/05/2016", F.TxtChlDueDt.Text)
-        Key(F, Keys.F5)
+        TestTree.Key(F, Keys.F5)
         Assert.Matches("Interest on +16800 +116 \(ST: +111 EC: +0 SHE: +0 SBC: +5 KKC: +0\)", F.RtbView.Text)
     End Sub
 
@@ -42,21 +34,21 @@ Public Class FiguresTests
         TestTree.Start()
         Tool.SCatgArr = New Object() {0, Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))}
         NewChallan("05/05/2016")
-        F.TxtBSRCd.Text = "0510308" : Fire(F.TxtBSRCd, "Leave")
-        F.TxtChlNo1.Text = "123" : Fire(F.TxtChlNo1, "Leave")
+        F.TxtBSRCd.Text = "0510308" : TestTree.Fire(F.TxtBSRCd, "Leave")
+        F.TxtChlNo1.Text = "123" : TestTree.Fire(F.TxtChlNo1, "Leave")
         Dim Btn() As Button = {F.BtnRule63, F.BtnRule64A}, Bill() As String = {"15000", "8000"}
         For I As Integer = 0 To 1
-            Fire(Btn(I), "Click")
+            TestTree.Fire(Btn(I), "Click")
             Dim R As FrmRule6Chl = Forms.FrmRule6Chl
             R.TxtICrdDate.Text = "10/05/2016" : R.TxtIDocNo.Text = "B1" : R.CmbIPName.Text = "PARTY"
-            R.TxtIBillVal.Text = Bill(I) : R.TxtSRate.Text = "15" : R.TxtCCEssRate.Text = "0.5" : Fire(R.TxtSRate, "LostFocus")
-            Key(R, Keys.F10)
+            R.TxtIBillVal.Text = Bill(I) : R.TxtSRate.Text = "15" : R.TxtCCEssRate.Text = "0.5" : TestTree.Fire(R.TxtSRate, "LostFocus")
+            TestTree.Key(R, Keys.F10)
             Dim H As IntPtr = R.Handle ' as in ChallanTests: the window must exist for Close to raise FormClosing
-            Key(R, Keys.F10)
+            TestTree.Key(R, Keys.F10)
             Assert.True(R.IsDisposed)
         Next
         Assert.Equal({75.0, 40.0}, {Val(F.TxtChlCCR63.Text), Val(F.TxtChlCCR64a.Text)})
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Assert.Equal({75.0, 40.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT CC63,CC63A FROM CHAL", False), Object()).Select(Function(x) CDbl(Val(x))))
     End Sub
 
@@ -72,7 +64,7 @@ Public Class FiguresTests
         For Each M In Shown
             M.Key.PerformClick() : Application.DoEvents()
             Dim A As FrmASTR1 = Forms.FrmASTR1
-            Key(A, Keys.F2)
+            TestTree.Key(A, Keys.F2)
             Assert.True(A.PnlFSTEnt.Visible)
             Assert.Equal(M.Value, String.Join(" ", Fields.Where(Function(n) CType(GetType(FrmASTR1).GetProperty(n, NP Or BindingFlags.Public).GetValue(A), Control).Visible)))
             A.Close()

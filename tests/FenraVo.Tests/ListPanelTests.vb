@@ -7,10 +7,6 @@ Public Class ListPanelTests
     Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
-    Private Shared Sub Key(f As Form, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
-    End Sub
-
     ' Runs Action, answering the input boxes it asks with Answers, one by one.
     Public Shared Sub Typing(Action As Action, ParamArray Answers() As String)
         Dim Left As New Queue(Of String)(Answers)
@@ -35,7 +31,7 @@ Public Class ListPanelTests
             Cmd.ExecuteNonQuery()
         Next
         Dim F As STaxMast = TestTree.Opened(Of STaxMast)("RdCollectorate")
-        Key(F, Keys.F8)
+        TestTree.Key(F, Keys.F8)
         Dim Txt As String = PrintQueueTests.PdfText(Since, Mark)
         Assert.Matches("NAME\s+CODE\s+ADDRESS\s+JURISDICTIONS", Txt)
         Assert.Matches(Mark & " COLLECTORATE 1\s+CC01", Txt)
@@ -46,9 +42,9 @@ Public Class ListPanelTests
     <Fact> Sub F9ShowsTheCategoriesThatStartWithTheValueThenAllAgain()
         TestTree.Start()
         Dim F As ServCtgMast = TestTree.Opened(Of ServCtgMast)("RdServCatg"), All As Integer = F.DGrdLst.Rows.Count
-        Typing(Sub() Key(F, Keys.F9), "1", "REST")
+        Typing(Sub() TestTree.Key(F, Keys.F9), "1", "REST")
         Assert.Equal({"RESTAURANT SERVICE"}, F.DGrdLst.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("NAME").Value.ToString))
-        Typing(Sub() Key(F, Keys.F9), "1", "")
+        Typing(Sub() TestTree.Key(F, Keys.F9), "1", "")
         Assert.Equal(All, F.DGrdLst.Rows.Count)
         Assert.True(All > 1)
         F.Close()

@@ -7,10 +7,6 @@ Public Class MastersTests
     Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
-    Private Shared Sub Key(f As Form, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
-    End Sub
-
     Private Shared Sub Click(c As Control)
         c.GetType().GetMethod("OnClick", NP).Invoke(c, {EventArgs.Empty})
     End Sub
@@ -22,8 +18,8 @@ Public Class MastersTests
         Tool.DBQuery(Bank.con, "INSERT INTO BSRCODE (BANKCODE,BANKNAME,BRANCH,ADDRESS) VALUES ('0510308','STATE BANK','FORT','MUMBAI')", False)
         Bank.con.Close()
         Dim F As STaxMast = TestTree.Opened(Of STaxMast)("RdBanks")
-        Key(F, Keys.F2) : Click(F.btnbankhelp) : Application.DoEvents()
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F2) : Click(F.btnbankhelp) : Application.DoEvents()
+        TestTree.Key(F, Keys.F10)
         Assert.Equal({"0510308", "STATE BANK"}, {F.TxtCode.Text, F.TxtName.Text})
         F.Close()
     End Sub
@@ -40,7 +36,7 @@ Public Class MastersTests
         TestTree.Start()
         Dim Serv As Object() = Tool.GetValue(Tool.StructSM.con, "SELECT TABID,NAME FROM PAY ORDER BY TABID", False)
         Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,[MONTH],CHALDATE,CHALNO,SERV,CTYPE) VALUES (1,1,'20160406','1'," & Serv(0) & ",1)", False)
-        Key(Forms.FrmMain, Keys.Alt Or Keys.D) : Application.DoEvents()
+        TestTree.Key(Forms.FrmMain, Keys.Alt Or Keys.D) : Application.DoEvents()
         Assert.Equal(Serv(1).ToString, Forms.FrmRectify.DGrdLst("SERVNAME", 0).Value.ToString)
         Forms.FrmRectify.Close()
     End Sub

@@ -5,11 +5,6 @@ Public Class OutputTests
     Private F As FrmOutPut, E As FrmOPutEnt, Svc As Integer
 
     ' Raises a control's event (Click, Leave, LostFocus, FormClosing) as Windows would, so the form's Handles clauses run.
-    Private Shared Sub Fire(c As Control, ev As String, Optional a As EventArgs = Nothing)
-        a = If(a, EventArgs.Empty)
-        c.GetType().GetMethod("On" & ev, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {a.GetType()}, Nothing).Invoke(c, {a})
-    End Sub
-
     ' A new entry for April of a service whose name a CSV line can carry (made the assessee's only category).
     Private Sub NewEntry()
         TestTree.Start()
@@ -18,20 +13,20 @@ Public Class OutputTests
         F = FenraVo.My.MyProject.Forms.FrmOutPut
         F.Show()
         F.CmbMonQtr.SelectedIndex = 0
-        Fire(F.BtnMonSel, "Click")
+        TestTree.Fire(F.BtnMonSel, "Click")
         F.CmbOServLst.SelectedIndex = 0
     End Sub
 
     ' F10 twice (service detail, then tax charged), then the month's OPUT row.
     Private Function SaveAndRead(Cols As String) As Object()
-        Fire(F.BtnSave, "Click")
+        TestTree.Fire(F.BtnSave, "Click")
         Assert.True(F.PnlOTaxChrgd.Visible)
-        Fire(F.BtnSave, "Click")
+        TestTree.Fire(F.BtnSave, "Click")
         Return Tool.GetValue(Tool.StructAss.con, "SELECT " & Cols & ",TABID FROM OPUT WHERE [MONTH] = 1", False)
     End Function
 
     Private Sub OpenInvoices()
-        Fire(F.BtnOputDet, "Click")
+        TestTree.Fire(F.BtnOputDet, "Click")
         E = FenraVo.My.MyProject.Forms.FrmOPutEnt
         Assert.False(F.Enabled)
     End Sub
@@ -49,7 +44,7 @@ Public Class OutputTests
 
         ' Modified as tax-inclusive: twice the amount including tax is twice the taxable value.
         F.DGrdLst.CurrentCell = F.DGrdLst.Rows(0).Cells("ServName")
-        Fire(F.BtnMod, "Click")
+        TestTree.Fire(F.BtnMod, "Click")
         F.RdInclTax.Checked = True
         Assert.True(G.Columns("OpProv").ReadOnly And Not G.Columns("OpProvI").ReadOnly)
         G.Rows(0).Cells("OpProvI").Value = 2 * Val(G.Rows(0).Cells("OpProvI").Value) : F.CalOPutDet()
@@ -64,7 +59,7 @@ Public Class OutputTests
         Tool.DBQuery(Tool.StructSM.con, "INSERT INTO NOTIF (TABID,FLAG,NTYPE,NOTNO,NOTSRNO,SCATID,FYEAR) VALUES (" & Tool.GetNextId(Tool.StructSM.con, "NOTIF") & ",1,1,'26/2012-ST','7','" & Svc & ",','2012')", False)
         F.ChkAbtApl.Checked = True
         F.CboOAbatNotifNo1.SelectedIndex = F.CboOAbatNotifNo1.Items.IndexOf("26/2012-ST")
-        Fire(F.CboOAbatNotifNo1, "Leave")
+        TestTree.Fire(F.CboOAbatNotifNo1, "Leave")
         F.TxtOAbtNotifNo.SelectedIndex = F.TxtOAbtNotifNo.Items.IndexOf("7") ' its serial numbers are offered beside it
         Dim R() As Object = SaveAndRead("ABATNTNO,N1,ABATEYN")
         Assert.Equal("26/2012-ST", R(0))
@@ -75,10 +70,10 @@ Public Class OutputTests
     <Fact> Public Sub InvoiceSavedInOutputDetailAddsToTheMonthTotal()
         NewEntry()
         OpenInvoices()
-        E.TxtODate.Text = "10/04/" & Tool.FinYear : Fire(E.TxtODate, "LostFocus")
+        E.TxtODate.Text = "10/04/" & Tool.FinYear : TestTree.Fire(E.TxtODate, "LostFocus")
         E.TxtIDocNo.Text = "INV1" : E.CmbOPName.Text = "PARTY" : E.TxtTotAmt.Text = "50000"
-        Fire(E.BtnSave, "Click")
-        Fire(E, "FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
+        TestTree.Fire(E.BtnSave, "Click")
+        TestTree.Fire(E, "FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
         Assert.True(F.Enabled)
         Dim R() As Object = SaveAndRead("TAXSERV,NETRCV")
         Assert.Equal(50000.0, Val(R(0)))
@@ -94,9 +89,9 @@ Public Class OutputTests
         File.WriteAllLines(Csv, New String() {"OUTPUT", "Name," & Tool.AssName & ",Service," & SvcName & ",,,,Rate,14,Year," & Y & ",Month,APRIL", "Date",
             "05/04/" & Tool.FinYear & ",PARTY A,INV1,10000,0,0,0,0,10000,1400,0,0,1400,0",
             "20/04/" & Tool.FinYear & ",PARTY B,INV2,20000,0,0,0,0,20000,2800,0,0,2800,0"})
-        Fire(E.BtnImp, "Click")
+        TestTree.Fire(E.BtnImp, "Click")
         E.TxtImpPath.Text = Csv
-        Assert.Equal(1, TestTree.Answering(Sub() Fire(E.BtnImport, "Click")))
+        Assert.Equal(1, TestTree.Answering(Sub() TestTree.Fire(E.BtnImport, "Click")))
         Assert.Equal(2, E.DGrdLst.Rows.Count)
         Assert.Equal(30000.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT SUM(TOTAMT) FROM OPUTDET WHERE OPTABID = " & E.OPTabId, False)))
     End Sub

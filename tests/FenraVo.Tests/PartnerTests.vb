@@ -8,7 +8,7 @@ Public Class PartnerTests
 
     ' A key on the form; each message box it raises is answered Yes. Gives their count.
     Private Shared Function Key(f As Form, k As Keys) As Integer
-        Key = TestTree.Answering(Sub() GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)}), DialogResult.Yes)
+        Key = TestTree.Answering(Sub() TestTree.Key(f, k), DialogResult.Yes)
         Application.DoEvents()
     End Function
 

@@ -6,15 +6,10 @@ Imports System.Reflection
 Public Class ReturnTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
-    Private Shared Sub Fire(c As Control, ev As String, Optional a As EventArgs = Nothing)
-        a = If(a, EventArgs.Empty)
-        c.GetType().GetMethod("On" & ev, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {a.GetType()}, Nothing).Invoke(c, {a})
-    End Sub
-
     ' e-RETURN ST-3, Direct XML answered Yes: PrintOpt opens and writes the return's XML (Tool.XMLLocation).
     Private Shared Function DirectXml() As PrintOpt
         TestTree.Choose("RdeRetST3")
-        Assert.Equal(1, TestTree.Answering(Sub() Fire(Forms.FrmPrntDet.BtnXMLFile, "Click"), DialogResult.Yes))
+        Assert.Equal(1, TestTree.Answering(Sub() TestTree.Fire(Forms.FrmPrntDet.BtnXMLFile, "Click"), DialogResult.Yes))
         Assert.True(File.Exists(Tool.XMLLocation))
         Return Forms.PrintOpt
     End Function
@@ -23,7 +18,7 @@ Public Class ReturnTests
         TestTree.Start()
         Dim P As PrintOpt = DirectXml()
         File.AppendAllText(Tool.XMLLocation, "<!-- first -->")
-        Assert.Equal(0, TestTree.Answering(Sub() Fire(P.BtnGnrt, "Click")))
+        Assert.Equal(0, TestTree.Answering(Sub() TestTree.Fire(P.BtnGnrt, "Click")))
         Assert.DoesNotContain("first", File.ReadAllText(Tool.XMLLocation))
     End Sub
 
@@ -35,7 +30,7 @@ Public Class ReturnTests
         Dim V As FrmPreValid = Forms.FrmPreValid
         Assert.False(V.dg.Columns("FormId").Visible Or V.dg.Columns("pTabid").Visible)
         Dim Row As Integer = V.dg.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("fieldnm").Value = "Place of Return").Index
-        Assert.Equal(0, TestTree.Answering(Sub() Fire(V.dg, "CellClick", New DataGridViewCellEventArgs(V.dg.Columns("ColBtn").Index, Row))))
+        Assert.Equal(0, TestTree.Answering(Sub() TestTree.Fire(V.dg, "CellClick", New DataGridViewCellEventArgs(V.dg.Columns("ColBtn").Index, Row))))
         Assert.True(Forms.FrmPrntDet.Visible And Forms.FrmPrntDet.PnlEntr.Visible)
     End Sub
 
@@ -55,10 +50,10 @@ Public Class ReturnTests
         Dim F As FrmOutPut = Forms.FrmOutPut
         F.Show()
         For m As Integer = 0 To 1
-            F.CmbMonQtr.SelectedIndex = m : Fire(F.BtnMonSel, "Click") : Fire(F.BtnNew, "Click")
+            F.CmbMonQtr.SelectedIndex = m : TestTree.Fire(F.BtnMonSel, "Click") : TestTree.Fire(F.BtnNew, "Click")
             F.CmbOServLst.SelectedIndex = 0
             F.DGrdOpPercDet.Rows(0).Cells("OpProv").Value = 100000 : F.CalOPutDet()
-            Fire(F.BtnSave, "Click") : Fire(F.BtnSave, "Click")
+            TestTree.Fire(F.BtnSave, "Click") : TestTree.Fire(F.BtnSave, "Click")
         Next
         F.Close() : Application.DoEvents()
         DirectXml().Close()
@@ -67,7 +62,7 @@ Public Class ReturnTests
         Dim X As XmlImport = Forms.XmlImport
         X.dg.Rows.Add(False, Tool.XMLLocation)
         X.OptUpdtData.Checked = True : X.BtnImport.Enabled = True
-        WinShellTests.Started("notepad", Sub() TestTree.Answering(Sub() Fire(X.BtnImport, "Click")))
+        WinShellTests.Started("notepad", Sub() TestTree.Answering(Sub() TestTree.Fire(X.BtnImport, "Click")))
         Assert.EndsWith("|OK", File.ReadAllLines(Tool.EXEPATH & "\SXMLIState.sts").Last())
         Assert.Equal("2", Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM OPUT WHERE SERVTYPE = 1", False).ToString)
     End Sub

@@ -9,14 +9,6 @@ Public Class ScreenJoinTests
     Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
-    Private Shared Sub Key(f As Form, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
-    End Sub
-
-    Private Shared Sub Fire(c As Control, ev As String)
-        c.GetType().GetMethod("On" & ev, NP, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ' The assessee's one service, April's output tax 1500 and input credit 400.
     Private Shared Function MonthWithData() As Integer
         TestTree.Start()
@@ -37,12 +29,12 @@ Public Class ScreenJoinTests
     <Fact> Sub CategoryAddedIsReadBack()
         TestTree.Start()
         Dim F As ServCtgMast = TestTree.Opened(Of ServCtgMast)("RdServCatg")
-        Key(F, Keys.F2)
+        TestTree.Key(F, Keys.F2)
         F.TxtCatgName.Text = "TEST SERVICE" : F.TxtSec65.Text = "(zzzq)" : F.TxtEffDate.Text = "01/06/2016" : F.TxtAbatmt.Text = "30"
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Assert.False(F.PnlEntr.Visible)
         F.DGrdLst.CurrentCell = F.DGrdLst.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("NAME").Value = "TEST SERVICE").Cells("NAME")
-        Key(F, Keys.F3)
+        TestTree.Key(F, Keys.F3)
         Assert.Equal({"TEST SERVICE", "(zzzq)", "01/06/2016", "30"}, {F.TxtCatgName.Text, F.TxtSec65.Text, F.TxtEffDate.Text, F.TxtAbatmt.Text})
         F.Close()
     End Sub
@@ -51,7 +43,7 @@ Public Class ScreenJoinTests
         TestTree.Start()
         Dim F As CompMast = TestTree.Opened(Of CompMast)("RdAssessee")
         F.TxtCompNm.Text = "SAVED NAME PVT LTD" : F.TxtSTaxReg.Text = "AAAPL1234CSD009"
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Assert.True(F.IsDisposed)
         Assert.Equal({"SAVED NAME PVT LTD", "AAAPL1234CSD009"}, {Forms.FrmMain.lblAssName.Text, Forms.FrmMain.LblStaxNo.Text})
     End Sub
@@ -59,13 +51,13 @@ Public Class ScreenJoinTests
     <Fact> Sub InputInvoiceGivesTheMonthsCenvatCredit()
         TestTree.Start()
         Dim F As FrmCenVat = TestTree.Opened(Of FrmCenVat)("RdCenVat")
-        F.CmbMonQtr.SelectedIndex = 0 : Key(F, Keys.F5)
-        Fire(F.BtnInput, "Click") : Application.DoEvents()
+        F.CmbMonQtr.SelectedIndex = 0 : TestTree.Key(F, Keys.F5)
+        TestTree.Fire(F.BtnInput, "Click") : Application.DoEvents()
         Dim I As FrmIPutCrdt = Forms.FrmIPutCrdt
         I.TxtICrdDate.Text = "10/04/2016" : I.TxtIBillDt.Text = "10/04/2016" : I.CmbIPName.Text = "STEEL TRADERS" : I.txtIName.Text = "STEEL"
-        I.TxtIBillVal.Text = "10000" : I.TxtSRate.Text = "15" : Fire(I.TxtSRate, "LostFocus")
-        Key(I, Keys.F10) : I.Close()
-        Fire(F.TxtCVIput, "LostFocus") : Key(F, Keys.F10)
+        I.TxtIBillVal.Text = "10000" : I.TxtSRate.Text = "15" : TestTree.Fire(I.TxtSRate, "LostFocus")
+        TestTree.Key(I, Keys.F10) : I.Close()
+        TestTree.Fire(F.TxtCVIput, "LostFocus") : TestTree.Key(F, Keys.F10)
         Assert.Equal({1500.0, 1500.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT],CTOT FROM CRED WHERE [MONTH] = 1", False), Object()).Select(Function(x) CDbl(Val(x))))
         F.Close()
     End Sub
@@ -74,13 +66,13 @@ Public Class ScreenJoinTests
         TestTree.Start()
         Forms.FrmMain.ASTR1ToolStripMenuItem.PerformClick() : Application.DoEvents()
         Dim F As FrmASTR1 = Forms.FrmASTR1
-        Key(F, Keys.F2)
+        TestTree.Key(F, Keys.F2)
         Assert.True(F.PnlASTR12Ent.Visible And Not F.PnlFSTEnt.Visible)
         F.TxtADDRCOMS.Text = "THE COMMISSIONER" : F.TxtSERVCNM.Text = "EXPORT OF SERVICE" : F.TxtSTaxAmt.Text = "5000" : F.DtClaim.Text = "15/10/2016"
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Assert.Equal(1, F.DGrdLst.Rows.Count)
         Assert.Equal(1.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT FLAG FROM ASTR1", False)))
-        Key(F, Keys.F8)
+        TestTree.Key(F, Keys.F8)
         Dim Html As String = File.ReadAllText(Forms.PrintOpt.LblFlName.Text)
         Assert.Contains("EXPORT OF SERVICE", Html) : Assert.Contains("5000", Html)
         Forms.PrintOpt.Close() : F.Close()
@@ -89,7 +81,7 @@ Public Class ScreenJoinTests
     <Fact> Sub DirectXmlReturnPassesTheSchema()
         MonthWithData()
         Dim F As FrmPrntDet = NewReturn()
-        TestTree.Answering(Sub() Fire(F.BtnXMLFile, "Click"), DialogResult.Yes)
+        TestTree.Answering(Sub() TestTree.Fire(F.BtnXMLFile, "Click"), DialogResult.Yes)
         Dim S As New XmlReaderSettings With {.ValidationType = ValidationType.Schema}, Errs As New List(Of String)
         S.Schemas.Add(Nothing, Tool.XSDLocation)
         AddHandler S.ValidationEventHandler, Sub(o, e) Errs.Add(e.Message)
@@ -105,7 +97,7 @@ Public Class ScreenJoinTests
     <Fact> Sub St3WorkbookHoldsTheReturnsFigures()
         MonthWithData()
         Dim F As FrmPrntDet = NewReturn()
-        Key(F, Keys.F10) : Application.DoEvents()
+        TestTree.Key(F, Keys.F10) : Application.DoEvents()
         Dim Wb As Excel.Workbook = New Excel.Application().Workbooks.Add(Forms.FrmSTReturn.LblLocation.Text)
         Dim Col As String = IIf(eFileModule.IseFileQrtrly, "AI", "AH")
         Assert.Equal(1500.0, Wb.Worksheets(IIf(eFileModule.IseFileQrtrly, "Payable-Quart-Service", "Payable-Service") & " (1)").Cells(84, Col).Value)
@@ -120,7 +112,7 @@ Public Class ScreenJoinTests
                                  "", "", "", "", "", ",,,,,,,,,,,,,,,,,,STEEL," & Svc})
         Dim F As FrmImport = TestTree.Opened(Of FrmImport)("rdXlsImp")
         F.TxtImpPath.Text = Csv
-        TestTree.Answering(Sub() Key(F, Keys.F5))
+        TestTree.Answering(Sub() TestTree.Key(F, Keys.F5))
         Assert.Equal(1.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM IPUT WHERE ENTFLG = 1", False)))
         Assert.Equal(1500.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT] FROM CRED WHERE [MONTH] = 1", False)))
         F.Close()

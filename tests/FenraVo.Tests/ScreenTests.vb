@@ -6,10 +6,6 @@ Imports System.Reflection
 Public Class ScreenTests
     Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    Private Shared Sub Key(ByVal f As Form, ByVal k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)})
-    End Sub
-
     ' The start screen's option Rd, chosen as the start screen does; the screen it opens must show inside ServMDI.
     Private Shared Function Opened(Of T As Form)(ByVal Rd As String) As T
         Opened = TestTree.Opened(Of T)(Rd)
@@ -19,9 +15,9 @@ Public Class ScreenTests
     <Fact> Sub TaxRateSavedIsUsedByTheTaxCalculationInItsPeriod()
         TestTree.Start()
         Dim F As ServRateMast = Opened(Of ServRateMast)("RdServRate")
-        Key(F, Keys.F2)
+        TestTree.Key(F, Keys.F2)
         F.TxtFromDate.Text = "01/04/2017" : F.TxtSTRate.Text = "18"
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Tool.DBQuery(Tool.StructSM.con, "INSERT INTO PAY (TABID,FROMDATE,SPCRTAVAIL) VALUES (9001,'20160601',0)", False)
         Dim Rates = Tool.GetCatgDateRateArr(9001, False, 20170415).Cast(Of Object)()
         Assert.True(Rates.Any(Function(r) r(0) = "20170401" AndAlso r(2) = 18 AndAlso r(5) = 18))
@@ -31,7 +27,7 @@ Public Class ScreenTests
         TestTree.Start()
         Dim F As FrmDateSetup = Opened(Of FrmDateSetup)("rdDtSetup")
         F.DGrdDue("DUEDATE", 0).Value = "06/05/" & Tool.FinYear : F.ChkRndOff.Checked = True
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         ServCalModule.GetDueDtArr()
         Assert.Equal(Tool.FinYear & "0506", ServCalModule.DueDtArr(0).ToString)
         Assert.Equal(1.0, Val(Tool.GetValue(Tool.StructY.con, "SELECT RNDOFF FROM YSETUP", False).ToString))
@@ -41,7 +37,7 @@ Public Class ScreenTests
         TestTree.Start()
         Dim F As FrmOpnCrdDet = Opened(Of FrmOpnCrdDet)("RdOpnCrdDet")
         F.DGrdOpn(1, 0).Value = 1000 : F.DGrdOpn(4, 3).Value = 25
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Assert.Equal(1000.0, Val(ServCalModule.GetOSet(1)(1).ToString))
         Assert.Equal(25.0, Val(ServCalModule.GetOSet(2)(8).ToString))
     End Sub
@@ -64,10 +60,10 @@ Public Class ScreenTests
     <Fact> Sub DocumentSavedWithoutDateIsReportedByPreValidation()
         TestTree.Start()
         Dim F As FrmDocDet = Opened(Of FrmDocDet)("RdDocDet")
-        F.CmbMonQtr.SelectedIndex = 9 : Key(F, Keys.F5)
-        Key(F, Keys.F2)
+        F.CmbMonQtr.SelectedIndex = 9 : TestTree.Key(F, Keys.F5)
+        TestTree.Key(F, Keys.F2)
         F.CmbDocFor.SelectedIndex = 6 : F.TxtDocNo.Text = "DN/1" : F.txtAmount.Text = "500"
-        Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F10)
         Assert.Equal("DN/1", F.DGrdLst("DOCNO", 0).Value)
         Dim Id As Double = Val(F.DGrdLst("TabId", 0).Value.ToString)
         Dim P As FrmPreValid = FenraVo.My.MyProject.Forms.FrmPreValid
@@ -79,14 +75,14 @@ Public Class ScreenTests
     <Fact> Sub PartyAddedInThePartyListFillsTheCallingEntry()
         TestTree.Start()
         Dim S As FrmIPServD = Opened(Of FrmIPServD)("RdServRecvd")
-        Key(S, Keys.F2) : Key(S, Keys.F1) : Application.DoEvents()
+        TestTree.Key(S, Keys.F2) : TestTree.Key(S, Keys.F1) : Application.DoEvents()
         Dim C As CommPMast = FenraVo.My.MyProject.Forms.CommPMast
         Assert.False(S.Enabled)
-        Key(C, Keys.F2)
+        TestTree.Key(C, Keys.F2)
         C.TxtName.Text = "ACME SERVICES" : C.TxtRegNo.Text = "AAACA1234AST001"
-        Key(C, Keys.F10)
+        TestTree.Key(C, Keys.F10)
         Assert.Equal(1, C.DGrdLst.RowCount)
-        Key(C, Keys.Enter)
+        TestTree.Key(C, Keys.Enter)
         Assert.True(S.Enabled)
         Assert.Equal({"ACME SERVICES", "AAACA1234AST001"}, {S.CmbIPName.Text, S.TxtIRegNo.Text})
     End Sub
@@ -114,7 +110,7 @@ Public Class ScreenTests
         Dim U As UploadXML = Opened(Of UploadXML)("rdLogin")
         Assert.EndsWith("ST3.xml", U.TxtXmlFl.Text)
         U.TxtUserName.Text = "user1"
-        WinShellTests.Started("Explorer.exe", Sub() Key(U, Keys.F10))
+        WinShellTests.Started("Explorer.exe", Sub() TestTree.Key(U, Keys.F10))
         Assert.Equal(U.TxtXmlFl.Text, Tool.XMLLocation)
         Assert.Equal("user1", Tool.GetValue(Tool.StructM.con, "SELECT USERNAME FROM SASS WHERE TABID = 3", False))
     End Sub

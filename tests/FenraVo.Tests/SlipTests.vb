@@ -9,13 +9,9 @@ Public Class SlipTests
 
     ' A key on the form; each message box it raises is answered. Gives their count.
     Private Shared Function Key(f As Form, k As Keys) As Integer
-        Key = TestTree.Answering(Sub() GetType(Control).GetMethod("OnKeyDown", NP).Invoke(f, {New KeyEventArgs(k)}))
+        Key = TestTree.Answering(Sub() TestTree.Key(f, k))
         Application.DoEvents()
     End Function
-
-    Private Shared Sub Fire(c As Control, ev As String)
-        c.GetType().GetMethod("On" & ev, NP, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
-    End Sub
 
     ' Output of 100000 in April and 50000 in May, then e-RETURN's direct XML for the first period: April-June when started
     ' on "3 2013" (FY 2012-13, the older layout with three months), April-September when started on "3 2012" (its six).
@@ -25,14 +21,14 @@ Public Class SlipTests
             Dim F As FrmOutPut = Forms.FrmOutPut
             F.Show()
             For m As Integer = 0 To 1
-                F.CmbMonQtr.SelectedIndex = m : Fire(F.BtnMonSel, "Click") : Fire(F.BtnNew, "Click")
+                F.CmbMonQtr.SelectedIndex = m : TestTree.Fire(F.BtnMonSel, "Click") : TestTree.Fire(F.BtnNew, "Click")
                 F.CmbOServLst.SelectedIndex = 0
                 F.DGrdOpPercDet.Rows(0).Cells("OpProv").Value = 100000 / (m + 1) : F.CalOPutDet()
-                Fire(F.BtnSave, "Click") : Fire(F.BtnSave, "Click")
+                TestTree.Fire(F.BtnSave, "Click") : TestTree.Fire(F.BtnSave, "Click")
             Next
             F.Close() : Application.DoEvents()
             TestTree.Choose("RdeRetST3")
-            Assert.Equal(1, TestTree.Answering(Sub() Fire(Forms.FrmPrntDet.BtnXMLFile, "Click"), DialogResult.Yes))
+            Assert.Equal(1, TestTree.Answering(Sub() TestTree.Fire(Forms.FrmPrntDet.BtnXMLFile, "Click"), DialogResult.Yes))
             Forms.PrintOpt.Close()
             Dim Xml As String = File.ReadAllText(Tool.XMLLocation)
             Assert.Contains("<SRV-PROVIDED Duration=""Apr_Oct"">100000.00</SRV-PROVIDED>", Xml)

@@ -51,6 +51,17 @@ Public Module TestTree
         Return FenraVo.My.MyProject.Forms.ServMDI.MdiChildren.OfType(Of T).First()
     End Function
 
+    ' A key as the form gets it (its KeyDown, and KeyPreview's handlers).
+    Public Sub Key(ByVal f As Form, ByVal k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(k)})
+    End Sub
+
+    ' Raises the control's event ev (its On<ev> method) with a, or with EventArgs.Empty.
+    Public Sub Fire(ByVal c As Control, ByVal ev As String, Optional ByVal a As EventArgs = Nothing)
+        a = If(a, EventArgs.Empty)
+        c.GetType().GetMethod("On" & ev, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {a.GetType()}, Nothing).Invoke(c, {a})
+    End Sub
+
     ' Checks the radio named Rd among c's controls, at any depth, and clears the others.
     Public Sub Check(ByVal c As Control, ByVal Rd As String)
         For Each x As Control In c.Controls
