@@ -44,6 +44,17 @@ Namespace Global.myNTOOL.imsTools
             Return Nothing
         End Function
 
+        ' A list screen's Rows.Remove of a list row: .NET deletes the row from the table's view that SetDllGridFld binds.
+        ' Mono's grid drops only its own row and shows the view's rows by position, so the row is deleted from the view
+        ' here and the grid bound again; the cursor stays on the row after the removed one.
+        Friend Sub ListRowRemoved(ByVal sender As Object, ByVal e As ComponentModel.CollectionChangeEventArgs)
+            Dim Tbl As DataTable = DGrdLst.DataSource
+            If e.Action <> ComponentModel.CollectionChangeAction.Remove OrElse Tbl.DefaultView.Count <= DGrdLst.Rows.Count - If(DGrdLst.AllowUserToAddRows, 1, 0) Then Exit Sub
+            DGrdLst.DataSource = Nothing
+            Tbl.DefaultView(CType(e.Element, DataGridViewRow).Index).Delete()
+            DGrdLst.DataSource = Tbl
+        End Sub
+
         ''' <summary>F8: the list as shown, the visible columns' headers over the visible rows, on the default printer.</summary>
         Private Sub BtnPrnt_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPrnt.Click
             PrnCols.Clear() : PrnRows.Clear() : PrnInd = 0

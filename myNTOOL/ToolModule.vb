@@ -79,6 +79,8 @@ Namespace Global.myNTOOL.imsTools
                 Next
                 Pnl.DGrdLst.AutoGenerateColumns = False
                 Pnl.DGrdLst.DataSource = dt
+                RemoveHandler Pnl.DGrdLst.Rows.CollectionChanged, AddressOf Pnl.ListRowRemoved
+                AddHandler Pnl.DGrdLst.Rows.CollectionChanged, AddressOf Pnl.ListRowRemoved
             Catch
                 MsgBox(Err.Description, vbCritical)
             End Try

@@ -49,4 +49,18 @@ Public Class ListPanelTests
         Assert.True(All > 1)
         F.Close()
     End Sub
+    <Fact> Sub F4RemovesAMiddleCategoryAndTheListKeepsTheOthers()
+        TestTree.Start()
+        Dim F As ServCtgMast = TestTree.Opened(Of ServCtgMast)("RdServCatg")
+        Dim Names = Function() F.DGrdLst.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("NAME").Value.ToString).ToList()
+        Dim Left As List(Of String) = Names()
+        F.DGrdLst.CurrentCell = F.DGrdLst.Rows(F.DGrdLst.Rows.Count - 2).Cells("NAME")
+        TestTree.Answering(Sub() TestTree.Key(F, Keys.F4), DialogResult.Yes)
+        Left.RemoveAt(Left.Count - 2)
+        Assert.Equal(Left, Names())
+        Assert.Equal(Left.Last(), F.DGrdLst.CurrentRow.Cells("NAME").Value)
+        Typing(Sub() TestTree.Key(F, Keys.F9), "1", "")
+        Assert.Equal(Left, Names())
+        F.Close()
+    End Sub
 End Class
