@@ -540,7 +540,7 @@ Partial Public Class PrintOpt
             End If
             Call BtnWnBack_Click(sender, e)
         Catch
-            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            MsgBox(Err.Description, MsgBoxStyle.Critical) : TxtPrntName.Focus()
         End Try
     End Sub
 

@@ -123,7 +123,7 @@ Partial Public Class PrintOpt
       End Using
       Call BtnEmailBack_Click(Nothing, Nothing)
     Catch
-      MsgBox(Err.Description, MsgBoxStyle.Critical)
+      MsgBox(Err.Description, MsgBoxStyle.Critical) : TxtCC.Focus()
     End Try
   End Sub
 

@@ -52,6 +52,17 @@ Public Class PrintOptTests
         F.Close()
     End Sub
 
+    ' A print on a printer that is not there, and a mail with no TO: after the message, the box to mend has the keys.
+    <Fact> Sub AfterAPrintOrMailErrorTheBoxToMendHasTheFocus()
+        Dim F As PrintOpt = Open("FORMST1")
+        F.RdWin.Checked = True : Key(F, Keys.F10) : Key(F, Keys.F3)
+        F.TxtPrntName.Text = "NOPRINTER" : Key(F, Keys.F10)
+        Assert.True(F.PnlWnPrntSt.Visible And F.TxtPrntName.Focused)
+        Key(F, Keys.F6) : Key(F, Keys.F4) : Key(F, Keys.F10)
+        Assert.True(F.PnlEmail.Visible And F.TxtCC.Focused)
+        F.Close()
+    End Sub
+
     <Fact> Sub MailPanelSendsTheReportWithItsAttachment()
         Dim Box As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")), L As New Sockets.TcpListener(IPAddress.Loopback, 0)
         L.Start() : Threading.ThreadPool.QueueUserWorkItem(Sub() MailServer.MailServer.Serve(L, Box))
