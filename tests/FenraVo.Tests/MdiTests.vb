@@ -22,7 +22,7 @@ Public Class MdiTests
         AddHandler Application.ThreadException, Catch_
         TestTree.Choose("RdServRate")
         Dim First As ServRateMast = Forms.ServMDI.MdiChildren.OfType(Of ServRateMast).Single()
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.ServMDI, {New KeyEventArgs(Keys.Escape)})
+        TestTree.Key(Forms.ServMDI, Keys.Escape)
         Application.DoEvents()
         Assert.True(First.IsDisposed)
         Dim Loads As Integer = 0
@@ -50,7 +50,7 @@ Public Class MdiTests
         Next
         Assert.True(Summary.IsMdiChild)
         For Each k In {Keys.Escape, Keys.Escape}
-            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Forms.ServMDI, {New KeyEventArgs(k)})
+            TestTree.Key(Forms.ServMDI, k)
             Application.DoEvents()
         Next
         Assert.True(Summary.IsDisposed)

@@ -1,9 +1,7 @@
 Imports System.Linq
-Imports System.Reflection
 
 ' The assessee's partners / directors: F8 on ASSESSEE DETAIL, and the ST-1 that lists them.
 Public Class PartnerTests
-    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
     ' A key on the form; each message box it raises is answered Yes. Gives their count.
@@ -12,14 +10,9 @@ Public Class PartnerTests
         Application.DoEvents()
     End Function
 
-    Private Shared Sub Proceed(Rd As RadioButton)
-        Rd.Checked = True : Forms.FrmMain.GoProceed() : Application.DoEvents()
-    End Sub
-
     <Fact> Sub PartnersEnteredThroughF8AreInTheST1()
         TestTree.Start()
-        Proceed(Forms.FrmMain.RdAssessee)
-        Dim C As CompMast = Forms.ServMDI.MdiChildren.OfType(Of CompMast).First()
+        Dim C As CompMast = TestTree.Opened(Of CompMast)("RdAssessee")
         Key(C, Keys.F8)
         Dim P As PartMast = Forms.ServMDI.MdiChildren.OfType(Of PartMast).First()
         For Each Nm As String In {"RAMESH KUMAR", "SITA DEVI", "GONE PARTNER"}
@@ -32,7 +25,7 @@ Public Class PartnerTests
         Key(P, Keys.Escape) : Key(P, Keys.Escape)
         Assert.True(P.IsDisposed)
         Key(C, Keys.Escape)
-        Proceed(Forms.FrmMain.RdFormST1)
+        TestTree.Choose("RdFormST1")
         Forms.PrintOpt.RdDos.Checked = True : Key(Forms.PrintOpt, Keys.F10)
         Dim St1 As String = File.ReadAllText(Tool.STAXFILEPATH & "\ecs3.st1")
         For Each Nm As String In {"RAMESH KUMAR", "SITA DEVI"}

@@ -84,7 +84,7 @@ Public Class ReturnTests
         Using T As New Timer With {.Interval = 100}
             AddHandler T.Tick, Sub()
                                    Act = Application.OpenForms.OfType(Of actform).FirstOrDefault(Function(f) f.Modal)
-                                   If Act IsNot Nothing Then GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Act, {New KeyEventArgs(Keys.Escape)})
+                                   If Act IsNot Nothing Then TestTree.Key(Act, Keys.Escape)
                                End Sub
             T.Start()
             M.Show() : Application.DoEvents()

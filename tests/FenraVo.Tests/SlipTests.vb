@@ -1,10 +1,8 @@
 Imports System.Linq
-Imports System.Reflection
 
 ' Slips of one line seen by use (issue 28): the April-June 2012 direct XML, ST-7's printed penalty, the bulk download
 ' of a notification typed in the program, and a service category saved without a name.
 Public Class SlipTests
-    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 
     ' A key on the form; each message box it raises is answered. Gives their count.
@@ -66,8 +64,7 @@ Public Class SlipTests
     ' SERVICE CATEGORY, F2 and F10 with the name empty: a message, the entry stays open, no PAY row is added.
     <Fact> Sub NamelessCategoryIsRefused()
         TestTree.Start()
-        TestTree.Choose("RdServCatg")
-        Dim F As ServCtgMast = Forms.ServMDI.MdiChildren.OfType(Of ServCtgMast).First()
+        Dim F As ServCtgMast = TestTree.Opened(Of ServCtgMast)("RdServCatg")
         Dim Rows As Object = Tool.GetValue(Tool.StructSM.con, "SELECT COUNT(*) FROM PAY", False)
         Key(F, Keys.F2)
         Assert.Equal(1, Key(F, Keys.F10))

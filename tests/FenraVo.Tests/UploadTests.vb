@@ -31,14 +31,12 @@ Public Class UploadTests
         TestTree.Start()
         Tool.XMLLocation = Path.Combine(TestTree.Root, "ST3.xml")
         File.WriteAllText(Tool.XMLLocation, "<ST3/>")
-        Dim M As FrmMain = FenraVo.My.MyProject.Forms.FrmMain
-        M.rdLogin.Checked = True : M.GoProceed() : Application.DoEvents()
-        Dim U As UploadXML = FenraVo.My.MyProject.Forms.ServMDI.MdiChildren.OfType(Of UploadXML)().First()
+        Dim U As UploadXML = TestTree.Opened(Of UploadXML)("rdLogin")
         Dim W As WebBrowser = U.Controls.OfType(Of WebBrowser)().Single()
         Dim Host As FieldInfo = GetType(WebBrowserBase).GetField("webHost", NP)
         Host.SetValue(W, New Recorder(Host.FieldType, Host.GetValue(W)).GetTransparentProxy())
         Recorder.Urls.Clear()
-        Dim F10 As Action = Sub() GetType(Control).GetMethod("OnKeyDown", NP).Invoke(U, {New KeyEventArgs(Keys.F10)})
+        Dim F10 As Action = Sub() TestTree.Key(U, Keys.F10)
         U.TxtUserName.Text = ""
         Assert.Equal(1, TestTree.Answering(F10))
         Assert.Empty(Recorder.Urls)

@@ -1,11 +1,9 @@
 Imports System.Linq
-Imports System.Reflection
 
 ' The Windows programs the code starts through Shell (issue 24), answered by the stand-in in stubs/WinShell that the
 ' build lays beside FenraVo.exe; each test puts that folder in PATH, as the README's start command does.
 Public Class WinShellTests
     Implements IDisposable
-    Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private ReadOnly OldPath As String = Environment.GetEnvironmentVariable("PATH")
     Private ReadOnly Bin As String = Path.GetDirectoryName(GetType(Tool).Assembly.Location)
 
@@ -42,7 +40,7 @@ Public Class WinShellTests
     <Fact> Sub FolderButtonStartsExplorerOnTheAssesseesFolderAndTheProgramGoesOn()
         TestTree.Start()
         Dim M As FrmMain = FenraVo.My.MyProject.Forms.FrmMain
-        Dim Lines = Started("Explorer.exe", Sub() GetType(Control).GetMethod("OnClick", NP).Invoke(M.BtnOpnFld, {EventArgs.Empty}))
+        Dim Lines = Started("Explorer.exe", Sub() TestTree.Fire(M.BtnOpnFld, "Click"))
         Assert.EndsWith(" " & Tool.ASSPATH & " ", Assert.Single(Lines))
         Assert.False(M.IsDisposed)
     End Sub
@@ -51,14 +49,12 @@ Public Class WinShellTests
         TestTree.Start()
         Dim Fl As String = Path.Combine(TestTree.Root, "ST3.xml")
         File.WriteAllText(Fl, "<ST3/>")
-        Dim M As FrmMain = FenraVo.My.MyProject.Forms.FrmMain
-        M.rdXmlImp.Checked = True : M.GoProceed() : Application.DoEvents()
-        Dim X As XmlImport = FenraVo.My.MyProject.Forms.ServMDI.MdiChildren.OfType(Of XmlImport)().First()
+        Dim X As XmlImport = TestTree.Opened(Of XmlImport)("rdXmlImp")
         X.dg.Rows.Add(1)
         X.dg.Rows(0).Cells("xSTATUS").Value = False : X.dg.Rows(0).Cells("xmlfile").Value = Fl
         X.BtnImport.Enabled = True
         Dim Boxes As Integer
-        Dim Lines = Started("notepad", Sub() Boxes = TestTree.Answering(Sub() GetType(Control).GetMethod("OnKeyDown", NP).Invoke(X, {New KeyEventArgs(Keys.F10)})))
+        Dim Lines = Started("notepad", Sub() Boxes = TestTree.Answering(Sub() TestTree.Key(X, Keys.F10)))
         Assert.Contains("SXMLIState.sts", Assert.Single(Lines))
         Assert.Equal(2, Boxes) ' The file's own error (it is no return) and "XML Import done successfully", no more.
     End Sub
