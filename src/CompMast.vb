@@ -110,9 +110,10 @@ Partial Public Class CompMast
             End If
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
-        ' This runs even when the remap above raised an error, so the new challan type is saved
-        ' whether or not the periods were converted.
+        ' This runs only when the remap above completed without an error, so the new challan type
+        ' is saved together with the converted periods.
         SaveDetails()
         Me.Close()
     End Sub
@@ -186,7 +187,7 @@ Partial Public Class CompMast
         btnServRemove.Enabled = True
         ' Add stays disabled once the last row holds a value, because the grid is full.
         If IsNothing(DGrdServCatg.Rows(DGrdServCatg.Rows.Count - 1).Cells(0).Value) Then
-            btnSrvAdd.Enabled = False
+            btnSrvAdd.Enabled = True
         ElseIf DGrdServCatg.Rows(DGrdServCatg.Rows.Count - 1).Cells(0).Value.ToString.Trim <> "" Then
             btnSrvAdd.Enabled = False
         End If
