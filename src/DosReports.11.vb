@@ -33,7 +33,7 @@ Partial Module DosReports
             Chal2Str(i) = ""
             For j = 1 To ChaArr(2).Length - 1
                 If ChaArr(2)(j).Length - 1 >= i Then
-                    Chal2Str(i) += ChaArr(2)(j)(i)
+                    Chal2Str(i) += padleft(CStr(ChaArr(2)(j)(i)), 11, " ")
                 Else
                     Chal2Str(i) += Space(11)
                 End If
