@@ -121,6 +121,7 @@ Partial Module DosReports
                 Arr(Mth)(1) = Arr(Mth)(1) + StructAss.dr("ExmGood")
             End If
         End While
+        StructAss.dr.Close()
 
         If FinYear = 2012 And SetupArr(3) <= 2 Then
             If AssRetType = 1 Then
@@ -215,6 +216,7 @@ Partial Module DosReports
                 End If
             End If
         End While
+        StructAss.dr.Close()
 
         If Flag = 1 Or Flag = 2 Then
             ReDim Preserve NewArr(19)
@@ -233,10 +235,11 @@ Partial Module DosReports
                 Else
                     If OptCess = "B" Or OptCess = "E" Then
                         BalCopyCol = IIf(RHalf = 1, NRArr(3), NRArr(4))
-                    ElseIf OptCess = "B" Or OptCess = "S" Then
-                        BalCopyCol = IIf(RHalf = 1, NRArr(5), NRArr(6))
                     End If
-                    If OptCess = "K" Then
+                    If OptCess = "B" Or OptCess = "S" Then
+                        BalCopyCol = BalCopyCol + IIf(RHalf = 1, NRArr(5), NRArr(6))
+                    End If
+                    If OptCess = "B" Or OptCess = "K" Then
                         ' BalCopyCol starts at 0, so for "K" this is the KCC opening alone.
                         BalCopyCol = BalCopyCol + IIf(RHalf = 1, NRArr(7), NRArr(8))
                     End If
@@ -247,7 +250,7 @@ Partial Module DosReports
                         If Flag = 1 Then
                             BalCopyCol = IIf(RHalf = 1, NRArr(1), NRArr(2))
                         ElseIf OptCess = "B" Or OptCess = "E" Then
-                            BalCopyCol = IIf(RHalf = 1, NRArr(3), NRArr(4))
+                            BalCopyCol = IIf(RHalf = 1, NRArr(3), NRArr(4)) + IIf(OptCess = "B", IIf(RHalf = 1, NRArr(5), NRArr(6)), 0)
                         ElseIf OptCess = "B" Or OptCess = "S" Then
                             BalCopyCol = IIf(RHalf = 1, NRArr(5), NRArr(6))
                         End If
@@ -259,15 +262,15 @@ Partial Module DosReports
                             Retobj = Nothing
                             For MnthDwnCnt = 1 To RHalf - 1
                                 Retobj = PrntNCredADet(Nothing, AssId, MnthDwnCnt, Flag, True, OptCess)
-                                BalCopyCol = BalCopyCol + Retobj(1)(3)
+                                BalCopyCol = BalCopyCol + Retobj(8)(3)
                             Next
                         End If
                     End If
                 Else
                     If Flag = 1 Then
-                        BalCopyCol = IIf(RHalf <= 2, NRArr(1), NRArr(2))
+                        BalCopyCol = IIf(RHalf = 1, NRArr(1), NRArr(2))
                     ElseIf OptCess = "B" Or OptCess = "E" Then
-                        BalCopyCol = IIf(RHalf = 1, NRArr(3), NRArr(4))
+                        BalCopyCol = IIf(RHalf = 1, NRArr(3), NRArr(4)) + IIf(OptCess = "B", IIf(RHalf = 1, NRArr(5), NRArr(6)), 0)
                     ElseIf OptCess = "B" Or OptCess = "S" Then
                         BalCopyCol = IIf(RHalf = 1, NRArr(5), NRArr(6))
                     End If
@@ -339,7 +342,7 @@ Partial Module DosReports
                 NewArr(8)(Mth) = NewArr(1)(Mth) + NewArr(6)(Mth) - NewArr(10)(Mth)
                 Try
                     If Arr(Mth)(14) <> "0" Then
-                        NewArr(13)(0) += Trim(NewArr(13)(0) & " " & Arr(Mth)(14))
+                        NewArr(13)(0) = Trim(NewArr(13)(0) & " " & Arr(Mth)(14))
                     ElseIf NewArr(13)(0) = "0" Then
                         NewArr(13)(0) += ""
                     End If
@@ -426,6 +429,7 @@ Partial Module DosReports
                 Catch
                 End Try
             End While
+            StructAss.dr.Close()
             ReDim Preserve NewArr(5)
             For RowIndx = 1 To NewArr.Length - 1
                 AddBlankObjInArr(NewArr, MnthCnt, RowIndx, 0)
@@ -467,7 +471,7 @@ Partial Module DosReports
             aadd(OutStr, "     " + CompOn + "(e)  Total Amount paid=(c)+(d)                            |" + RetArr(5) + CompOff)
             aadd(OutStr, "     " & CompOn & "(f)  Challan Nos.vide which amount mentioned in(d) is paid|" & DownCOl & CompOff)
             aadd(OutStr, "     " & CompOn & "(g)  Challan dates                                        |" & DateVal & CompOff)
-            aadd(OutStr, "     " + CompOn + "----------------------------------------------------------+---------------------------------" & IIf(FinYear = 2012 And SetupArr(3) <= 2, "", "-------------------------------------") + CompOff)
+            aadd(OutStr, "     " + CompOn + "----------------------------------------------------------+---------------------------------" & IIf(FinYear = 2012 And SetupArr(3) <= 2, "", "---------------------------------") + CompOff)
         End If
         ErrFl = False
         Return ""
