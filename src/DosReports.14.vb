@@ -29,7 +29,7 @@ Partial Module DosReports
                 If FinYear = 2012 And SetupArr(3) <= 2 Then
                     MBool = IIf(RHalf = 1, Mon >= 1 And Mon <= 3, IIf(RHalf = 2, Mon >= 4 And Mon <= 6, IIf(RHalf = 3, Mon >= 7 And Mon <= 9, Mon >= 10 And Mon <= 12)))
                     Select Case RHalf
-                        Case 1
+                        Case 1 : incr = Mon
                         Case 2 : incr = Mon - 3
                         Case 3 : incr = Mon - 6
                         Case 4 : incr = Mon - 9
