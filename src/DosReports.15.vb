@@ -58,6 +58,7 @@ Partial Module DosReports
             Catch
             End Try
         End While
+        StructAss.dr.Close()
         ' Group breaks are found only by comparing each row with the previous one. The ORDER BY
         ' must therefore put the grouping key first, or one group would print several headings and
         ' subtotals.
