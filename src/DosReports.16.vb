@@ -112,6 +112,7 @@ Partial Module DosReports
         ReDim Preserve clm(6)
         afill(clm, 0, 0)
         StructAss.dr = StructAss.cmd.ExecuteReader
+        Try
         While StructAss.dr.Read
             ' A row that throws anywhere is dropped from the totals and from RetArr, but lines
             ' already printed for it stay printed.
@@ -212,6 +213,9 @@ Partial Module DosReports
             Catch
             End Try
         End While
+        Finally
+            StructAss.dr.Close()
+        End Try
         ' In export mode nothing more is printed and the totals go out as the last row. The result
         ' is the period string, then one row per document, then the totals, in the same column
         ' order as each row.
