@@ -9,7 +9,7 @@ Partial Module DosReports
         Dim AbateRate, SAbVal, NoM As Object
         Dim i As Integer
         Dim LServ As Object = -1
-        Dim j As Integer, ServMon, SrvcTax As String
+        Dim j As Integer, ServMon, SrvcTax, CessStr As String
         Dim common As New System.Collections.ArrayList
 
         aadd(OutStr, "")
@@ -45,7 +45,7 @@ Partial Module DosReports
         ' Under this condition MArr(3) picks a quarter: 1 gives months 1-3, 2 gives 4-6, 3 gives
         ' 7-9, and any other value gives 10-12.
         If FinYear = 2012 And SetupArr(3) <= 2 Then
-            StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM OPUT WHERE [MONTH] >= " & IIf(MArr(3) = 1, "1", IIf(MArr(3) = 2, "4", IIf(MArr(3) = 3, "7", "10"))) & " AND [MONTH] <= " & IIf(MArr(3) = 1, "3", IIf(MArr(3) = 2, "6", IIf(MArr(3) = 3, "9", "12"))), StructAss.con)
+            StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM OPUT WHERE [MONTH] >= " & IIf(MArr(3) = 1, "1", IIf(MArr(3) = 2, "4", IIf(MArr(3) = 3, "7", "10"))) & " AND [MONTH] <= " & IIf(MArr(3) = 1, "3", IIf(MArr(3) = 2, "6", IIf(MArr(3) = 3, "9", "12"))) & " ORDER BY [SERV],[MONTH]", StructAss.con)
         Else
             ' Otherwise MArr(3) = 1 reads months up to 6 and any other value reads months after 6.
             ' The ORDER BY keeps each service's rows together, which the subtotal logic below
@@ -139,12 +139,13 @@ Partial Module DosReports
                 TempStr = TempStr + TrForm(SAbVal - StructAss.dr("AbVal"), "99999999999999", 2)
                 TempStr = TempStr + TrForm(StructAss.dr("STPay"), "9999999999999", 2)
                 If FinYear <= 2006 Then
-                    TempStr = TempStr + TrForm(StructAss.dr("TCess"), "999999999999", 2)
+                    CessStr = TrForm(StructAss.dr("TCess"), "999999999999", 2)
                 ElseIf FinYear >= 2016 Then
-                    TempStr = TempStr + TrForm(StructAss.dr("TCess") + StructAss.dr("HSECess") + StructAss.dr("Cess") + StructAss.dr("KCCVAL"), "999999999999", 2)
+                    CessStr = TrForm(StructAss.dr("TCess") + StructAss.dr("HSECess") + StructAss.dr("Cess") + StructAss.dr("KCCVAL"), "999999999999", 2)
                 Else
-                    TempStr = TempStr + TrForm(StructAss.dr("TCess") + StructAss.dr("HSECess") + StructAss.dr("Cess"), "999999999999", 2)
+                    CessStr = TrForm(StructAss.dr("TCess") + StructAss.dr("HSECess") + StructAss.dr("Cess"), "999999999999", 2)
                 End If
+                TempStr = TempStr + CessStr
                 TempStr = TempStr + TrForm(StructAss.dr("TPay"), "999999999999", 2)
 
                 ' The service name goes only in the first table row of each service.
@@ -152,7 +153,7 @@ Partial Module DosReports
                                         , TrForm((StructAss.dr("AbateM")), "   999.99%", 2) _
                                         , TrForm(SAbVal - StructAss.dr("AbVal"), "99999999999999", 2) _
                                         , TrForm(StructAss.dr("STPay"), "9999999999999", 2) _
-                                        , TrForm(StructAss.dr("TCess") + StructAss.dr("HSECess") + StructAss.dr("Cess"), "999999999999", 2) _
+                                        , CessStr _
                                         , TrForm(StructAss.dr("TPay"), "999999999999", 2)}
                 If PrevPrnt = False Then PrevPrnt = True
                 common.Add(TempArr)
