@@ -28,7 +28,7 @@ Partial Module DosReports
             ' service list runs out.
             Str = Space(WdAdd)
          End If
-         Str = Str + IIf(idx <= DetArr.Length - 1, DetArr(idx), "")
+         Str = Str + If(idx <= DetArr.Length - 1, DetArr(idx), "")
 
          aadd(Arr, Str)
 
