@@ -66,9 +66,9 @@ Partial Module DosReports
             Try
                 If FinYear = 2012 And SetupArr(3) <= 2 Then
                     ' For 2012 with SetupArr(3) at 2 or less, Flag 1 is the whole year and Flag 2
-                    ' to 4 are calendar quarters by month. Any other Flag value matches no record,
+                    ' to 5 are calendar quarters by month. Any other Flag value matches no record,
                     ' leaving only a zero totals row.
-                    Flg = (Flag = 1) Or (Flag = 2 And GetMon(StructAss.dr("Date"), True) >= 4 And GetMon(StructAss.dr("Date"), True) <= 6) Or (Flag = 3 And GetMon(StructAss.dr("Date"), True) >= 7 And GetMon(StructAss.dr("Date"), True) <= 9) Or (Flag = 4 And GetMon(StructAss.dr("Date"), True) >= 10 And GetMon(StructAss.dr("Date"), True) <= 12) Or (Flag = 5 And (GetMon(StructAss.dr("Date"), True) < 4 Or GetMon(StructAss.dr("Date"), True) > 9))
+                    Flg = (Flag = 1) Or (Flag = 2 And GetMon(StructAss.dr("Date"), True) >= 4 And GetMon(StructAss.dr("Date"), True) <= 6) Or (Flag = 3 And GetMon(StructAss.dr("Date"), True) >= 7 And GetMon(StructAss.dr("Date"), True) <= 9) Or (Flag = 4 And GetMon(StructAss.dr("Date"), True) >= 10 And GetMon(StructAss.dr("Date"), True) <= 12) Or (Flag = 5 And GetMon(StructAss.dr("Date"), True) < 4)
                 Else
 
                     ' Otherwise Flag 2 is months 4 to 9 and Flag 3 is months 10 to 3.
@@ -124,6 +124,7 @@ Partial Module DosReports
                         AL.Add(New String() {Transform(Bl, "999 "), SetDateInShowFormat(StructAss.dr("Date")) + "-" + StructAss.dr("DocNo"), Line, CL, TrForm((StructAss.dr("TaxCr") - StructAss.dr("NTax")), "9999999999", 2), TrForm((StructAss.dr("CessCr") - StructAss.dr("NCess")), "9999999999", 2), TrForm((StructAss.dr("TaxCr") - StructAss.dr("NTax")) + StructAss.dr("CessCr") - StructAss.dr("NCess"), "9999999999", 2)})
 
                     End If
+                    Bl += 1
 
                     If Not empty(StructAss.dr("Name").ToString) Then
                         ' Continuation lines are indented 31 spaces. The address is wrapped at
@@ -150,8 +151,10 @@ Partial Module DosReports
                     ' Kept apart so that a failure on the SHE or KCC columns still leaves this
                     ' row's tax and cess in the totals.
                     Try
-                        Tmp(2) += (StructAss.dr("SHECessCr") - StructAss.dr("NSHE") + StructAss.dr("KCCCRED") - StructAss.dr("KCCDIST"))
-                        Tmp(4) += (StructAss.dr("SHECessCr") - StructAss.dr("NSHE") + StructAss.dr("KCCCRED") - StructAss.dr("KCCDIST"))
+                        If FinYear >= 2016 Then
+                            Tmp(2) += (StructAss.dr("SHECessCr") - StructAss.dr("NSHE") + StructAss.dr("KCCCRED") - StructAss.dr("KCCDIST"))
+                            Tmp(4) += (StructAss.dr("SHECessCr") - StructAss.dr("NSHE") + StructAss.dr("KCCCRED") - StructAss.dr("KCCDIST"))
+                        End If
                     Catch
                     End Try
                 End If
@@ -180,7 +183,7 @@ Partial Module DosReports
     Public Sub PrntSRetNote(ByRef OStr As Object, ByVal aNote As Object)
         Dim arr As Object
         Dim Note As Object = RepMacro(aNote)
-        Note = Rep2Macro(aNote, False)
+        Note = Rep2Macro(Note, False)
         ' Wraps the note at width 76 and appends each piece to the caller's OStr.
         arr = NewGetLnArr(Note, 0, 76, True, False, False)
         For i = 0 To arr.Length - 1
