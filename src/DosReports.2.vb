@@ -197,7 +197,7 @@ Partial Module DosReports
         Dim RetStr As String
         RetStr = padright(TxtStr, StrLen, " ")
         If StInd > 0 And StrLen > 0 Then
-            RetStr = RetStr.Substring(StInd - 1, StrLen)
+            RetStr = padright(TxtStr, StInd - 1 + StrLen, " ").Substring(StInd - 1, StrLen)
         End If
         Return RetStr
     End Function
