@@ -146,7 +146,7 @@ Partial Module DosReports
                 Next
                 w1 = ConvAmtText(.dr("TaxPaid") + .dr("IntPaid") + .dr("OthPaid") + .dr("Deduct") + .dr("CessPaid") + .dr("HSE") + .dr("IntPaidEC") + .dr("IntPaidSHE") + .dr("PENLAMT") + .dr("LateFee") + .dr("CCPAID") + .dr("INTPAIDCC") + .dr("CCPENALTY"))
                 ' Long text is sent in compressed print so it fits on one line.
-                aadd(outPRN, "(In words) Rupees " + IIf(w1.Length - 1 > 60, CompOn & w1 & CompOff, w1))
+                aadd(outPRN, "(In words) Rupees " + IIf(w1.Length > 60, CompOn & w1 & CompOff, w1))
                 aadd(outPRN, "Only Tendered by Cash/Cheque/Draft/Pay Order No. " + .dr("CheqNo") + " Dated " + imsTools.SetDateInShowFormat(.dr("ChalDate")))
                 aadd(outPRN, "Drawn on " + .dr("BankName")) : aadd(outPRN, "") : aadd(outPRN, "")
                 aadd(outPRN, "Signature of the tenderer with date")
@@ -168,6 +168,7 @@ Partial Module DosReports
                     PLine(outPRN(i), False)
                 Next
             End If
+            .dr.Close()
         End With
         ' The file name depends only on AssId, so each print for the same assessee writes to the
         ' same name.
