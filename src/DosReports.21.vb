@@ -109,7 +109,7 @@ Partial Module DosReports
             End If
             If Not empty(StructM.dr("City")) Then
                 writestring = Space(9) + Tool.CompOn + Space(42)
-                writestring += StructM.dr("City") + Space(2)
+                writestring &= padright(StructM.dr("City"), 40, " "c) & Space(2)
                 writestring += StructM.dr("Pin")
                 aadd(forms, writestring & Tool.CompOff)
             End If
