@@ -36,13 +36,13 @@ Partial Module DosReports
             If Not empty(StructM.dr("Add2")) Then
                 ' The 42 spaces line the extra address lines up under the Add1 column.
                 TempStr = Space(9) & CompOn & Space(42)
-                TempStr += padright(StructM.dr("Add2"), 2, " "c) & Space(2)
+                TempStr += padright(StructM.dr("Add2"), 40, " "c) & Space(2)
                 TempStr += padright(StructM.dr("Fax"), 2, " "c)
                 aadd(OutStr, TempStr + CompOff)
             End If
             If Not empty(StructM.dr("Add3")) Then
                 TempStr = Space(9) & CompOn & Space(42)
-                TempStr += padright(StructM.dr("Add3"), 2, " "c) & Space(2)
+                TempStr += padright(StructM.dr("Add3"), 40, " "c) & Space(2)
                 aadd(OutStr, TempStr + CompOff)
             End If
             If Not empty(StructM.dr("Add4")) Then
@@ -162,8 +162,9 @@ Partial Module DosReports
                     TRate += AmtArr(i)(w)
                 Next
                 If TRate <> 0 Then
-                    ' TCode keeps the last positive code in the row. It is not reset per row, so a
-                    ' row without one reuses the previous row's code.
+                    ' TCode keeps the last positive code in the row. It is reset per row, so a
+                    ' row without one uses the service rates.
+                    TCode = 0
                     For ij = 1 To AmtArr(i + 7).Length - 1
                         If AmtArr(i + 7)(ij) > 0 Then
                             TCode = AmtArr(i + 7)(ij)
@@ -207,12 +208,11 @@ Partial Module DosReports
             Else
                 TempStr(0) = padright(ChlNo, 7, " "c)
                 ' A 20-character number prints as 7, 8 and 5 characters on three lines. At 15 to
-                ' 19 characters, Substring(15, 5) throws, so the catch returns the number without
-                ' the line breaks.
+                ' 19 characters, the third line holds whatever remains.
                 If ChlNo.Length > 7 Then
                     If ChlNo.Length >= 15 Then
                         TempStr(1) = vbCrLf & Mid(ChlNo, 8, 8)
-                        TempStr(2) = vbCrLf & ChlNo.Substring(15, 5)
+                        TempStr(2) = vbCrLf & Mid(ChlNo, 16, 5)
                     Else
                         TempStr(1) = vbCrLf & ChlNo.Substring(7)
                     End If
