@@ -37,12 +37,13 @@ Partial Module DosReports
                 Case 1
                     ' Flag 1 is the whole financial year. For example, FinYear 2015 gives
                     ' "01/04/2015 To 31/03/2016". Flag 2 is the first half and Flag 3 the second
-                    ' half. Other flags leave the period text empty.
+                    ' half, or the first and second quarters for FinYear 2012 with SetupArr(3) at
+                    ' 2 or less. Other flags leave the period text empty.
                     PerStr = "01/04/" & Transform(FinYear, "9999") & " To 31/03/" & Transform(FinYear + 1, "9999")
                 Case 2
-                    PerStr = "01/04/" & Transform(FinYear, "9999") & " To 30/09/" & Transform(FinYear, "9999")
+                    PerStr = "01/04/" & Transform(FinYear, "9999") & " To " & IIf(FinYear = 2012 And SetupArr(3) <= 2, "30/06/", "30/09/") & Transform(FinYear, "9999")
                 Case 3
-                    PerStr = "01/10/" & Transform(FinYear, "9999") & " To 31/03/" & Transform(FinYear + 1, "9999")
+                    PerStr = IIf(FinYear = 2012 And SetupArr(3) <= 2, "01/07/" & Transform(FinYear, "9999") & " To 30/09/" & Transform(FinYear, "9999"), "01/10/" & Transform(FinYear, "9999") & " To 31/03/" & Transform(FinYear + 1, "9999"))
             End Select
             PLine(padcentre("(For the period from " & PerStr & ")", 78) & BoldOff, False)
             RetArr.Add(PerStr)
@@ -144,16 +145,17 @@ Partial Module DosReports
                         TotArr(3) = TotArr(3) + StructAss.dr!TaxVal
                         TotArr(4) = TotArr(4) + (StructAss.dr!CessVal + StructAss.dr!SHEVal)
                         Try
-                            ' CNCess and KCCVAL are added whenever they can be read, whatever
-                            ' FinYear is. If the addition throws, the cess total keeps only cess
+                            ' From FinYear 2016, CNCess and KCCVAL are added whenever they can be
+                            ' read. If the addition throws, the cess total keeps only cess
                             ' and SHE for that row.
-                            TotArr(4) = TotArr(4) + (StructAss.dr!CNCess + StructAss.dr!KCCVAL)
+                            If FinYear >= 2016 Then TotArr(4) = TotArr(4) + (StructAss.dr!CNCess + StructAss.dr!KCCVAL)
                         Catch
                         End Try
                     End If
                 Catch
                 End Try
             End While
+            StructAss.dr.Close()
             ' With SpecPrnt, the header and detail lines are already printed, but the printed
             ' total footer is skipped.
             If SpecPrnt Then
