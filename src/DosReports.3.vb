@@ -717,6 +717,8 @@ Partial Module DosReports
                 End If
                 PrnOputDet(0, SetAry(3) + 1, False)
                 PrnOputDet(1, SetAry(3) + 1, False)
+                PymntAry = Nothing
+                ReDim Preserve PymntAry(0)
                 If Not empty(Tool.SetupArr(50)) Then
                     aadd(PymntAry, "")
                     PrntSRetNote(PymntAry, Tool.SetupArr(50))
@@ -738,6 +740,8 @@ Partial Module DosReports
                 PrnRule6Det(FrmRule6Chl.RULE63, SetAry(3) + 1, False)
                 PrnRule6Det(FrmRule6Chl.RULE64A, SetAry(3) + 1, False)
                 PrnRule6Det(FrmRule6Chl.RULE64C, SetAry(3) + 1, False)
+                PymntAry = Nothing
+                ReDim Preserve PymntAry(0)
                 If Not empty(Tool.SetupArr(51)) Then
                     aadd(PymntAry, "")
                     PrntSRetNote(PymntAry, Tool.SetupArr(51))
