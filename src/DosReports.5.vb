@@ -50,7 +50,7 @@ Partial Module DosReports
                         ' In this setup the period is a quarter selected by MArr(3) from 1 to 4;
                         ' otherwise it is a half-year. Example: MArr(3) = 3 selects months 7 to 9.
                         If FinYear = 2012 And SetupArr(3) <= 2 Then
-                            StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM OPUT WHERE [SERV] = ? AND [MONTH] >= " & IIf(MArr(3) = 1, "1", IIf(MArr(3) = 2, "4", IIf(MArr(3) = 3, "7", "10"))) & " AND [MONTH] <= " & IIf(MArr(3) = 1, "3", IIf(MArr(3) = 2, "6", IIf(MArr(3) = 3, "9", "12"))), StructAss.con)
+                            StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM OPUT WHERE [SERV] = ? AND [MONTH] >= " & IIf(MArr(3) = 1, "1", IIf(MArr(3) = 2, "4", IIf(MArr(3) = 3, "7", "10"))) & " AND [MONTH] <= " & IIf(MArr(3) = 1, "3", IIf(MArr(3) = 2, "6", IIf(MArr(3) = 3, "9", "12"))) & " ORDER BY [SERV],[MONTH]", StructAss.con)
                         Else
                             ' MArr(3) = 1 selects months 1..6; any other value selects months
                             ' 7..12.
@@ -143,8 +143,8 @@ Partial Module DosReports
                                             End If
                                         Else
                                             ' Quarterly returns in this setup process only the
-                                            ' slot equal to MArr(3).
-                                            If l <> MArr(3) Then Continue For
+                                            ' slot that holds quarter MArr(3) within its half.
+                                            If l <> IIf(MArr(3) >= 3, MArr(3) - 2, MArr(3)) Then Continue For
                                         End If
                                     Else
                                         PayDiff = IIf(MArr(3) = 1, l, l + Mp)
@@ -216,10 +216,11 @@ Partial Module DosReports
                                                     If StructAss.dr.Item("ChalDate") < StructAss.dr.Item("DueDt") And PA < 0 Then
                                                         If PA < 0 And Not empty(LastDueDt) And NetCBal > 0 Then
                                                             Totpay = True
+                                                            Dim Clr As Double = IIf(-PA < NetCBal, -PA, NetCBal)
                                                             NetCBal = NetCBal + PA
                                                             C5 = IIf(StructAss.dr.Item("ChalDate") > LastDueDt, GetDayDiff(LastDueDt, StructAss.dr.Item("ChalDate"), True), 0)
-                                                            C4 = IntSCal(-PA, StructAss.dr.Item("ChalDate"), LastDueDt)
-                                                            If NetCBal > 0 Then
+                                                            C4 = IntSCal(Clr, StructAss.dr.Item("ChalDate"), LastDueDt)
+                                                            If Clr > 0 Then
                                                                 AddBlkArr(PArr(l)(2), 8, False)
                                                                 JVal = PArr(l)(2).Length - 1
                                                                 PArr(l)(2)(JVal)(1) = 0
@@ -229,7 +230,7 @@ Partial Module DosReports
                                                                 PArr(l)(2)(JVal)(5) = StructAss.dr.Item("ChalDate")
                                                                 PArr(l)(2)(JVal)(6) = C5
                                                                 PArr(l)(2)(JVal)(7) = C4
-                                                                PArr(l)(2)(JVal)(8) = -PA
+                                                                PArr(l)(2)(JVal)(8) = Clr
                                                             End If
                                                         End If
                                                     End If
@@ -323,7 +324,7 @@ Partial Module DosReports
                                                 C2 = IntSCal(NetCBal, DueDt, LastDueDt)
                                             End If
                                             If NetCBal > 0 Then
-                                                AddBlankObjInArr(PArr(l)(2), 8, 1, Nothing)
+                                                AddBlkArr(PArr(l)(2), 8, False)
                                                 JVal = PArr(l)(2).Length - 1
                                                 PArr(l)(2)(JVal)(1) = 0
                                                 PArr(l)(2)(JVal)(2) = 0
@@ -510,7 +511,7 @@ Partial Module DosReports
                                 ' A slot is printed when it has a payable amount or at least one
                                 ' row.
                                 If Not empty(PArr(l)(1)) Or Not IsNothing(PArr(l)(2)) Then
-                                    If FinYear = 2012 And SetupArr(3) <= 2 Then
+                                    If FinYear = 2012 And SetupArr(3) <= 2 And AssRetType <> 1 Then
                                         ' With quarterly slots, this keeps only the slot of the
                                         ' quarter being reported. Slot 2 is dropped for quarters 1
                                         ' and 3, and slot 1 for quarters 2 and 4.
