@@ -74,6 +74,10 @@ Partial Module DosReports
         ' "Y" when N2 or either exemption notification is present.
         NotiArr(1) = IIf(Not Tool.empty(NotiArr(2)) Or Not Tool.empty(NotiArr(8)) Or Not Tool.empty(NotiArr(9)), "Y", "N")
         NotiArr(4) = IIf(Not Tool.empty(NotiArr(5)), "Y", "N")
+        ' When neither service-type flag is ticked, the first is ticked by default.
+        If Trim(NotiArr(6)) = "" And Trim(NotiArr(7)) = "" Then
+            NotiArr(6) = "\/"
+        End If
 
         Try
             If HtmlFlg Then
@@ -109,10 +113,6 @@ Partial Module DosReports
                 End If
             End If
         Catch : End Try
-        ' When neither service-type flag is ticked, the first is ticked by default.
-        If Trim(NotiArr(6)) = "" And Trim(NotiArr(7)) = "" Then
-            NotiArr(6) = "\/"
-        End If
     End Sub
 
 End Module
