@@ -49,7 +49,11 @@ Partial Module DosReports
 
             While StructAss.dr.Read
                 ' Each record is read inside its own Try. If a record fails partway, it is
-                ' skipped, but whatever it already added to the rows stays in the totals.
+                ' skipped, and the rows are put back as they were before that record.
+                Dim Snap(ArrForPrt.Length - 1) As Object
+                For Inc = 1 To ArrForPrt.Length - 1
+                    Snap(Inc) = CType(ArrForPrt(Inc), Array).Clone()
+                Next
                 Try
                     UpdatedFlg = True
                     ' The stored month is rebased to a column number. In quarter 3, month 8 lands
@@ -582,7 +586,11 @@ Partial Module DosReports
                         End If
 
                     Catch : End Try
-                Catch : End Try
+                Catch
+                    For Inc = 1 To ArrForPrt.Length - 1
+                        ArrForPrt(Inc) = Snap(Inc)
+                    Next
+                End Try
             End While
             DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         Catch : End Try
