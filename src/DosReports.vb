@@ -56,6 +56,7 @@ Partial Module DosReports
             End If
             If NewPgFlg = True Then
                 GetPageBreak(True)
+                If WrtStr <> PageBrk Then PLine(WrtStr)
             Else
                 Crow = Crow + 1                 'EACH TIME ROW IS PRINTED WHICH IS NOT NEW PAGE THEN ROW COUNTER INCREMENTS
             End If
@@ -365,6 +366,7 @@ Partial Module DosReports
         Dim TAStr As String
         Dim IUStr As Integer
         Dim RetnChar As Boolean
+        Dim WrdSplit As Boolean = False
         posi = -1
         Try
             TStr = padright(LnStr, ChkLen, " ")
@@ -413,6 +415,7 @@ Partial Module DosReports
                                     RetLnArr(0) = Mid(TStr, 1, IUStr)
                                 Else
                                     RetLnArr(0) = TStr
+                                    WrdSplit = True
                                 End If
                             Else
                                 RetLnArr(0) = TStr
@@ -437,13 +440,13 @@ Partial Module DosReports
             RetLnArr(0) = RetLnArr(0)
             ' Moves past the text just taken: its length without trailing spaces, less the added
             ' indent. RTrim strips only spaces, so a kept CRLF is counted and skipped. Without a
-            ' CRLF, one more is added for the space the line broke on. Example: start 1, indent 0
-            ' and line "abc def" give next start 9.
+            ' CRLF, one more is added for the space the line broke on, unless a long word was split
+            ' with no space. Example: start 1, indent 0 and line "abc def" give next start 9.
             StInd = StInd + (RTrim(RetLnArr(0)).ToString.Length - BfrSpc)
             RetnChar = False
             If posi = -1 Then
                 RetnChar = False
-                StInd += 1
+                If WrdSplit = False Then StInd += 1
             Else : RetnChar = True
             End If
             RetLnArr(0) = RetLnArr(0).ToString.Replace(vbCrLf, "")
@@ -464,7 +467,7 @@ Partial Module DosReports
     Public Sub PrnLine(Optional ByVal PrnVal As String = " ", Optional ByVal Don As Boolean = False, Optional ByVal Bon As Boolean = False, Optional ByVal TxtLen As Integer = 0, Optional ByVal Uon As Boolean = False)
         If Don = True And Bon = False Then
             If TxtLen = 0 Then TxtLen = 38
-            If (PrnVal.Length - 1) <= TxtLen Then
+            If PrnVal.Length <= TxtLen Then
                 PLine("|" & DwidthOn & padcentre(PrnVal, TxtLen) & DwidthOff & "|")
             Else
                 PLine("|" & Boldon & padcentre(PrnVal, 76) & BoldOff & "|")
