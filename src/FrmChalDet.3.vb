@@ -39,9 +39,10 @@ Partial Public Class FrmChalDet
                     CmbChlServ.Text = Tool.padright(DGrdLst.CurrentRow.Cells("SERVNAME").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("SERV").Value
                     ' CTYPE is stored 1-based and combo indexes are 0-based, so type 1 selects
                     ' index 0. A blank value gives Val = 0 and index -1, which clears the
-                    ' selection. A value past the list throws, and the empty Catch then skips
-                    ' every remaining assignment in this block.
-                    CmbChlType.SelectedIndex = Val(StructAss.dr("CTYPE").ToString()) - 1
+                    ' selection. A value outside the list also clears the selection.
+                    Dim ChlTypeIdx As Integer = CInt(Val(StructAss.dr("CTYPE").ToString()) - 1)
+                    If ChlTypeIdx < -1 OrElse ChlTypeIdx >= CmbChlType.Items.Count Then ChlTypeIdx = -1
+                    CmbChlType.SelectedIndex = ChlTypeIdx
                     TxtChlNo.Text = StructAss.dr("CHALNO").ToString()
                     TxtChlDate.SetDateInShowFormat(StructAss.dr("CHALDATE").ToString(), False)
                     ' Only "Y" selects index 0. Any other value, including blank, selects index 1.
