@@ -49,6 +49,7 @@ Partial Public Class FrmChalDet
         Next
         StructAss.cmd = New OleDbCommand("SELECT * FROM CRED ORDER BY MONTH", StructAss.con)
         StructAss.dr = StructAss.cmd.ExecuteReader
+        Try
         Do While StructAss.dr.Read
             ' Month must be between 1 and 12, or the indexing throws.
             LessChalCred(StructAss.dr("Month"))(1) = LessChalCred(StructAss.dr("Month"))(1) + StructAss.dr("CTot")
@@ -66,7 +67,9 @@ Partial Public Class FrmChalDet
             End Try
 
         Loop
+        Finally
         DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+        End Try
         StructAss.cmd = New OleDbCommand("SELECT * FROM CHAL ORDER BY MONTH", StructAss.con)
         CurrentPosi = 1
         Try
@@ -81,6 +84,7 @@ Partial Public Class FrmChalDet
             StructAss.cmd = New OleDbCommand("SELECT * FROM CHAL ORDER BY MONTH", StructAss.con)
         End Try
         StructAss.dr = StructAss.cmd.ExecuteReader
+        Try
         Do While StructAss.dr.Read
             If AssRetType = 2 Then
                 ' Quarterly returns book each challan at its quarter's last month: quarter 2 goes
@@ -106,7 +110,9 @@ Partial Public Class FrmChalDet
             Catch
             End Try
         Loop
+        Finally
         DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+        End Try
         Dim CsFix As Double = 0
         Dim CurFix As Double = 0
         Dim HDFix As Double = 0
