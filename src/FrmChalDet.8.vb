@@ -43,6 +43,7 @@ Partial Public Class FrmChalDet
         StructAss.cmd = New OleDbCommand("SELECT * FROM CHAL WHERE [MONTH] = " & CmbMonQtr.SelectedIndex + 1 & " AND [SERV] = " & ServId & " AND CTYPE < 3" & _
                 IIf(xCondStr.Trim = "", "", " AND ") & xCondStr, StructAss.con)
         StructAss.dr = StructAss.cmd.ExecuteReader
+        Try
         While StructAss.dr.Read
 
             ' HFlag is ByRef, so a caller can carry it across calls to write the header only once.
@@ -114,7 +115,7 @@ Partial Public Class FrmChalDet
             StCred -= StructAss.dr("TaxCred")
             CsCred -= StructAss.dr("CessCred")
             SheCred -= StructAss.dr("HSECRED")
-            KCCCred -= StructAss.dr("KCCCRED")
+            KCCCred -= Val(StructAss.dr("KCCCRED").ToString)
 
             ' The picture lengths set the text column widths and must stay in line with the header
             ' text.
@@ -145,11 +146,13 @@ Partial Public Class FrmChalDet
             AdvSt += StructAss.dr("AdvTax")
             AdvCess += StructAss.dr("AdvCess")
             AdvShe += StructAss.dr("AdvShe")
-            AdvKCC += StructAss.dr("KCCADVTAX")
+            AdvKCC += Val(StructAss.dr("KCCADVTAX").ToString)
         End While
 
         ' The reader is disposed before the totals, which use only the accumulated values.
+        Finally
         Call DisposeCmd(StructAss.cmd, StructAss.dr)
+        End Try
 
         ' Totals appear only if a header was written. The Tax Unpaid total is the final running
         ' balance, not a sum.
