@@ -262,7 +262,7 @@ Partial Public Class FrmChalDet
                 ' Sbc_Prvpd below.
                 If (AdjTax + Ed + Ex) > 0 Then
 
-                    MSg = "Adjust Tax PaidAdvance" & Transform(AdjTax + Ed + Ex, "9999999999")
+                    MSg = "Adjust Tax PaidAdvance" & Transform(AdjTax + Ed + Ex + ServAdvTax, "9999999999")
 
                     ''---------------- Start Code to Print on Text
 
@@ -304,7 +304,7 @@ Partial Public Class FrmChalDet
                     Sbc_Prvpd = Sbc_Prvpd - ServAdvTax
                     Sbc_Prvpd = IIf(Sbc_Prvpd > 0, Sbc_Prvpd, 0)
 
-                    ActuralCal = IsSurCharge1 + TxPayble + IntPrvPd + Sbc_Prvpd
+                    ActuralCal = IsSurCharge1 + TxPayble + IntPrvPd + Cess_Prvpd + Sbc_Prvpd
 
                     PrnTaxPay(CrDtl, ActuralCal, IsSurCharge1, TxPayble, CenVatCrAmt, CenTaxAmt, IntPrvPd, AdvTxCr, Cess_Prvpd, Sbc_Prvpd, TxCurCr)
                 End If
