@@ -820,7 +820,7 @@ Partial Public Class FrmChalDet
         '
         Me.Label277.AutoSize = True
         Me.Label277.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer))
-        Me.Label277.Location = New System.Drawing.Point(455, 86)
+        Me.Label277.Location = New System.Drawing.Point(456, 64)
         Me.Label277.Name = "Label277"
         Me.Label277.Size = New System.Drawing.Size(73, 15)
         Me.Label277.TabIndex = 55
