@@ -245,6 +245,7 @@ Partial Public Class FrmChalDet
                 I += 1
 
             Catch
+                If DGrdLst.Rows.Count > I Then DGrdLst.Rows.RemoveAt(I)
             End Try
         End While
 
