@@ -22,6 +22,7 @@ Public Class FrmImport
                 xApp.Workbooks(1).Close(False)
             End If
             xApp.Quit()
+            xApp = Nothing
         Catch ex As Exception
             Return False
         End Try
@@ -74,6 +75,7 @@ Public Class FrmImport
     End Sub
 
     Private Sub BtnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImport.Click
+        If IsNothing(xApp) Then xApp = New Microsoft.Office.Interop.Excel.ApplicationClass
         If Not ImpTaxCredit Then
             Try
                 workbooks = xApp.Workbooks
@@ -170,6 +172,7 @@ Public Class FrmImport
                                         If EntFlg <> "" Then EntFlg += " OR "
                                         EntFlg += " [ENTFLG] = " & FrmIPutCrdt.CREDITBYOTHER
                                     End If
+                                    If EntFlg = "" Then EntFlg = " 1 = 0"
                                     CondStr += EntFlg & ")"
                                 End If
                             End If
@@ -180,7 +183,7 @@ Public Class FrmImport
                             End If
                             For Iden = 0 To ServArr.Count - 1
                                 Dim IsDateIsMatch As Boolean = Val(SetDateInSaveFormat(ServArr(Iden)(0))) >= ImpDate8FromMon
-                                If IsDateIsMatch And Val(SetDateInSaveFormat(ServArr(Iden)(0))) <= ImpDate8ToMon Then
+                                If IsDateIsMatch And Val(SetDateInSaveFormat(ServArr(Iden)(0))) <= ImpDate8ToMon And IsCreditSelected(ServArr(Iden)(11)) Then
                                     Dim SrvNam As String = ServArr(Iden)(3)
                                     Dim ServId As Integer = GetServiceID(SrvNam)
                                     If ServId > 0 Then
@@ -218,7 +221,7 @@ Public Class FrmImport
         If TabId = 0 Then
             TabId = GetNextId(StructAss.con, "CRED")
             DBQuery(StructAss.con, "INSERT INTO CRED ([TABID],[MONTH]) VALUES (" & TabId & "," & xMonthId & ")")
-            DBQuery(StructAss.con, "UPDATE CRED SET [PREMID] = 0,[INPUT] = 0,[CGOOD] = 0,[ISERV] = 0,[IDIST] = 0,[CVLTU] = 0,[CTOT] = 0,[EDINPUT] = 0,[EGOOD] = 0,[ESERV] = 0,[EDIDIST] = 0,[EDLTU] = 0,[ETOT] = 0,[SHEINPUT] = 0,[SHEGOOD] = 0,[SHESERV] = 0,[SHEIDIST] = 0,[SHELTU] = 0,[SHETOT] = 0,[EXMGOOD] = 0 WHERE TABID = " & TabId)
+            DBQuery(StructAss.con, "UPDATE CRED SET [PREMID] = 0,[INPUT] = 0,[CGOOD] = 0,[ISERV] = 0,[IDIST] = 0,[CVLTU] = 0,[CTOT] = 0,[EDINPUT] = 0,[EGOOD] = 0,[ESERV] = 0,[EDIDIST] = 0,[EDLTU] = 0,[ETOT] = 0,[SHEINPUT] = 0,[SHEGOOD] = 0,[SHESERV] = 0,[SHEIDIST] = 0,[SHELTU] = 0,[SHETOT] = 0,[EXMGOOD] = 0,[STOTH] = 0,[EDUOTH] = 0,[SHEOTH] = 0 WHERE TABID = " & TabId)
         End If
         Select Case EntFlag
             Case FrmIPutCrdt.CREDITCAPGOODS
@@ -244,7 +247,7 @@ Public Class FrmImport
 
 
     Private Function GetMonthId(ByVal xMonthStr As String) As Integer
-        Dim MonthId As Integer = 1
+        Dim MonthId As Integer = 0
         Select Case xMonthStr
             Case "APRIL" : MonthId = 1
             Case "MAY" : MonthId = 2
@@ -260,6 +263,18 @@ Public Class FrmImport
             Case "MARCH" : MonthId = 12
         End Select
         Return MonthId
+    End Function
+
+    Private Function IsCreditSelected(ByVal xType As Object) As Boolean
+        If optAll.Checked Then Return True
+        Select Case xType
+            Case "Capital Goods" : Return chkCapital.Checked
+            Case "Inputs" : Return chkInput.Checked
+            Case "Distributor" : Return ChkDistr.Checked
+            Case "From LTU" : Return ChkLTU.Checked
+            Case "Others" : Return ChkOthr.Checked
+            Case Else : Return chkIServices.Checked
+        End Select
     End Function
 
     Private Function GetImpDateInSaveFormat(ByVal xDate As String) As String
@@ -320,8 +335,8 @@ Public Class FrmImport
         UpdtStr += "[DATE] = '" & GetImpDateInSaveFormat(CVatArr(0)) & "',[DOCNO] = '',[NAME] = '" & Replace(CVatArr(1), "'", "''") & "',[REGNO] = '" & Replace(CVatArr(2), "'", "''") & "',[IADDR] = '',"
         UpdtStr += "[ISERV] = " & xServId & ",[BDATE] = '" & GetImpDateInSaveFormat(CVatArr(5)) & "',[IVAL] = " & Val(CVatArr(6)) & ","
         UpdtStr += "[TAXR] = " & Math.Round(100 * Val(CVatArr(7)) / Val(CVatArr(6)), 2, MidpointRounding.AwayFromZero) & ","
-        UpdtStr += "[CESSR] = " & Math.Round(100 * Val(CVatArr(8)) / Val(CVatArr(7)), 2, MidpointRounding.AwayFromZero) & ","
-        UpdtStr += "[SHERATE] = " & Math.Round(100 * Val(CVatArr(9)) / Val(CVatArr(7)), 2, MidpointRounding.AwayFromZero) & ","
+        UpdtStr += "[CESSR] = " & IIf(Val(CVatArr(7)) = 0, 0, Math.Round(100 * Val(CVatArr(8)) / Val(CVatArr(7)), 2, MidpointRounding.AwayFromZero)) & ","
+        UpdtStr += "[SHERATE] = " & IIf(Val(CVatArr(7)) = 0, 0, Math.Round(100 * Val(CVatArr(9)) / Val(CVatArr(7)), 2, MidpointRounding.AwayFromZero)) & ","
         UpdtStr += "[TAXVAL] = " & Val(CVatArr(7)) & ",[CESSVAL] = " & Val(CVatArr(8)) & ",[SHEVAL] = " & Val(CVatArr(9)) & ","
         UpdtStr += "[ICR] = " & Val(CVatArr(10))
         UpdtStr += " WHERE TABID = " & TabId
