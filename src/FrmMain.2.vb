@@ -63,11 +63,13 @@ Partial Public Class FrmMain
                                 Dim MainEXEFile As String = IIf(MainPCFlag = "M", "eSERVu.exe", "LanSERVu.exe")
                                 Try
                                     If MainPCFlag = "M" Then
-                                        Shell(EXEPATH & "\sUpdate.exe M " & EXEPATH & " " & MainEXEFile, AppWinStyle.NormalFocus)
+                                        Shell("""" & EXEPATH & "\sUpdate.exe"" M """ & EXEPATH & """ " & MainEXEFile, AppWinStyle.NormalFocus)
                                     Else
                                         CopyFilesToLan("sUpdate.exe", EXEPATH)
                                         If MsgBox("Latest Service Tax Software version : " & Strnewver & " Update Dated : " & StrDate & vbCrLf & "Check your Service Tax Software version at SERVER !" & vbCrLf & "(Update of Service Tax Software at SERVER is must before LAN Update)" & vbCrLf & "if it is new version " & Strnewver & " then you can update this LAN Computer" & vbCrLf & vbCrLf & "Do you wish to Update this LAN Computer ?", MsgBoxStyle.Information + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                                            Shell(EXEPATH & "\sUpdate.exe L " & LanFilePath & " " & EXEPATH, AppWinStyle.NormalFocus)
+                                            Shell("""" & EXEPATH & "\sUpdate.exe"" L """ & LanFilePath & """ """ & EXEPATH & """", AppWinStyle.NormalFocus)
+                                        Else
+                                            Exit Sub
                                         End If
                                     End If
 
