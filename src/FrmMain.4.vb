@@ -225,6 +225,7 @@ Partial Public Class FrmMain
                             ' Any WebException, whether not found or no network, counts as the
                             ' file being missing and leads to the upload below.
                             lResponse = lRequest.GetResponse()
+                            lResponse.Close()
                             bStatus = True
                         Catch ex As System.Net.WebException
                             Dim resp As System.Net.WebResponse = ex.Response
