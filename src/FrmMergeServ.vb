@@ -37,6 +37,7 @@ Public Class FrmMergeServ
 
             Tool.StructM.cmd = New OleDbCommand("SELECT * FROM SASS WHERE TABID= " & Tool.AssId, Tool.StructM.con)
             Tool.StructM.dr = Tool.StructM.cmd.ExecuteReader
+            Try
             Tool.StructM.dr.Read()
             ' Read runs before HasRows. With no matching row the slots stay unchanged, but the
             ' records below are still moved.
@@ -52,7 +53,9 @@ Public Class FrmMergeServ
                     End If
                 Next
             End If
-            Tool.DisposeCmd(Tool.StructM.cmd, Tool.StructM.dr, Nothing)
+            Finally
+                Tool.DisposeCmd(Tool.StructM.cmd, Tool.StructM.dr, Nothing)
+            End Try
             ' Each update runs on its own. If one throws, the rest are skipped and the catch only
             ' shows the error.
             Tool.DBQuery(Tool.StructAss.con, "UPDATE OPUT SET SERV = " & tocode & " WHERE SERV = " & tempid, True)
