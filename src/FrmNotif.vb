@@ -65,8 +65,8 @@ Public Class FrmNotif
     End If
     StructSM.dr = StructSM.cmd.ExecuteReader
     Do While StructSM.dr.Read
-      ' A record that throws is skipped. Because i advances only after a full row is written, the
-      ' next record reuses that row.
+      ' A record that throws is skipped. Because i advances only after a full row is written, its
+      ' partly filled row is removed.
       Try
         DGrdLst.Rows.Add(1)
         DGrdLst.Rows(i).Cells(NOTNO.Index).Value = StructSM.dr("NOTNO").ToString
@@ -84,6 +84,7 @@ Public Class FrmNotif
         DGrdLst.Rows(i).Cells(FileName.Index).Value = StructSM.dr("FILENM").ToString
         i += 1
       Catch
+        If DGrdLst.Rows.Count > i AndAlso Not DGrdLst.Rows(i).IsNewRow Then DGrdLst.Rows.RemoveAt(i)
       End Try
     Loop
     DisposeCmd(StructSM.cmd, StructSM.dr, Nothing)
@@ -469,6 +470,8 @@ Public Class FrmNotif
     Catch ex As Exception
       My.Computer.FileSystem.WriteAllText(lcSLIBDestPath & "\slib" & CmbFY.Text.Trim & ".txt", Err.Description, True)
     End Try
+    If lcSQLrdr IsNot Nothing Then lcSQLrdr.Close()
+    If lcSQLCmd IsNot Nothing Then lcSQLCmd.Dispose()
 
     ' This message appears even when some downloads failed. Those failures are recorded in the
     ' log.
