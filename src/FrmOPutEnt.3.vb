@@ -59,6 +59,7 @@ Partial Public Class FrmOPutEnt
                 ' TmpLnCnt advances only when the whole row was filled without an exception.
                 TmpLnCnt = TmpLnCnt + 1
             Catch
+                If DGrdLst.Rows.Count > TmpLnCnt AndAlso Not DGrdLst.Rows(TmpLnCnt).IsNewRow Then DGrdLst.Rows.RemoveAt(TmpLnCnt)
             End Try
         End While
         DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
