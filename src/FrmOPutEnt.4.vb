@@ -78,11 +78,10 @@ Partial Public Class FrmOPutEnt
     End Sub
 
     ''' <summary>
-    ''' Months are counted from April, so April is 1 and March is 12. Any unmatched text falls back
-    ''' to 1, the same as April.
+    ''' Months are counted from April, so April is 1 and March is 12. Any unmatched text gives 0.
     ''' </summary>
     Private Function GetMonthId(ByVal xMonthStr As String) As Integer
-        GetMonthId = 1
+        GetMonthId = 0
         Select Case xMonthStr
             Case "APRIL" : GetMonthId = 1
             Case "MAY" : GetMonthId = 2
