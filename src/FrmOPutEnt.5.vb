@@ -23,9 +23,9 @@ Partial Public Class FrmOPutEnt
             Dim TotLines As Integer = 0
             Dim I As Integer = 0
             Dim NewTabId As Integer = 0
-            ' Val reads only the leading number, so "15%" gives 15. The result is stored as an
-            ' Integer, so a fractional rate becomes a whole number.
-            Dim CSVTaxRate As Integer = Val(Line2RowArray(8))
+            ' Val reads only the leading number, so "15%" gives 15. The result is stored as a
+            ' Double, so a fractional rate keeps its decimals.
+            Dim CSVTaxRate As Double = Val(Line2RowArray(8))
 
             Dim CSVServId As Integer = GetServiceID(Line2RowArray(3))
 
