@@ -163,10 +163,10 @@ Partial Public Class FrmOutPut
         ChkCompSchm.Checked = False
         ChkCompSchm.Visible = False
         DGrdOpPercDet.Rows.Clear()
+        RdExclTax.Checked = True
         RdExclTax.Checked = IIf(Val(GetValue(StructY.con, "SELECT OPTAXES FROM YSETUP", False).ToString.Trim) <> 1, True, False)
         RdInclTax.Checked = Not RdExclTax.Checked
         ChkServPrvdPart.Checked = False
-        RdExclTax.Checked = True
         ChkReversal()
         ChngColorColumn()
         CboOAbatNotifNo1.Text = ""
