@@ -169,6 +169,7 @@ Partial Public Class FrmOutPut
             StructAss.cmd = New OleDbCommand("SELECT * FROM OPUT WHERE TABID = ?", StructAss.con)
             StructAss.cmd.Parameters.AddWithValue("@TABID", DGrdLst.CurrentRow.Cells("TABID").Value)
             StructAss.dr = StructAss.cmd.ExecuteReader()
+            Try
             StructAss.dr.Read()
             If StructAss.dr.HasRows Then
                 TxtOTaxPaid.Text = StructAss.dr("SVAL").ToString
@@ -194,6 +195,7 @@ Partial Public Class FrmOutPut
                 ' FillCatgGrid reads ChkCompSchm.Checked, so the compensation-scheme flag must be
                 ' loaded above before this call. The grid must also be filled before the
                 ' totals-row sums below.
+                DGrdOpPercDet.Rows.Clear()
                 FillCatgGrid(DGrdLst.CurrentRow.Cells("SERV").Value, StructAss.dr)
                 TxtOServTot.Text = StructAss.dr("TAXSERV").ToString
                 TxtOAbtRt1.Text = StructAss.dr("ABATEM").ToString
@@ -252,9 +254,13 @@ Partial Public Class FrmOutPut
                 ' These cells are read by index, so reordering the grid columns changes this
                 ' total. With cells 7 to 12 at 100, 20, 30, 40, 5 and 5, the result is 150 - 50 =
                 ' 100.
+                If DGrdOpPercDet.Rows.Count > 0 Then
                 TxtOServTotI.Text = Val(DGrdOpPercDet.Rows(DGrdOpPercDet.Rows.Count - 1).Cells(7).Value) + Val(DGrdOpPercDet.Rows(DGrdOpPercDet.Rows.Count - 1).Cells(8).Value) + Val(DGrdOpPercDet.Rows(DGrdOpPercDet.Rows.Count - 1).Cells(9).Value)
 
                 TxtOServTotI.Text = TxtOServTotI.Value - Val(DGrdOpPercDet.Rows(DGrdOpPercDet.Rows.Count - 1).Cells(10).Value) - Val(DGrdOpPercDet.Rows(DGrdOpPercDet.Rows.Count - 1).Cells(11).Value) - Val(DGrdOpPercDet.Rows(DGrdOpPercDet.Rows.Count - 1).Cells(12).Value)
+                Else
+                TxtOServTotI.Text = 0
+                End If
                 SetNotifications(CboOAbatNotifNo1, TxtOAbtNotifNo)
 
                 SetNotifications(CboOExmpNotifNo1, CboNSerNo1)
@@ -264,8 +270,10 @@ Partial Public Class FrmOutPut
                 ' change that call made to TxtOAbtNotifNo.
                 TxtOAbtNotifNo.Text = StructAss.dr("N1").ToString
             End If
+            Finally
             ' The reader and command are released whether or not a record was found.
             DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+            End Try
         End If
     End Sub
 
