@@ -72,7 +72,7 @@ Partial Public Class FrmOutPut
                             ' Inverts incl = excl + excl*(1 - A/100)*C/100, so excl =
                             ' incl*10000/(10000 + 100C - C*A). With C = 12.36 and A = 0, 11236
                             ' gives back 10000.
-                            percn = DGrdOpPercDet.Rows(i).Cells(rn1).Value * 10000 / (10000 + (100 * Charges) - Charges * TxtOAbtRt1.Value())
+                            percn = Val(DGrdOpPercDet.Rows(i).Cells(rn1).Value) * 10000 / (10000 + (100 * Charges) - Charges * TxtOAbtRt1.Value())
 
                             DGrdOpPercDet.Rows(i).Cells(rn1 - 6).Value = Math.Round(percn, 0, MidpointRounding.AwayFromZero)
                         Next
@@ -80,7 +80,7 @@ Partial Public Class FrmOutPut
                         ' not six.
                         For rn2 = OpRule61I.Index To OpOtherI.Index
                             If Val(DGrdOpPercDet.Rows(i).Cells(rn2).Value) > 0 Then
-                                percn = DGrdOpPercDet.Rows(i).Cells(rn2).Value * 10000 / (10000 + (100 * Charges) - Charges * TxtOAbtRt1.Value())
+                                percn = Val(DGrdOpPercDet.Rows(i).Cells(rn2).Value) * 10000 / (10000 + (100 * Charges) - Charges * TxtOAbtRt1.Value())
 
                                 DGrdOpPercDet.Rows(i).Cells(rn2 - 4).Value = GetRoundedVal(percn, 0, ToolModule.RoundType.Round)
                             Else
@@ -230,9 +230,9 @@ Partial Public Class FrmOutPut
             If Val(DGrdOpPercDet.Rows(i).Cells("OpProv").Value) <> 0 Or Val(DGrdOpPercDet.Rows(i).Cells("OpAdv").Value) <> 0 Or _
             Val(DGrdOpPercDet.Rows(i).Cells("OpConsid").Value) <> 0 Or Val(DGrdOpPercDet.Rows(i).Cells("OpExport").Value) <> 0 Or _
             Val(DGrdOpPercDet.Rows(i).Cells("OpExempt").Value) <> 0 Or _
-            Val(DGrdOpPercDet.Rows(i).Cells("OpPAgent").Value <> 0 Or Val(DGrdOpPercDet.Rows(i).Cells("OpRule61").Value) <> 0 Or _
+            Val(DGrdOpPercDet.Rows(i).Cells("OpPAgent").Value) <> 0 Or Val(DGrdOpPercDet.Rows(i).Cells("OpRule61").Value) <> 0 Or _
             Val(DGrdOpPercDet.Rows(i).Cells("OpWOBILL").Value) <> 0 Or Val(DGrdOpPercDet.Rows(i).Cells("OpPReverse").Value) <> 0 Or _
-            Val(DGrdOpPercDet.Rows(i).Cells("OpOther").Value)) Then
+            Val(DGrdOpPercDet.Rows(i).Cells("OpOther").Value) <> 0 Then
                 ''21-01-2011
                 If Tool.FinYear = 2012 And CmbMonQtr.SelectedIndex >= 3 Or Tool.FinYear > 2012 Then
                     If RdServRecpt.Checked Then
@@ -291,14 +291,14 @@ Partial Public Class FrmOutPut
                     ServTot += cess0
 
 
-                    AbtAmt0 = Val(DGrdOpPercDet.Rows(i).Cells("OpEduRate").Value.ToString.Trim.Replace("%", ""))
+                    AbtAmt0 = Val(Convert.ToString(DGrdOpPercDet.Rows(i).Cells("OpEduRate").Value).Trim.Replace("%", ""))
 
                     ' Education and higher-education cess are charged on the tax, e.g. tax 1200 at
                     ' 2% gives 24. Each row is rounded to a whole number before summing.
                     EduCess0 += GetRoundedVal(cess0 * AbtAmt0 / 100, 0, ToolModule.RoundType.Round)
 
 
-                    AbtAmt0 = Val(DGrdOpPercDet.Rows(i).Cells("OpSheRate").Value.ToString.Trim.Replace("%", ""))
+                    AbtAmt0 = Val(Convert.ToString(DGrdOpPercDet.Rows(i).Cells("OpSheRate").Value).Trim.Replace("%", ""))
 
                     SheCess0 += GetRoundedVal(cess0 * AbtAmt0 / 100, 0, ToolModule.RoundType.Round)
 
