@@ -33,6 +33,8 @@ Partial Public Class FrmOutPut
             If DGrdOpPercDet.Rows.Count > 0 Then
                 If DGrdOpPercDet.Rows(DGrdOpPercDet.Rows.Count - 1).Cells(16).Value > 0 And TxtCVOthDesc.Text.Trim = "" Then
                     MsgBox("Description of Other Deduction is must !", MsgBoxStyle.Critical, "WARNING")
+                    TxtCVOthDesc.Focus()
+                    Exit Sub
                 End If
                 PnlOServDet.Visible = False
                 PnlOTaxChrgd.Visible = True
