@@ -127,7 +127,7 @@ Public Class FrmPreValid
 
             If Tool.StructM.dr("name").ToString.Trim = "" Then
                 PrnHeader(Print, "", "Assessee Information", PREASSMASTER)
-                addRow(Tool.StructM.dr("name"), "Name", "Name should not be blank.", FieldOption, PREASSMASTER, ASSNAME, 1)
+                addRow(Tool.StructM.dr("name").ToString, "Name", "Name should not be blank.", FieldOption, PREASSMASTER, ASSNAME, 1)
             ElseIf Tool.StructM.dr("name").ToString.IndexOf("&") > -1 Then
                 PrnHeader(Print, "", "Assessee Information", PREASSMASTER)
                 addRow(Tool.StructM.dr("name"), "Name", "Name should not be contain '&' character.", FieldOption, PREASSMASTER, ASSNAME, 1)
@@ -162,6 +162,7 @@ Public Class FrmPreValid
 
             Tool.DisposeCmd(Tool.StructM.cmd, Tool.StructM.dr, Nothing)
         Catch
+            If Tool.StructM.dr IsNot Nothing AndAlso Not Tool.StructM.dr.IsClosed Then Tool.StructM.dr.Close()
             MsgBox("Error during Assesse Detail", MsgBoxStyle.Critical)
         End Try
         ' Returns True even after an error. The error is only reported in a message box.
@@ -223,7 +224,7 @@ Public Class FrmPreValid
                     ' example, "21/2004-ST" is exactly 10.
                     If Tool.StructAss.dr("N2").ToString.Length >= 10 Then
                         ' The suffix test is case-insensitive, so "-st" and "-s.t." also pass.
-                        If Not IsNumeric(Val(Mid(Tool.StructAss.dr("N2").ToString, 1, 3))) Or Not IsNumeric(Val(Mid(Tool.StructAss.dr("N2").ToString, 5, 4))) Or Not _
+                        If Not IsNumeric(Tool.StructAss.dr("N2").ToString.Split("/"c)(0)) Or Not IsNumeric(Mid(Tool.StructAss.dr("N2").ToString, Tool.StructAss.dr("N2").ToString.IndexOf("/") + 2, 4)) Or Not _
                         ((Tool.StructAss.dr("N2").ToString.ToUpper.EndsWith("-ST")) Or (Tool.StructAss.dr("N2").ToString.ToUpper.EndsWith("-S.T."))) Then
                             PrnHeader(Print, "", "Output Information", PREOUTPUT)
                             addRow(Tool.StructAss.dr("N2"), "Sr.No. of Notification", "Please give Valid Sr.No. of Notification. (Format1 : 'NNN/NNNN-ST' or Format2 : 'NNN/NNNN-S.T.' ,e.g. 21/2004-ST or 021/2004-S.T.)", FieldOption, PREOUTPUT, NOTESRNO, Tabid)
@@ -269,7 +270,7 @@ Public Class FrmPreValid
                 End If
                 If Tool.StructAss.dr("CHALDATE").ToString.Trim = "" Then
                     PrnHeader(Print, "", "Challan Information", PRECHALLAN)
-                    addRow(Tool.StructAss.dr("CHALDATE"), "Challan Date", "Please give Valid Challan Submission Date.", FieldOption, PRECHALLAN, CCHALDT, Tabid)
+                    addRow(Tool.StructAss.dr("CHALDATE").ToString, "Challan Date", "Please give Valid Challan Submission Date.", FieldOption, PRECHALLAN, CCHALDT, Tabid)
                 End If
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
@@ -479,9 +480,9 @@ Public Class FrmPreValid
                                 FrmOutPut.Show()
                                 ' The record's stored month picks the month in the target form, so
                                 ' month 1 becomes index 0. The index is set only when Mpos is
-                                ' below the item count.
+                                ' not above the item count.
                                 Dim Mpos As Integer = Tool.GetValue(Tool.StructAss.con, "SELECT MONTH FROM OPUT WHERE TABID = " & Tabid, True)
-                                If Mpos < FrmOutPut.CmbMonQtr.Items.Count Then FrmOutPut.CmbMonQtr.SelectedIndex = (Mpos - 1)
+                                If Mpos <= FrmOutPut.CmbMonQtr.Items.Count Then FrmOutPut.CmbMonQtr.SelectedIndex = (Mpos - 1)
                                 FrmOutPut.BtnMonSel.PerformClick()
                                 Try
                                     For I = 0 To FrmOutPut.DGrdLst.RowCount - 1
