@@ -119,6 +119,7 @@ Public Class FrmPrntDet
                 DGrdLst.Rows(RowCnt).Cells("TABID").Value = StructAss.dr.Item("TABID").ToString
                 RowCnt += 1
             Catch
+                If DGrdLst.Rows.Count > RowCnt Then DGrdLst.Rows.RemoveAt(RowCnt)
             End Try
         End While
 
@@ -285,7 +286,7 @@ Public Class FrmPrntDet
 
         If AddFlg Then
             FillGrd()
-            DGrdLst(0, DGrdLst.Rows.Count - 1).Selected = True
+            DGrdLst.CurrentCell = DGrdLst(0, DGrdLst.Rows.Count - 1)
         End If
         ' Cleared so that changing the period after a save no longer resets the interest-upto
         ' date.
