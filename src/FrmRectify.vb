@@ -81,6 +81,7 @@ Public Class FrmRectify
                 ' RowInd moves on only once every cell of the row is filled.
                 RowInd += 1
             Catch
+                If RowInd < DGrdLst.Rows.Count AndAlso Not DGrdLst.Rows(RowInd).IsNewRow Then DGrdLst.Rows.RemoveAt(RowInd)
             End Try
         End While
         DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
