@@ -103,6 +103,7 @@ Public Class FrmRetReg
   End Sub
 
   Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
+    If DGrdLst.CurrentRow Is Nothing Then BtnBack_Click(sender, e) : Exit Sub
     ' C1 to C12 run April to March, matching grid columns DC1 to DC12. For a quarterly record the
     ' hidden boxes are still written with whatever they hold. Single quotes in text are doubled so
     ' they stay inside the SQL literal. The row is matched on the hidden TABID column.
