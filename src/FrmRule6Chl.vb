@@ -186,8 +186,12 @@ Partial Public Class FrmRule6Chl
             TxtISheCess.Text = DGrdLst.CurrentRow.Cells("SHEVAL").Value
             TxtITotCrdt.Text = DGrdLst.CurrentRow.Cells("ICR").Value
 
-            ' Reading a missing column or a null value throws and is ignored here, leaving the
-            ' previous field values in place.
+            ' Reading a missing column or a null value throws and is ignored here, leaving these
+            ' fields at zero.
+            TxtCCEssRate.Text = "0"
+            TxtCCEss.Text = "0"
+            txtKCCRate.Text = "0"
+            txtKCC.Text = "0"
             Try
                 TxtCCEssRate.Text = DGrdLst.CurrentRow.Cells("CCessR").Value
                 TxtCCEss.Text = DGrdLst.CurrentRow.Cells("CNCESS").Value
