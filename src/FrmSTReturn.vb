@@ -649,6 +649,10 @@ Public Class FrmSTReturn
                 GetWorkSheet(workbook, 3, , AssStatus, xWSName, xMacroName)
                 eFileModule.RunExcelMacro(xApp, xWSName, xMacroName, False)
             End If
+            If (ChkPaidServiceDetail.Checked Or xForceToValidate) Then
+                GetWorkSheet(workbook, 4, , AssStatus, xWSName, xMacroName)
+                eFileModule.RunExcelMacro(xApp, xWSName, xMacroName, False)
+            End If
             If (ChkChallanService.Checked Or xForceToValidate) Then
                 GetWorkSheet(workbook, 5, , , xWSName, xMacroName)
                 eFileModule.RunExcelMacro(xApp, xWSName, xMacroName, False)
@@ -683,7 +687,7 @@ Public Class FrmSTReturn
                     xMacroName = "xmlGenerationMonthly"
                 End If
                 Try
-                    xWSName = xApp.ActiveWorkbook.ActiveSheet
+                    xWSName = xApp.ActiveWorkbook.ActiveSheet.Name
                     eFileModule.RunExcelMacro(xApp, xWSName, xMacroName, True)
                 Catch
                 End Try
