@@ -86,9 +86,9 @@ Module GenModule
             Try
                 DGrdLst.Item(e.ColumnIndex, 0).Selected = True
                 Dim CurCell As String = DGrdLst.Columns(DGrdLst.CurrentCell.ColumnIndex).Name
-                ' Looks up the column named as the clicked column without its first character, and
+                ' Looks up the column named as the clicked column with an "N" prefix, and
                 ' sorts by it only when the clicked column has the dd/MM/yyyy format.
-                Dim tmpClmN = CurCell.Substring(1)
+                Dim tmpClmN = "N" & CurCell
                 If Not IsNothing(DGrdLst.Columns.Item(tmpClmN)) Then
                     If DGrdLst.Columns(CurCell).DefaultCellStyle.Format = "dd/MM/yyyy" Then
                         Try
@@ -200,6 +200,7 @@ Module GenModule
                 End Select
             End If
         Catch
+            MsgBox(Err.Description, vbCritical)
         End Try
     End Sub
     Public Sub SetContr4Grid(ByRef DGrdNm As DataGridView, ByRef BtnMod As Button, ByRef BtnRem As Button, Optional ByRef BtnPrnt As Button = Nothing, Optional ByVal NewRowAdd As Boolean = True, Optional ByVal SetArrInGrd() As Object = Nothing)
