@@ -48,13 +48,10 @@ Module PDFChallan
     ''' created. The document is closed first so its content is written to the stream.
     ''' </summary>
     Public Sub DisposePDFContentObject()
-        Try
-            PD.Close()
-            PST.Close()
-            PR.Close()
-            PW.Close()
-        Catch
-        End Try
+        Try : PD.Close() : Catch : End Try
+        Try : PST.Close() : Catch : End Try
+        Try : PR.Close() : Catch : End Try
+        Try : PW.Close() : Catch : End Try
     End Sub
 
     ''' <summary>
@@ -307,7 +304,7 @@ Module PDFChallan
                 ' still be open and unfinished.
                 DisposePDFContentObject()
                 If ViewChal Then
-                    Shell(SetAcrobatPath() & " " & xFullPath, AppWinStyle.NormalFocus)
+                    Shell("""" & SetAcrobatPath() & """ """ & xFullPath & """", AppWinStyle.NormalFocus)
                 End If
             End If
             Tool.DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
@@ -316,6 +313,7 @@ Module PDFChallan
             ' released before returning False.
             MsgBox(Err.Description & vbCrLf & vbCrLf & "Your old PDF Form may be open ! Close it before Generation .", MsgBoxStyle.Critical)
             DisposePDFContentObject()
+            Tool.DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
             Return False
         End Try
         Return True
