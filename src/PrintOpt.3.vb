@@ -173,8 +173,8 @@ Partial Public Class PrintOpt
         If RdSpec.Checked = False Then 'Dos or windows printers
             Call DosReports.SetDosReport(ReportFlg) 'Dos reports
             If Not DosReports.FileStr.Trim = "" Then
-                If My.Computer.FileSystem.FileExists(PrntFlName) = True Then
-                    Extn = My.Computer.FileSystem.GetFileInfo(PrntFlName).Extension
+                If Not PrntFlName.Trim = "" Then
+                    Extn = Path.GetExtension(PrntFlName)
                     If Extn.Trim = "" Then PrntFlName = PrntFlName & ".Txt"
                 End If
             End If
