@@ -48,7 +48,7 @@ Partial Public Class PrintOpt
 
     Dim r As String = "<br clear=all style='mso-special-character:line-break;page-break-before:always'>"
     str = str.Replace(UCase(PAGEBREAK()), r)
-    str = "<HTML>" & str & "<BODY></HTML>"
+    str = "<HTML>" & str & "</BODY></HTML>"
 
     ' Mid is 1-based, so Mid(str, 1, Indx1) keeps everything before "</HEAD". Substring(Indx1 + 7)
     ' skips the seven characters of "</HEAD>", which assumes the tag has no attributes or spaces.
@@ -58,10 +58,11 @@ Partial Public Class PrintOpt
     End If
     str = str.Replace("&NBSP;", HtmlSpace(0))
     Try
-      ' A write error is ignored, so the caller goes on using whatever file is already at
-      ' NewFileNm.
+      ' A write error is passed on to the caller, so no old file at NewFileNm is shown in its
+      ' place.
       My.Computer.FileSystem.WriteAllText(NewFileNm, str, False)
     Catch
+      Throw
     End Try
   End Sub
 
@@ -84,15 +85,20 @@ Partial Public Class PrintOpt
     ElseIf (ShowFlg = WORDVIEW) Or (ShowFlg = EXCELVIEW) Then
       ' Word and Excel both open the same converted .Doc file.
       README = STAXFILEPATH & "\SpecView.Doc"
-      GenerateWordViewFile(FileNm, README)
+      Try
+        GenerateWordViewFile(FileNm, README)
+      Catch
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Exit Sub
+      End Try
       WebBrowser1.Navigate("")
       ' With no application path set, this falls through and shows the converted file in the
       ' browser panel.
       If WordPath.Trim() <> "" And ShowFlg = WORDVIEW Then
-        Shell(WordPath & " " & README, AppWinStyle.NormalFocus)
+        Shell("""" & WordPath & """ """ & README & """", AppWinStyle.NormalFocus)
         Exit Sub
       ElseIf ExcelPath.Trim <> "" And ShowFlg = EXCELVIEW Then
-        Shell(ExcelPath & " " & README, AppWinStyle.NormalFocus)
+        Shell("""" & ExcelPath & """ """ & README & """", AppWinStyle.NormalFocus)
         Exit Sub
       End If
     End If
@@ -172,7 +178,7 @@ Partial Public Class PrintOpt
     MsgStr = MsgStr & "<td align=right valign=top style='border-bottom:1pt solid windowtext; border-left:1pt solid #000000; border-top:1pt solid #000000; border-right:1pt solid windowtext; padding-left:5.4pt; padding-right:5.4pt; padding-top:0in; padding-bottom:0in; ' width=10%>"
     MsgStr = MsgStr & "<span style=font-size: 8pt><font face=verdana size=1pt>" & ErrSrNo & "</font></span></td>"
     MsgStr = MsgStr & "<td valign=top style='border-bottom:1pt solid windowtext; border-left:1pt solid #000000; border-top:1pt solid #000000; border-right:1pt solid windowtext; padding-left:5.4pt; padding-right:5.4pt; padding-top:0in; padding-bottom:0in; ' width=70%>"
-    MsgStr = MsgStr & "<span style=font-size: 8pt><font face=verdana size=1pt>" & pErrMsg & "</font></span></td>"
+    MsgStr = MsgStr & "<span style=font-size: 8pt><font face=verdana size=1pt>" & HtmlText(pErrMsg) & "</font></span></td>"
     MsgStr = MsgStr & "<td align=right valign=top style='border-bottom:1pt solid windowtext; border-left:1pt solid #000000; border-top:1pt solid #000000; border-right:1pt solid windowtext; padding-left:5.4pt; padding-right:5.4pt; padding-top:0in; padding-bottom:0in; ' width=10%>"
     MsgStr = MsgStr & "<span style=font-size: 8pt><font face=verdana size=1pt>" & pErrLineNo & "</font></span></td>"
 
@@ -181,6 +187,10 @@ Partial Public Class PrintOpt
     MsgStr = MsgStr & "</tr>"
     ErrSrNo += 1
   End Sub
+  Private Function HtmlText(ByVal s As String) As String
+    If s Is Nothing Then Return ""
+    Return s.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
+  End Function
   Private Sub ValidationEventHandler(ByVal sender As Object, ByVal e As ValidationEventArgs)
     'Record the validation error.
     Dim ErrFlNm As String
