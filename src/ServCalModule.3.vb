@@ -28,18 +28,18 @@ Partial Module ServCalModule
                     ' 10000 × 100 × 18 ÷ 36500 = 493.15, which becomes 494.
                     RetVal = SVal * (vDayDiff - xDayCal) * IntDateArr(5) / TotYrDays
                 ElseIf vDayDiff < varHalfYear Then
-                    vDayDiff -= vDay
+                    If xDayCal < vDay Then vDayDiff -= vDay Else vDayDiff -= xDayCal
                     ' Once xDayCal reaches 183, the first band is used up and nothing more is
                     ' charged at rate (5).
                     If xDayCal < vDay Then RetVal = SVal * (vDay - xDayCal) * IntDateArr(5) / TotYrDays
                     RetVal += (SVal * vDayDiff * IntDateArr(6)) / TotYrDays
                 Else
-                    vDayDiff -= varHalfYear
+                    If xDayCal < varHalfYear Then vDayDiff -= varHalfYear Else vDayDiff -= xDayCal
                     If xDayCal < vDay Then
                         RetVal = SVal * (vDay - xDayCal) * IntDateArr(5) / TotYrDays
                         RetVal += (SVal * (varHalfYear - vDay) * IntDateArr(6)) / TotYrDays
                     Else
-                        RetVal += (SVal * (varHalfYear - xDayCal) * IntDateArr(6)) / TotYrDays
+                        If xDayCal < varHalfYear Then RetVal += (SVal * (varHalfYear - xDayCal) * IntDateArr(6)) / TotYrDays
                     End If
                     RetVal += (SVal * vDayDiff * IntDateArr(7)) / TotYrDays
                 End If
@@ -78,6 +78,7 @@ Partial Module ServCalModule
 
         StructAss.Cmd = New OleDbCommand("SELECT * FROM OSET", StructAss.Con)
         StructAss.Dr = StructAss.Cmd.ExecuteReader
+        Try
 
         StructAss.Dr.Read()
 
@@ -128,7 +129,9 @@ Partial Module ServCalModule
                     End If
             End Select
         End If
-        DisposeCmd(StructAss.Cmd, StructAss.Dr, Nothing)
+        Finally
+            DisposeCmd(StructAss.Cmd, StructAss.Dr, Nothing)
+        End Try
         ' Slot 0 is never filled. Readers use slots 1 to 8.
         GetOSet = ArrSet
     End Function
