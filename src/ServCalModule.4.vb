@@ -33,6 +33,7 @@ Partial Module ServCalModule
         Dim k As Object
         Dim tecf As Double
         Dim tm As Double
+        Dim tPaid As Object
         Dim tstr As String
         Dim Farr() As Object
         Dim RetArr As ArrayList
@@ -123,7 +124,9 @@ Partial Module ServCalModule
 
             Do While Tool.StructAss.dr.Read
 
+                tPaid = Nothing
                 Try
+                    tPaid = obj(Tool.StructAss.dr("Month"))(2)
                     Select Case Valtype(tFlag)
                         Case "U"
                             obj(Tool.StructAss.dr("Month"))(2) = obj(Tool.StructAss.dr("Month"))(2) + Tool.StructAss.dr("StCr")
@@ -157,6 +160,11 @@ Partial Module ServCalModule
                             obj(Tool.StructAss.dr("Month"))(2) = obj(Tool.StructAss.dr("Month"))(2) + Tool.StructAss.dr("OTHPAIDEC")
                             obj(Tool.StructAss.dr("Month"))(2) = obj(Tool.StructAss.dr("Month"))(2) + Tool.StructAss.dr("OTHPAIDSHE")
                             obj(Tool.StructAss.dr("Month"))(2) = obj(Tool.StructAss.dr("Month"))(2) + Tool.StructAss.dr("DUTYAMT")
+
+                            Try
+                                obj(Tool.StructAss.dr("Month"))(2) = obj(Tool.StructAss.dr("Month"))(2) + Tool.StructAss.dr("KCCCRED")
+                            Catch
+                            End Try
                         Case 2
                             obj(Tool.StructAss.dr("Month"))(2) = obj(Tool.StructAss.dr("Month"))(2) + Tool.StructAss.dr("TaxCred")
                             obj(Tool.StructAss.dr("Month"))(2) = obj(Tool.StructAss.dr("Month"))(2) + Tool.StructAss.dr("LTUST")
@@ -178,7 +186,7 @@ Partial Module ServCalModule
                     End Select
 
                 Catch
-
+                    If tPaid IsNot Nothing Then obj(Tool.StructAss.dr("Month"))(2) = tPaid
                 End Try
             Loop
         Catch
