@@ -204,7 +204,7 @@ Partial Module ServCalModule
                     For j = 1 To 6
                         sum1 += CrDet(j)(1)
                     Next
-                    sum2 += CrDet(1)(2) + CrDet(2)(2)
+                    sum2 += CrDet(1)(2) + CrDet(2)(2) + CrDet(3)(2) + CrDet(4)(2) + CrDet(5)(2) + CrDet(6)(2)
                 End If
                 ' The balance column of the total row repeats the last closing balance.
                 Dim tdata() As Object = {"Total", TrForm(sum1, "999999999999", 2), TrForm(sum2, "999999999999", 2), TrForm(Bal, "999999999999", 2)}
@@ -276,7 +276,7 @@ Partial Module ServCalModule
                     For j = 7 To 12
                         sum1 += CrDet(j)(1)
                     Next
-                    sum2 += CrDet(3)(2) + CrDet(4)(2)
+                    sum2 += CrDet(7)(2) + CrDet(8)(2) + CrDet(9)(2) + CrDet(10)(2) + CrDet(11)(2) + CrDet(12)(2)
                 End If
                 Dim tdata() As Object = {"Total", TrForm(sum1, "999999999999", 2), TrForm(sum2, "999999999999", 2), TrForm(Bal, "999999999999", 2)}
                 Release_tempall.Add(tdata)
