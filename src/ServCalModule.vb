@@ -72,7 +72,7 @@ Partial Module ServCalModule
                 End If
                 ' FormatNumber drops the leading zero, so ".5" becomes "0.5" and "-.5" becomes
                 ' "-0.5".
-                If (VlStr.ToString.Substring(0, 1) = "." Or VlStr.ToString.Substring(0, 2) = "-.") Then
+                If (VlStr.ToString.StartsWith(".", StringComparison.Ordinal) OrElse VlStr.ToString.StartsWith("-.", StringComparison.Ordinal)) Then
                     VlStr = VlStr.ToString.Replace(".", "0.")
                 End If
             Else
