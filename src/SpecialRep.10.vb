@@ -63,9 +63,9 @@ Partial Module SpecialRep
 
     Function Spec_PrntSRetNote(ByVal aNote As String) As String
         Dim RetStr As String
-        RetStr = RepMacro(aNote)
-
         RetStr = Rep2Macro(aNote, True)
+
+        RetStr = RepMacro(RetStr)
         ' Line breaks become <br> after macro replacement, so the HTML keeps them.
         RetStr = RetStr.Replace(vbCrLf, "<br>")
 
