@@ -9,6 +9,7 @@ Partial Module SpecialRep
         Dim ChalnStr As String = My.Computer.FileSystem.ReadAllText(BLANKRETPATH & "\CHALLAN.Html")
         StructAss.cmd = New OleDbCommand("SELECT * FROM CHAL WHERE TABID = " & ChlId, StructAss.con)
         StructAss.dr = StructAss.cmd.ExecuteReader
+        Try
         ' With no matching row, the template is returned with its placeholders unreplaced.
         StructAss.dr.Read()
         If StructAss.dr.HasRows Then
@@ -105,8 +106,10 @@ Partial Module SpecialRep
             ChalnStr = ChalnStr.Replace("?servcatg?", SrvArr(0))
 
         End If
+        Finally
         ' The reader is closed whether or not a row was found.
         DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+        End Try
         ' The print file name comes from AssId, not ChlId.
         PrntFlName = "chl" & AssId.ToString
         Return ChalnStr
@@ -134,7 +137,7 @@ Partial Module SpecialRep
             Dim EndPos As Integer = ReadStr.IndexOf(trEndTag)
             ImpIntArr(1) = Mid(ReadStr, StartPos + 1, EndPos - StartPos)
             ImpIntArr(2) = Mid(ReadStr, 1, StartPos)
-            ImpIntArr(3) = Mid(ReadStr, EndPos)
+            ImpIntArr(3) = Mid(ReadStr, EndPos + 1)
         Catch
         End Try
         Return ImpIntArr
