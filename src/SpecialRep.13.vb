@@ -113,13 +113,14 @@ Partial Module SpecialRep
                 sHTML = sHTML.Replace("?isstdep?", StructAss.dr("ISSTXDEP").ToString)
                 sHTML = sHTML.Replace("?ishrdprs?", StructAss.dr("ISHRDPRS").ToString)
                 sHTML = sHTML.Replace("?relfamt?", StructAss.dr("RELFCAMT").ToString)
-                ' Unlike the other fields, this value is passed to Replace without ToString.
-                sHTML = sHTML.Replace("?grndapl?", StructAss.dr("GRNDAPL"))
+                ' Like the other fields, this value is passed to Replace with ToString.
+                sHTML = sHTML.Replace("?grndapl?", StructAss.dr("GRNDAPL").ToString)
                 sHTML = sHTML.Replace("?place?", StructAss.dr("PLACE").ToString)
             End If
             DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If StructAss.dr IsNot Nothing AndAlso Not StructAss.dr.IsClosed Then DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         End Try
         PrntFlName = "st4" & Trim(AssId.ToString)
         Return sHTML
@@ -165,7 +166,7 @@ Partial Module SpecialRep
                 sHTML = sHTML.Replace("?isstdep?", StructAss.dr("ISSTXDEP").ToString)
                 sHTML = sHTML.Replace("?ishrdprs?", StructAss.dr("ISHRDPRS").ToString)
                 sHTML = sHTML.Replace("?relfamt?", StructAss.dr("RELFCAMT").ToString)
-                sHTML = sHTML.Replace("?grndapl?", StructAss.dr("GRNDAPL"))
+                sHTML = sHTML.Replace("?grndapl?", StructAss.dr("GRNDAPL").ToString)
                 sHTML = sHTML.Replace("?place?", StructAss.dr("PLACE").ToString) : sHTML = sHTML.Replace("?applant?", StructAss.dr("APPLANT").ToString) : sHTML = sHTML.Replace("?rspdant?", StructAss.dr("RESPND").ToString)
 
                 sHTML = sHTML.Replace("?morecomnm?", StructAss.dr("MORECOMNM").ToString)
@@ -193,6 +194,7 @@ Partial Module SpecialRep
             DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If StructAss.dr IsNot Nothing AndAlso Not StructAss.dr.IsClosed Then DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         End Try
         PrntFlName = "st5" & Trim(AssId.ToString)
         Return sHTML
@@ -216,6 +218,7 @@ Partial Module SpecialRep
         StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM FORMST WHERE TABID = ?", StructAss.con)
         StructAss.cmd.Parameters.AddWithValue("@TABID", FrmASTR1.DGrdLst.CurrentRow.Cells("TABID").Value)
         StructAss.dr = StructAss.cmd.ExecuteReader
+        Try
         StructAss.dr.Read()
         If StructAss.dr.HasRows = True Then
             sHTML = sHTML.Replace("?objno?", StructAss.dr("OBJCTNO").ToString)
@@ -241,7 +244,7 @@ Partial Module SpecialRep
             sHTML = sHTML.Replace("?isstdep?", StructAss.dr("ISSTXDEP").ToString)
             sHTML = sHTML.Replace("?ishrdprs?", StructAss.dr("ISHRDPRS").ToString)
             sHTML = sHTML.Replace("?relfamt?", StructAss.dr("RELFCAMT").ToString)
-            sHTML = sHTML.Replace("?grndapl?", StructAss.dr("GRNDAPL"))
+            sHTML = sHTML.Replace("?grndapl?", StructAss.dr("GRNDAPL").ToString)
             sHTML = sHTML.Replace("?place?", StructAss.dr("PLACE").ToString)
             sHTML = sHTML.Replace("?applant?", StructAss.dr("APPLANT").ToString)
             sHTML = sHTML.Replace("?rspdant?", StructAss.dr("RESPND").ToString)
@@ -284,9 +287,11 @@ Partial Module SpecialRep
             sHTML = sHTML.Replace("?isrespnd?", StructAss.dr("ISRESPND").ToString)
             sHTML = sHTML.Replace("?respdet?", StructAss.dr("RESPDET").ToString)
         End If
-        ' This runs only if nothing above threw, which leaves the reader and command open
-        ' otherwise.
+        Finally
+        ' This runs even if a field read above threw, so the reader and command are
+        ' always closed.
         DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+        End Try
         PrntFlName = "st6" & Trim(AssId.ToString)
         Return sHTML
     End Function
