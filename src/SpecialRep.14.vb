@@ -22,6 +22,7 @@ Partial Module SpecialRep
         StructAss.cmd = New OleDbCommand("SELECT * FROM FORMST WHERE TABID = ?", StructAss.con)
         StructAss.cmd.Parameters.AddWithValue("@TABID", FrmASTR1.DGrdLst.CurrentRow.Cells("TABID").Value)
         StructAss.dr = StructAss.cmd.ExecuteReader()
+        Try
         ' Read is called before HasRows is checked, and only the first matching row is used.
         StructAss.dr.Read()
         If StructAss.dr.HasRows Then
@@ -45,7 +46,7 @@ Partial Module SpecialRep
             sHtm = sHtm.Replace("?isstdep?", StructAss.dr("ISSTXDEP").ToString())
             sHtm = sHtm.Replace("?ishrdprs?", StructAss.dr("ISHRDPRS").ToString())
             sHtm = sHtm.Replace("?relfamt?", StructAss.dr("RELFCAMT").ToString())
-            sHtm = sHtm.Replace("?grndapl?", StructAss.dr("GRNDAPL"))
+            sHtm = sHtm.Replace("?grndapl?", StructAss.dr("GRNDAPL").ToString())
             sHtm = sHtm.Replace("?place?", StructAss.dr("PLACE").ToString())
             sHtm = sHtm.Replace("?applant?", StructAss.dr("APPLANT").ToString())
             sHtm = sHtm.Replace("?rspdant?", StructAss.dr("RESPND").ToString())
@@ -68,7 +69,9 @@ Partial Module SpecialRep
             sHtm = sHtm.Replace("?isrespnd?", StructAss.dr("ISRESPND").ToString())
             sHtm = sHtm.Replace("?respdet?", StructAss.dr("RESPDET").ToString())
         End If
+        Finally
         DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+        End Try
         ' Output name is "st" plus "7" plus the trimmed AssId. For example, AssId 12 gives
         ' "st712".
         PrntFlName = "st7" & Trim(AssId.ToString())
