@@ -34,6 +34,7 @@ Partial Module SpecialRep
             TrnMon = " WHERE MONTH >=" & IIf(RepPeriod = 2, "7", "1") & " AND MONTH <=" & IIf(RepPeriod = 2, "12", "6") & " ORDER BY [MONTH]"
             StructAss.cmd = New OleDbCommand("SELECT * FROM OPUT" & TrnMon, StructAss.con)
             StructAss.dr = StructAss.cmd.ExecuteReader
+            Try
             Do While StructAss.dr.Read
                 ' Folds the month into rows 1-6, e.g. MONTH 9 (December) goes to row 3.
                 Altmon = StructAss.dr("MONTH") - IIf(StructAss.dr("MONTH") > 6, 6, 0)
@@ -44,10 +45,13 @@ Partial Module SpecialRep
                 YrlyArr(Altmon, 3) = YrlyArr(Altmon, 3) + Val(StructAss.dr("NETRCV").ToString)
                 YrlyArr(Altmon, 4) = YrlyArr(Altmon, 4) + Val(StructAss.dr("TPAY").ToString)
             Loop
-            DisposeCmd(StructAss.cmd, StructAss.dr)
+            Finally
+                DisposeCmd(StructAss.cmd, StructAss.dr)
+            End Try
 
             StructAss.cmd = New OleDbCommand("SELECT * FROM CRED" & TrnMon, StructAss.con)
             StructAss.dr = StructAss.cmd.ExecuteReader
+            Try
             Do While StructAss.dr.Read
                 Altmon = StructAss.dr("MONTH") - IIf(StructAss.dr("MONTH") > 6, 6, 0)
                 Try
@@ -59,7 +63,9 @@ Partial Module SpecialRep
                 End Try
                 YrlyArr(Altmon, 7) = YrlyArr(Altmon, 7) + YrlyArr(Altmon, 6)
             Loop
-            DisposeCmd(StructAss.cmd, StructAss.dr)
+            Finally
+                DisposeCmd(StructAss.cmd, StructAss.dr)
+            End Try
 
             ' This must come after the OPUT and CRED queries, because only the Chal query uses
             ' these periods. Quarterly assessees store Chal months 1-4, two per half-year.
@@ -211,9 +217,9 @@ Partial Module SpecialRep
             YrlyArr(7, 5) = YrlyArr(1, 5) : YrlyArr(7, 7) = YrlyArr(1, 5) + YrlyArr(7, 6)
             For Altmon = 1 To 7
                 If Which = "2" Then
-                    ' Period 1 gives Quarter-1 and 2; any other period adds 2.
-                    ResText = ResText.Replace("?mon" & Altmon.ToString & "?", "Quarter-" & IIf(RepPeriod = 1, Altmon, Altmon + 2))
-                ElseIf RepPeriod = 1 Then
+                    ' Period 2 adds 2; any other period gives Quarter-1 and 2.
+                    ResText = ResText.Replace("?mon" & Altmon.ToString & "?", "Quarter-" & IIf(RepPeriod = 2, Altmon + 2, Altmon))
+                ElseIf RepPeriod <> 2 Then
                     ' E.g. row 1 gives April (4) when period 1 is chosen. For period 2, rows 1-3
                     ' give October-December and rows 4-6 give January-March.
                     ResText = ResText.Replace("?mon" & Altmon.ToString & "?", MonthName(Altmon + 3))
