@@ -44,7 +44,7 @@ Partial Module SpecialRep
 
             Loop While dr.Read()
         Else
-            PrintedStr(1) = "<p align=""left""><span style=""font-family: Arial; font-size: 9pt"">Not Applicable</span>"
+            LoopStr = "<p align=""left""><span style=""font-family: Arial; font-size: 9pt"">Not Applicable</span>"
         End If
 
         DisposeCmd(cmd, dr, Nothing)
