@@ -77,9 +77,10 @@ Partial Module SpecialRep
 
         StatArr(7) = HtmlSpace(2)
 
-        ' Box 7 is ticked for any status outside this list, whichever layout is in use.
+        ' Box 7 is ticked for any status outside this list; on the newer layout, AOP, BOI and AJP
+        ' also have their own boxes and are excluded.
         If AssStatus <> INDIVIDUAL And AssStatus <> HUF_NORMAL And AssStatus <> HUF_SPECIFIED And AssStatus <> FIRM_NONPROFESSION And AssStatus <> FIRM_PROFESSION And AssStatus <> FIRM_UNREGISTERED And AssStatus <> COMPANY_DOMESTIC And AssStatus <> TRUST And AssStatus _
-                <> CO_OPERATIVE And AssStatus <> L_AUTHORITY Then StatArr(7) = TICK
+                <> CO_OPERATIVE And AssStatus <> L_AUTHORITY And Not (NtIsV And (AssStatus = AOP Or AssStatus = BOI Or AssStatus = AJP)) Then StatArr(7) = TICK
 
 
         ' Halfyear is the period number of the return: 1 or 2 for half-yearly forms, 1 to 4 for
