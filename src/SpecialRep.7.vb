@@ -25,6 +25,7 @@ Partial Module SpecialRep
             StructAss.dr = StructAss.cmd.ExecuteReader
             Row2Dt = ""
             Do While StructAss.dr.Read
+                Dim PrevRow2Dt As String = Row2Dt
                 Try
                     Row1Dt_Dum = True
                     ' Earlier rows already had their placeholders replaced, so the Replace calls
@@ -37,6 +38,7 @@ Partial Module SpecialRep
                     Row2Dt = Row2Dt.Replace("?docdate?", SetDateInShowFormat(StructAss.dr.Item("DocDate")))
                     Row2Dt = Row2Dt.Replace("?docamt?", StructAss.dr.Item("Amount"))
                 Catch
+                    Row2Dt = PrevRow2Dt
                 End Try
             Loop
             Call DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
