@@ -145,6 +145,7 @@ Partial Module SpecialRep
             End If
 
         Loop
+        StructAss.dr.Close()
         If FinYear = 2012 And SetupArr(3) <= 2 Then
             If AssRetType = 1 Then
                 StructAss.cmd = New OleDb.OleDbCommand("SELECT * FROM CHAL WHERE [MONTH] >= " & IIf(RHalf = 1, "1", IIf(RHalf = 2, "4", IIf(RHalf = 3, "7", "10"))) & " AND [MONTH] <= " & IIf(RHalf = 1, "3", IIf(RHalf = 2, "6", IIf(RHalf = 3, "9", "12"))), StructAss.con)
@@ -263,6 +264,7 @@ Partial Module SpecialRep
             End If
 
         Loop
+        StructAss.dr.Close()
 
 
         If Flag = 1 Or Flag = 2 Then
@@ -548,6 +550,7 @@ Partial Module SpecialRep
                 Catch
                 End Try
             Loop
+            StructAss.dr.Close()
 
             ReDim Preserve Cred3(5)
 
