@@ -13,7 +13,11 @@ Partial Module Tool
                     If TrimFlg Then
                         s = dgview.Rows(i).Cells(ColId).Value.ToString.Trim
                     Else
-                        s = dgview.Rows(i).Cells(ColId).Value
+                        If IsDBNull(dgview.Rows(i).Cells(ColId).Value) Then
+                            s = ""
+                        Else
+                            s = dgview.Rows(i).Cells(ColId).Value
+                        End If
                     End If
 
 
@@ -123,7 +127,7 @@ errexit:
             If AddFlg = True Then
                 TABID = GetNextId(Con, TblNm)
                 ' Adding reserves the next tabid by inserting a row that holds only that id.
-                DBQuery(Con, "INSERT INTO " & TblNm & " (TABID) VALUES (" & TABID & ")")
+                If TABID > 0 Then DBQuery(Con, "INSERT INTO " & TblNm & " (TABID) VALUES (" & TABID & ")")
             Else
                 ' Editing takes the id from the current grid row. Any failure returns 0.
                 TABID = DGrdNm.CurrentRow.Cells("TabId").Value
@@ -279,9 +283,9 @@ errexit:
     End Function
 
     Public Sub FillList(ByRef con As OleDbConnection, ByVal cmdstr As String, ByRef FlContr As Object, Optional ByVal AddBlank As Boolean = False, Optional ByVal RemItm As Boolean = True, Optional ByVal SetColor As Boolean = False, Optional ByVal ColorFld() As Integer = Nothing, Optional ByVal AmtChk As Boolean = False, Optional ByVal TotRecFlg As Boolean = False)
+        Dim cmd As OleDbCommand = Nothing
+        Dim dr As OleDbDataReader = Nothing
         Try
-            Dim cmd As OleDbCommand
-            Dim dr As OleDbDataReader
             Dim RowCtr As Integer = 0
             Dim ColCtr As Integer
             Dim FldCtr As Integer
@@ -291,11 +295,14 @@ errexit:
             ' filled.
             If UCase(FlContr.GetType().ToString) = UCase("System.Windows.Forms.DataGridView") Then
                 ' When appending, rows are written after the existing ones. When clearing, writing
-                ' starts at row 0.
+                ' starts at row 0, or after the blank row when one is added.
                 RowCtr = FlContr.Rows.Count
                 If RemItm Then RowCtr = 0
                 If RemItm Then FlContr.Rows.Clear()
-                If AddBlank Then FlContr.Rows.Add(1)
+                If AddBlank Then
+                    FlContr.Rows.Add(1)
+                    RowCtr += 1
+                End If
             ElseIf UCase(FlContr.GetType().ToString) = UCase("System.Windows.Forms.ComboBox") Then
                 If RemItm Then FlContr.Items.Clear()
                 If AddBlank Then FlContr.Items.Add(" ")
@@ -342,6 +349,8 @@ errexit:
             DisposeCmd(cmd, dr, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+            If dr IsNot Nothing Then dr.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
     End Sub
 
