@@ -7,11 +7,13 @@ Partial Module Tool
     'To Create a Filter List From a Particular List 
     Public Sub FillMultiList(ByRef con As OleDbConnection, ByVal cmdstr As String, ByRef cbo As System.Windows.Forms.ComboBox, Optional ByVal PadArr As Object = Nothing)
         ' Any error shows a message box instead of propagating to the caller.
+        Dim cmd As OleDbCommand = Nothing
+        Dim dr As OleDbDataReader = Nothing
         Try
             cbo.Items.Clear()
-            Dim cmd As OleDbCommand = New OleDbCommand(cmdstr, con)
+            cmd = New OleDbCommand(cmdstr, con)
 
-            Dim dr As OleDbDataReader = cmd.ExecuteReader()
+            dr = cmd.ExecuteReader()
             Dim i As Integer
 
             cbo.Items.Clear()
@@ -25,7 +27,9 @@ Partial Module Tool
                     For i = 0 To dr.FieldCount - 1
                         If Not IsNothing(dr(i)) Then
                             fld = dr.GetName(i)
-                            If UCase(fld) = "STATUS" Then ' if the field is Status
+                            If UCase(fld) = "STATUS" AndAlso IsNothing(PadArr) Then
+                                sttr += IIf(i > 0, "-", "") & GetStStr(dr(fld), False)
+                            ElseIf UCase(fld) = "STATUS" Then ' if the field is Status
                                 ' A Status column is shown through GetStStr rather than as its raw
                                 ' value.
                                 sttr += IIf(i > 0, "-", "") & padright(GetStStr(dr(fld), False), PadArr(i), " "c)
@@ -44,6 +48,9 @@ Partial Module Tool
 
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -127,7 +134,7 @@ Partial Module Tool
                                 ' type keep their target values.
                                 If UCase(T.dr.GetFieldType(i).ToString) = UCase("System.Double") Then
                                     'Update Table
-                                    DBQuery(StructM.con, "Update " + TblNm + " Set " + T.dr.GetName(i) + " = " & T.dr(i) & " where TabId = " & TabId, True)
+                                    DBQuery(StructM.con, "Update " + TblNm + " Set " + T.dr.GetName(i) + " = " & CDbl(T.dr(i)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where TabId = " & TabId, True)
 
                                 ElseIf UCase(T.dr.GetFieldType(i).ToString) = UCase("System.String") Then
                                     'Update Table
@@ -142,6 +149,7 @@ Partial Module Tool
 
             End While
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ex.Source)
         End Try
         Call DisposeCmd(T.cmd, T.dr, T.con)
     End Sub
@@ -191,6 +199,7 @@ Partial Module Tool
 
             End While
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ex.Source)
         End Try
         Call DisposeCmd(T.cmd, T.dr, T.con)
 
@@ -235,6 +244,9 @@ Partial Module Tool
 
             End While
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, ex.Source)
+        Finally
+            If StructM.dr IsNot Nothing AndAlso Not StructM.dr.IsClosed Then StructM.dr.Close()
         End Try
 
     End Sub
