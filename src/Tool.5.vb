@@ -469,10 +469,10 @@ Partial Module Tool
                     ' missing ones are inserted. The marker is written even when the Try fails
                     ' part way, so a failed run is not repeated.
                     If My.Computer.FileSystem.FileExists(DATAPATH & "\nSNotif_15.txt") = False Then
+                        ' A second connection opens the support copy in SRVSUPPORT, while
+                        ' StructSM holds the local copy in the Data folder.
+                        Dim mNewCon As New myDatabase, mNextId As Integer = 0
                         Try
-                            ' A second connection opens the support copy in SRVSUPPORT, while
-                            ' StructSM holds the local copy in the Data folder.
-                            Dim mNewCon As New myDatabase, mNextId As Integer = 0
                             mNewCon.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & eSUPPORTPATH & "\STAXMAST.mdb;Jet OLEDB:Database Password=" & STaxPswd & ";")
                             mNewCon.cmd = New OleDb.OleDbCommand("SELECT * FROM NOTIF WHERE FLAG = 1", mNewCon.con)
                             mNewCon.dr = mNewCon.cmd.ExecuteReader
@@ -495,8 +495,12 @@ Partial Module Tool
                                 DisposeCmd(StructSM.cmd, StructSM.dr, Nothing)
                                 DBQuery(StructSM.con, "UPDATE NOTIF SET SCATID = '" & mNewCon.dr("SCATID").ToString.Replace("'", "''") & "',SCATNM='" & mNewCon.dr("SCATNM").ToString.Replace("'", "''") & "',NTYPE = " & mNewCon.dr("NTYPE").ToString & ",NOTNO = '" & mNewCon.dr("NOTNO").ToString.Replace("'", "''") & "',NOTSRNO = '" & mNewCon.dr("NOTSRNO").ToString.Replace("'", "''") & "',FYEAR = '" & mNewCon.dr("FYEAR").ToString.Replace("'", "''") & "',DISPFLG = '" & mNewCon.dr("DISPFLG").ToString.Replace("'", "''") & "' WHERE TABID = " & mNextId, True)
                             End While
-                            mNewCon.CloseConnection(mNewCon)
                         Catch
+                        Finally
+                            Try
+                                mNewCon.CloseConnection(mNewCon)
+                            Catch
+                            End Try
                         End Try
                         My.Computer.FileSystem.WriteAllText(DATAPATH & "\nSNotif_15.txt", "NEW NOTIFICATION SR.NO UPDATED SUCCESSFULLY ...", False)
                     End If
