@@ -186,6 +186,7 @@ Partial Module Tool
         If My.Computer.FileSystem.FileExists(ASSPATH & "\Updt15_S06.txt") = False Then
             ' STPAID is overwritten with the sum of the parts, for example 1000 + 20 + 10 + 5 =
             ' 1035. In Jet SQL a Null in any part gives a Null total.
+            DBQuery(StructAss.con, "UPDATE CHAL SET CCPAID=0 WHERE ISNULL(CCPAID)", False)
             DBQuery(StructAss.con, "UPDATE CHAL SET STPAID = TAXPAID + CESSPAID + HSE + CCPAID", False)
             My.Computer.FileSystem.WriteAllText(ASSPATH & "\Updt15_S06.txt", "CHALLAN FIELDS Added", False)
         End If
