@@ -85,6 +85,8 @@ Partial Module Tool
 
                 End Try
             Loop
+            Dr.Close()
+            Cmd.Dispose()
         End If
     End Sub
     Public Function GetSetComboId(ByRef CmbNm As Object, ByVal GetFlg As Boolean, Optional ByVal ChkId As Double = 0) As Object
