@@ -37,8 +37,12 @@ Partial Module Tool
 
         Try
             Dim lFileExist As Boolean = My.Computer.FileSystem.FileExists(EXEPATH & "\" & DnLoadFile)
-            If lFileExist Then My.Computer.FileSystem.DeleteFile(EXEPATH & "\" & DnLoadFile)
-            My.Computer.Network.DownloadFile("http://www.softupdates.example/WUPDATE/" & DnLoadFile, EXEPATH & "\" & DnLoadFile, "", "", False, 1000000, True)
+            Dim lTempFile As String = Path.GetTempFileName()
+            My.Computer.Network.DownloadFile("http://www.softupdates.example/WUPDATE/" & DnLoadFile, lTempFile, "", "", False, 1000000, True)
+            If My.Computer.FileSystem.GetFileInfo(lTempFile).Length > 0 Then
+                If lFileExist Then My.Computer.FileSystem.DeleteFile(EXEPATH & "\" & DnLoadFile)
+                My.Computer.FileSystem.MoveFile(lTempFile, EXEPATH & "\" & DnLoadFile)
+            End If
 
             lFileExist = My.Computer.FileSystem.FileExists(EXEPATH & "\" & DnLoadFile)
             If lFileExist Then
@@ -63,9 +67,12 @@ Partial Module Tool
         End If
     End Sub
 
+    Private mCopyFailed As Boolean
+
     'check eSupport Copy files
     Sub CheckNewFold_Files()
         Dim lFldExist As Boolean
+        mCopyFailed = False
         lFldExist = Not (My.Computer.FileSystem.DirectoryExists(eSUPPORTPATH))
         If lFldExist Then
             My.Computer.FileSystem.CreateDirectory(eSUPPORTPATH)
@@ -89,8 +96,16 @@ Partial Module Tool
                         If lFldExist Then My.Computer.FileSystem.CopyDirectory(LanFilePath & "\eSUPPORT\ST3Schema", eSUPPORTPATH & "\ST3Schema", True)
                     End If
                 Catch
+                    mCopyFailed = True
                 End Try
 
+                If mCopyFailed Then
+                    MsgBox("ERROR IN FILE UPDATE AT " & eSUPPORTPATH & vbCrLf & "CHECK YOUR LAN CONNECTION AND PERMISSIONS !", MsgBoxStyle.Information)
+                    Try
+                        My.Computer.FileSystem.DeleteDirectory(eSUPPORTPATH, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    Catch
+                    End Try
+                End If
 
             End If
         End If
@@ -105,6 +120,7 @@ Partial Module Tool
                 If lFileExist Then My.Computer.FileSystem.CopyFile(LanFilePath & "\eSUPPORT\" & FlName, eSUPPORTPATH & "\" & FlName)
             End If
         Catch
+            mCopyFailed = True
         End Try
     End Sub
 
@@ -128,11 +144,13 @@ Partial Module Tool
         Dim Deact As Boolean
         Dim xService As String
         Dim x As Integer
+        Dim Cmd As OleDbCommand = Nothing
+        Dim Dr As OleDbDataReader = Nothing
         Try
             x = GetValue(StructSM.con, "SELECT TABID FROM Pay WHERE [FROMDATE] = '20120701' AND [ACCODE1] = '00441089'", True)
             If x > 0 Then
-                Dim Cmd As OleDbCommand = New OleDbCommand("Select * from SAss where TabId = " & AssId, StructM.con)
-                Dim Dr As OleDbDataReader = Cmd.ExecuteReader
+                Cmd = New OleDbCommand("Select * from SAss where TabId = " & AssId, StructM.con)
+                Dr = Cmd.ExecuteReader
                 Dr.Read()
                 If Dr.HasRows Then
                     Deact = False
@@ -158,6 +176,9 @@ Partial Module Tool
                 DisposeCmd(Cmd, Dr, Nothing)
             End If
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If Not IsNothing(Dr) Then Dr.Close()
+            If Not IsNothing(Cmd) Then Cmd.Dispose()
         End Try
     End Sub
     Private Sub FillPartners()
@@ -186,6 +207,9 @@ Partial Module Tool
             Loop
             DisposeCmd(StructM.cmd, StructM.dr, Nothing)
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If Not IsNothing(StructM.dr) Then StructM.dr.Close()
+            If Not IsNothing(StructM.cmd) Then StructM.cmd.Dispose()
         End Try
     End Sub
     Private Sub FillPremises()
@@ -215,6 +239,9 @@ Partial Module Tool
             Loop
             DisposeCmd(StructM.cmd, StructM.dr, Nothing)
         Catch
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If Not IsNothing(StructM.dr) Then StructM.dr.Close()
+            If Not IsNothing(StructM.cmd) Then StructM.cmd.Dispose()
         End Try
     End Sub
     Public Sub FillGridData(ByVal con As OleDbConnection, ByVal cmdstr As String, ByRef grid As DataGridView)
