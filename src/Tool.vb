@@ -278,6 +278,8 @@ Partial Module Tool
                             retwordamount(2) = TmpWStr1 '' Lac 
                         ElseIf Indx1 = 4 Then
                             retwordamount(1) = TmpWStr1
+                        ElseIf Indx1 = 5 Then
+                            retwordamount(0) = TmpWStr1
                         End If
                     End If
                     If Indx1 > 0 And Indx1 < 5 Then : TmpWStr1 = "" : End If
@@ -310,16 +312,16 @@ Partial Module Tool
             ElseIf PStr = "16" Then : strtowamt = strtowamt + "Sixteen"
             ElseIf PStr = "17" Then : strtowamt = strtowamt + "Seventeen"
             ElseIf PStr = "18" Then : strtowamt = strtowamt + "Eighteen"
-            ElseIf PStr = "19" Then : strtowamt = strtowamt + "Ninteen"
+            ElseIf PStr = "19" Then : strtowamt = strtowamt + "Nineteen"
             ElseIf PStr = "20" Then : strtowamt = strtowamt + "Twenty"
             ElseIf PStr = "30" Then : strtowamt = strtowamt + "Thirty"
-            ElseIf PStr = "40" Then : strtowamt = strtowamt + "Fourty"
+            ElseIf PStr = "40" Then : strtowamt = strtowamt + "Forty"
             ElseIf PStr = "50" Then : strtowamt = strtowamt + "Fifty"
             ElseIf PStr = "60" Then : strtowamt = strtowamt + "Sixty"
             ElseIf PStr = "70" Then : strtowamt = strtowamt + "Seventy"
             ElseIf PStr = "80" Then : strtowamt = strtowamt + "Eighty"
-            ElseIf PStr = "90" Then : strtowamt = strtowamt + "Ninty"
-            Else : TStr = Mid(PStr, 1, 1) : TStr1 = Mid(PStr, 2, 1) : TStr = TStr + "0"
+            ElseIf PStr = "90" Then : strtowamt = strtowamt + "Ninety"
+            ElseIf PStr Like "##*" Then : TStr = Mid(PStr, 1, 1) : TStr1 = Mid(PStr, 2, 1) : TStr = TStr + "0"
                 strtowamt = strtowamt + RetWAmt(TStr) + " " : strtowamt = strtowamt + RetWAmt(TStr1)
             End If
         Catch ex As Exception
@@ -385,6 +387,8 @@ Partial Module Tool
                         Astr = Astr + " Lac "
                     ElseIf Indx = 4 Then
                         Astr = Astr + " Crore "
+                    ElseIf Indx = 5 Then
+                        Astr = Astr + " Arab "
                     End If
                 End If
                 RetStr = Astr + RetStr : Indx += 1
@@ -392,7 +396,7 @@ Partial Module Tool
             ''Fraction Writing of the Amount Follows
             MainStr = RetStr
             If Not ValFlag Then : MainStr += IIf(MainStr.ToString().Trim() <> "", "Rupees Only", "") : End If
-            If ValString <> "" Then MainStr += ValString ''Saving Astr from Fraction reverse When rupee's alone passed.
+            If ValString <> "" Then MainStr += CStr(IIf(MainStr.ToString().Trim() <> "", " and ", "")) + ValString ''Saving Astr from Fraction reverse When rupee's alone passed.
         Catch
         End Try
         Return MinusStr + MainStr
