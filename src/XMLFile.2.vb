@@ -26,11 +26,12 @@ Partial Module XMLFile
                                 End If
                                 XMLAmtArr(3) += AmtArr(i)
                             Catch
-                                If i <= 3 And IsNothing(XMLAmtArr(1)) Then
+                                If i <= 3 And (IsNothing(XMLAmtArr(1)) OrElse IsDBNull(XMLAmtArr(1))) Then
                                     XMLAmtArr(1) = AmtArr(i)
-                                ElseIf i >= 4 And IsNothing(XMLAmtArr(2)) Then
+                                ElseIf i >= 4 And (IsNothing(XMLAmtArr(2)) OrElse IsDBNull(XMLAmtArr(2))) Then
                                     XMLAmtArr(2) = AmtArr(i)
                                 End If
+                                If IsNothing(XMLAmtArr(3)) OrElse IsDBNull(XMLAmtArr(3)) Then XMLAmtArr(3) = AmtArr(i)
                             End Try
 
                         Else
