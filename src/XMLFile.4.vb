@@ -109,11 +109,12 @@ Partial Module XMLFile
                 PLine("    </ADVANCE-PAYMENT>")
 
             Catch
-
+                MsgBox(Err.Description, MsgBoxStyle.Critical)
+                PLine("    </ADVANCE-PAYMENT>")
             End Try
         Catch Ex As Exception
-            ' Only failures before the opening tag reach here. Later errors are caught by the
-            ' inner handler without a message.
+            ' Only failures before the opening tag reach here. Later errors are reported by the
+            ' inner handler, which also closes the element.
             MsgBox(Err.Description, MsgBoxStyle.Critical)
         End Try
     End Sub
