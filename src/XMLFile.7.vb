@@ -287,7 +287,7 @@ Partial Module XMLFile
                                             "PLEASE-SPECIFY", _
                                             New String() {"            ", "            "}, _
                                             False, "")
-                A(12)(1) = arr(12)(3)
+                A(12)(1) = A(12)(3)
                 WriteAmountTags(A(12), "EDU-CREDIT-TAKEN-OTHERS", _
                                            "EDU-CREDIT-TAKEN-OTHER", _
                                            New String() {"            ", "            "}, _
