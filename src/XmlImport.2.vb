@@ -50,7 +50,7 @@ Partial Public Class XmlImport
 
     Private Sub btnInew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInew.Click
         Dim dgFileNm As String
-        Dim tmp As New OpenFileDialog
+        Using tmp As New OpenFileDialog
         tmp.Filter = "XML file (*.xml)|*.xml"
         tmp.Multiselect = True
 
@@ -65,6 +65,7 @@ Partial Public Class XmlImport
             Next
             DisableBTN()
         End If
+        End Using
     End Sub
 
     Private Sub btnIremov_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIremov.Click
