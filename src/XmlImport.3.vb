@@ -64,29 +64,36 @@ Partial Public Class XmlImport
                             l_Ret(l_Ret.Length - 1)(0)(0)(2) = _
                                 l_OrgText.Substring(UCase(l_OrgText).IndexOf("SECEDUCESS=") + 12, _
                                 UCase(l_OrgText).IndexOf(">") - UCase(l_OrgText).IndexOf("SECEDUCESS=") - 13)
-                        Else
+                        ElseIf UCase(l_OrgText).IndexOf("EDUCESS=") > -1 Then
                             l_Ret(l_Ret.Length - 1)(0)(0)(1) = _
                                 l_OrgText.Substring(UCase(l_OrgText).IndexOf("EDUCESS=") + 9, _
                                 UCase(l_OrgText).IndexOf(">") - UCase(l_OrgText).IndexOf("EDUCESS=") - 10)
                         End If
                         If UCase(l_OrgText).IndexOf("SBCCESS=") > -1 Then
-                            l_Ret(l_Ret.Length - 1)(0)(0)(1) = _
-                                l_OrgText.Substring(UCase(l_OrgText).IndexOf("EDUCESS=") + 9, _
-                                UCase(l_OrgText).IndexOf("SECEDUCESS=") - UCase(l_OrgText).IndexOf("EDUCESS=") - 11)
-                            l_Ret(l_Ret.Length - 1)(0)(0)(2) = _
-                                l_OrgText.Substring(UCase(l_OrgText).IndexOf("SECEDUCESS=") + 12, _
-                                UCase(l_OrgText).IndexOf("SBCCESS=") - UCase(l_OrgText).IndexOf("SECEDUCESS=") - 14)
+                            If UCase(l_OrgText).IndexOf("SECEDUCESS=") > -1 Then
+                                l_Ret(l_Ret.Length - 1)(0)(0)(1) = _
+                                    l_OrgText.Substring(UCase(l_OrgText).IndexOf("EDUCESS=") + 9, _
+                                    UCase(l_OrgText).IndexOf("SECEDUCESS=") - UCase(l_OrgText).IndexOf("EDUCESS=") - 11)
+                                l_Ret(l_Ret.Length - 1)(0)(0)(2) = _
+                                    l_OrgText.Substring(UCase(l_OrgText).IndexOf("SECEDUCESS=") + 12, _
+                                    UCase(l_OrgText).IndexOf("SBCCESS=") - UCase(l_OrgText).IndexOf("SECEDUCESS=") - 14)
+                            ElseIf UCase(l_OrgText).IndexOf("EDUCESS=") > -1 Then
+                                l_Ret(l_Ret.Length - 1)(0)(0)(1) = _
+                                    l_OrgText.Substring(UCase(l_OrgText).IndexOf("EDUCESS=") + 9, _
+                                    UCase(l_OrgText).IndexOf("SBCCESS=") - UCase(l_OrgText).IndexOf("EDUCESS=") - 11)
+                            End If
                             l_Ret(l_Ret.Length - 1)(0)(0)(3) = _
                                 l_OrgText.Substring(UCase(l_OrgText).IndexOf("SBCCESS=") + 9, _
                                 UCase(l_OrgText).IndexOf(">") - UCase(l_OrgText).IndexOf("SBCCESS=") - 10)
+                        Else
+                            l_Ret(l_Ret.Length - 1)(0)(0)(3) = 0.0
                         End If
-                        l_Ret(l_Ret.Length - 1)(0)(0)(3) = 0.0
                     End If
 
                     l_Ret(l_Ret.Length - 1)(0)(1) = GetPeriodAmtArr(l_OrgText, xSubTag, xSubTag1)
                 End If
             End While
-            If l_Ret.Length >= 6 And xSubTag <> "CHALLAN-NUMBER" Then
+            If l_Ret.Length >= 7 And xSubTag <> "CHALLAN-NUMBER" Then
                 ' The copy keeps the original period values, because l_Ret is shrunk and
                 ' overwritten below.
                 Dim l_tmp As Object = l_Ret.Clone
