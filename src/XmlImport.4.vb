@@ -167,16 +167,19 @@ Partial Public Class XmlImport
                     ' as the first and second period of the half-year.
                     ARRDOCA(0)(1) = GetPeriodAmtArr(sST, "ADVANCE-PAYMENT-AMOUNT-DEPOSITEDS", "ADVANCE-PAYMENT-AMOUNT-DEPOSITED", "")
                     ARRDOCA(0)(2) = GetPeriodAmtArr(sST, "ADVANCE-PAYMENT-CHALLAN-NUMBERS", "ADVANCE-PAYMENT-CHALLAN-NUMBER", "")
+                    ARRDOCA(0)(79) = GetPeriodAmtArr(sST, "ADVANCE-EDU-CESS-PAYMENT-AMOUNT-DEPOSITEDS", "ADVANCE-EDU-CESS-PAYMENT-AMOUNT-DEPOSITED", "")
+                    ARRDOCA(0)(80) = GetPeriodAmtArr(sST, "ADVANCE-SEC-EDU-CESS-PAYMENT-AMOUNT-DEPOSITEDS", "ADVANCE-SEC-EDU-CESS-PAYMENT-AMOUNT-DEPOSITED", "")
+                    ' The challans are walked in a copy of the ADVANCE-PAYMENT block, because
+                    ' GetSubRecordStr has already cut that block out of str.
+                    Dim sAdvPay As String = sST
                     sST = ""
                     ARRDOCA(0)(2) = New ArrayList
                     ' GetSubRecordStr is used as an iterator here: each True result leaves the
                     ' next matching record in sST. sST is cleared before each scan so it starts
                     ' from the first record.
-                    Do While GetSubRecordStr(str, sST, "ADVANCE-PAYMENT-CHALLAN-NUMBER")
+                    Do While GetSubRecordStr(sAdvPay, sST, "ADVANCE-PAYMENT-CHALLAN-NUMBER")
                         ARRDOCA(0)(2).Add(New Object() {GetXmlTagValue(sST, "CHALN-NUMBER", False, False), GetXmlTagValue(sST, "AMOUNT", False, False)})
                     Loop
-                    ARRDOCA(0)(79) = GetPeriodAmtArr(sST, "ADVANCE-EDU-CESS-PAYMENT-AMOUNT-DEPOSITEDS", "ADVANCE-EDU-CESS-PAYMENT-AMOUNT-DEPOSITED", "")
-                    ARRDOCA(0)(80) = GetPeriodAmtArr(sST, "ADVANCE-SEC-EDU-CESS-PAYMENT-AMOUNT-DEPOSITEDS", "ADVANCE-SEC-EDU-CESS-PAYMENT-AMOUNT-DEPOSITED", "")
                 End If
 
                 sST = ""
@@ -318,7 +321,7 @@ Partial Public Class XmlImport
                 sST = ""
                 GetSubRecordStr(str, sST, "CENVAT-CR-SHE-EDU-CESS")
                 If sST.Trim <> "" Then
-                    ReDim Preserve ARRDOCA(0)(115)
+                    ReDim Preserve ARRDOCA(0)(119)
                     ARRDOCA(0)(96) = GetPeriodAmtArr(sST, "SHEC-OPENING-BALANCES", "SHEC-OPENING-BALANCE", "")
                     sSTAX_CR = ""
                     GetSubRecordStr(sST, sSTAX_CR, "SHEC-CREDIT-TAKEN-ON")
@@ -427,7 +430,7 @@ Partial Public Class XmlImport
                                 ARRDOCA(YRTABId)(c)(5) = GetPeriodAmtArr(sSTAX_CR, "AMT-RECD-PURE-AGENTS", "AMT-RECD-PURE-AGENT", "")
                             Else
                                 ARRDOCA(YRTABId)(c)(3) = Nothing
-                                ARRDOCA(YRTABId)(c)(4) = GetPeriodAmtArr(sSTAX_CR, "AMT-RECD-EXP-SRVS", "AMT-RECD-EXP-SRVS", "")
+                                ARRDOCA(YRTABId)(c)(4) = GetPeriodAmtArr(sSTAX_CR, "AMT-RECD-EXP-SRVS", "AMT-RECD-EXP-SRV", "")
                                 ARRDOCA(YRTABId)(c)(5) = GetPeriodAmtArr(sSTAX_CR, "AMT-PAID-PURE-AGENTS", "AMT-PAID-PURE-AGENT", "")
                             End If
                             ARRDOCA(YRTABId)(c)(6) = GetPeriodAmtArr(sSTAX_CR, "ABTMT-AMT-CLAIMEDS", "ABTMT-AMT-CLAIMED", "")
@@ -451,14 +454,14 @@ Partial Public Class XmlImport
                 ' never in "update data" mode. That mode only rewrites the per-assessee tables.
                 If (OptNew.Checked = True Or HImark = False) And OptUpdtData.Checked = False Then
                     TabId = GetNextId(StructM.con, "assessee", "")
-                    If My.Computer.FileSystem.DirectoryExists(YEARPATH & "\" & TabId) Then
+                    If My.Computer.FileSystem.DirectoryExists(DATAPATH & "\" & dYear & "\" & TabId) Then
                         ' Moves upward from the next id until one has neither an assessee row nor
                         ' a year folder. For example, if next id 57 has a folder and 58 is in the
                         ' table, 59 is taken.
                         Do While True
                             TabId += 1
                             If GetValue(StructM.con, "SELECT count(TabId) FROM assessee where TabId=" & TabId, True) <= 0 Then
-                                If Not My.Computer.FileSystem.DirectoryExists(YEARPATH & "\" & TabId) Then Exit Do
+                                If Not My.Computer.FileSystem.DirectoryExists(DATAPATH & "\" & dYear & "\" & TabId) Then Exit Do
                             End If
                         Loop
                     End If
@@ -486,9 +489,9 @@ Partial Public Class XmlImport
                     ' Large-taxpayer is 1 only for the exact text "Yes".
                     sAss += "[LTAXPAYR] = " & IIf(DocArr(4) = "Yes", 1, 0) & ",[LTUCITYNM] = '" & SqlText(DocArr(5)) & "',"
                     sAss += "[PRMCODENO] = '" & SqlText(DocArr(6)) & "',[RETURN] = " & IIf(intClType, 1, 2) & ","
-                    ' COMPTYPE is 1 if MNTNG-SEP-RECPT-CNSMPTN-ACCT contains "Private", 2 if it
+                    ' COMPTYPE is 1 if ASSESSEE-CONSTITUTION contains "Private", 2 if it
                     ' contains "Public", and 0 otherwise.
-                    sAss += "[COMPTYPE] = " & IIf(DocArr(17).ToString.IndexOf("Private") > -1, 1, IIf(DocArr(17).ToString.IndexOf("Public") > -1, 2, 0)) & ""
+                    sAss += "[COMPTYPE] = " & IIf(DocArr(7).ToString.IndexOf("Private") > -1, 1, IIf(DocArr(7).ToString.IndexOf("Public") > -1, 2, 0)) & ""
                     sAss += " WHERE TabId = " & TabId
                     DBQuery(StructM.con, sAss, True)
                 End If
@@ -544,10 +547,10 @@ Partial Public Class XmlImport
                         ' Advance-payment challans are stored with CTYPE 3 and month from
                         ' GetMonthNo. TAXPAID and STPAID both get the same amount.
                         For c = 0 To ARRDOCA(0)(2).Count - 1
-                            sChalnArr = GetChallanDet(ARRDOCA(0)(2)(c))
+                            sChalnArr = GetChallanDet(ARRDOCA(0)(2)(c)(0))
                             TChal = GetMonthNo(ARRDOCA(0)(2)(c)(0), intClType)
                             TDoc = GetTabId(True, StructAss.con, "CHAL", Nothing)
-                            DBQuery(StructAss.con, "UPDATE CHAL SET [PREMID] = 0,[MONTH] = " & TChal & ",[SERV] = " & 0 & ",[CTYPE] = 3,[CHALNO] = '" & SqlText(sChalnArr(2)) & "',[CHALDATE] = '" & SqlText(sChalnArr(1)) & "',[CASH] = '" & "N" & "',[CHEQNO] = '',[BANKNAME] = '" & SqlText(sChalnArr(0)) & "',[TENDER] = '',[DUEDT] = '',[ECESSCODE] = '',[COLRT] = 0,[DIVSN] = 0,[RANGE] = 0,[BANKS] = 0,[FBANK] = 0,[TAXPAID] = " & Val(ARRDOCA(0)(2)(c)(2)) & ",[TAXCRED] = 0,[ADVTAX] = 0,[ST63] = 0,[ST63A] = 0,[CESSPAID] = 0,[CESSCRED] = 0,[ADVCESS] = 0,[EC63] = 0,[EC63A] = 0,[HSE] = 0,[HSECRED] = 0,[ADVSHE] = 0,[HSE63] = 0,[HSE63A] = 0,[INTPAID] = 0,[PENLAMT] = 0,[SEC73] = 0,[OTHPAID] = 0,[STCR] = 0,[STPAID] = " & Val(ARRDOCA(0)(2)(c)(2)) & " WHERE TABID = " & TDoc, True)
+                            DBQuery(StructAss.con, "UPDATE CHAL SET [PREMID] = 0,[MONTH] = " & TChal & ",[SERV] = " & 0 & ",[CTYPE] = 3,[CHALNO] = '" & SqlText(sChalnArr(2)) & "',[CHALDATE] = '" & SqlText(sChalnArr(1)) & "',[CASH] = '" & "N" & "',[CHEQNO] = '',[BANKNAME] = '" & SqlText(sChalnArr(0)) & "',[TENDER] = '',[DUEDT] = '',[ECESSCODE] = '',[COLRT] = 0,[DIVSN] = 0,[RANGE] = 0,[BANKS] = 0,[FBANK] = 0,[TAXPAID] = " & Val(ARRDOCA(0)(2)(c)(1)) & ",[TAXCRED] = 0,[ADVTAX] = 0,[ST63] = 0,[ST63A] = 0,[CESSPAID] = 0,[CESSCRED] = 0,[ADVCESS] = 0,[EC63] = 0,[EC63A] = 0,[HSE] = 0,[HSECRED] = 0,[ADVSHE] = 0,[HSE63] = 0,[HSE63A] = 0,[INTPAID] = 0,[PENLAMT] = 0,[SEC73] = 0,[OTHPAID] = 0,[STCR] = 0,[STPAID] = " & Val(ARRDOCA(0)(2)(c)(1)) & " WHERE TABID = " & TDoc, True)
 
                             Try
                                 ' A month past 6 for company, trust or society returns, or past 2
@@ -619,6 +622,7 @@ Partial Public Class XmlImport
                                 TChal = GetMonthNo(ARRDOCA(0)(35)(0)(c), intClType)
                                 sChalnArr(2) = ARRDOCA(0)(35)(c)
                             Else
+                                sChalnArr = New String() {"", "", ""}
                                 If intClType Then
                                     If FinYr = 1 Then
                                         TChal = IIf(c = 1, 1, 4)
@@ -673,7 +677,7 @@ Partial Public Class XmlImport
                             DBQuery(StructAss.con, "UPDATE CRED SET [PREMID] = 0,[MONTH] = " & TChal & ",[INPUT] = " & Val(ARRDOCA(0)(37)(c)) & ",[CGOOD] = " & Val(ARRDOCA(0)(38)(c)) & ",[ISERV] = " & Val(ARRDOCA(0)(39)(c)) & ",[IDIST] = " & Val(ARRDOCA(0)(40)(c)) & ",[CVLTU] = " & Val(ARRDOCA(0)(41)(c)) & ",[CTOT] = " & Val(ARRDOCA(0)(42)(c)) & ",[EDINPUT] = " & Val(ARRDOCA(0)(52)(c)) & ",[EGOOD] = " & Val(ARRDOCA(0)(53)(c)) & ",[ESERV] = " & Val(ARRDOCA(0)(54)(c)) & ",[EDIDIST] = " & Val(ARRDOCA(0)(55)(c)) & ",[EDLTU] = " & Val(ARRDOCA(0)(56)(c)) & ",[ETOT] = " & Val(ARRDOCA(0)(57)(c)) & ",[SHEINPUT] = " & Val(ARRDOCA(0)(97)(c)) & ",[SHEGOOD] = " & Val(ARRDOCA(0)(98)(c)) & ",[SHESERV] = " & Val(ARRDOCA(0)(99)(c)) & ",[SHEIDIST] = " & Val(ARRDOCA(0)(100)(c)) & ",[SHELTU] = " & Val(ARRDOCA(0)(101)(c)) & ",[SHETOT] = " & Val(ARRDOCA(0)(104)(c)) & ",[EXMGOOD] = " & Val(ARRDOCA(0)(30)(c)) & " WHERE TABID = " & TDoc, True)
                             ' Kept as a separate statement so an error in these columns does not
                             ' undo the main credit figures written above.
-                            DBQuery(StructAss.con, "UPDATE CRED SET [OTHDESC] = '" & SqlText(ARRDOCA(0)(88)(c)) & "',[STOTH] = " & Val(ARRDOCA(0)(89)(c)) & ",[EDUOTH] = " & Val(ARRDOCA(0)(91)(c)) & ",[SHEOTH] = " & Val(ARRDOCA(0)(93)(c)) & " WHERE TABID = " & TDoc, False)
+                            DBQuery(StructAss.con, "UPDATE CRED SET [OTHDESC] = '" & SqlText(ARRDOCA(0)(88)(c)) & "',[STOTH] = " & Val(ARRDOCA(0)(89)(c)) & ",[EDUOTH] = " & Val(ARRDOCA(0)(93)(c)) & ",[SHEOTH] = " & Val(ARRDOCA(0)(103)(c)) & " WHERE TABID = " & TDoc, False)
                         Next
                     Catch
                     End Try
@@ -710,7 +714,7 @@ Partial Public Class XmlImport
 
                 ' Per-service output rows are written only when at least one TAXABLE-SERVICE was
                 ' parsed into row 1.
-                If IsNothing(ARRDOCA(1)) = False Then
+                If ARRDOCA.Length > 1 AndAlso IsNothing(ARRDOCA(1)) = False Then
                     Dim Extd As Integer = 0
                     Dim Bav As Integer = 0
                     Dim TVal As Double = 0
