@@ -144,8 +144,8 @@ Partial Module eFileModule
                             WSReturn.Cells(rPhyQ1, "D").value = GetValue(StructSM.con, "SELECT EFILETEXT FROM PAY WHERE TABID = " & SCatgArr(i), True)
                         Catch
                         End Try
+                        rPhyQ1 += 1
                     End If
-                    rPhyQ1 += 1
                 Next
 
             End If
