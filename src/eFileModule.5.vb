@@ -204,7 +204,7 @@ Partial Module eFileModule
                             MacroStr = "AddChallanDetailsRowAPM" : Dim ColName1 As String = ""
                             For j = 0 To SPCOLLENGTH
                                 If Val(PeriodArr(j + 1)) > 0 Then
-                                    If GetValueFlag(j) = True Then
+                                    If GetValueFlag(j + 1) = True Then
                                         Try
                                             ' j = 0 gives column I, j = 1 gives J, and so on up to
                                             ' SPCOLLENGTH.
