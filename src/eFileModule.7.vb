@@ -70,7 +70,8 @@ Partial Module eFileModule
                 Do While StructAss.dr.Read
                     Try
                         ' Records with OptNo <= 0 are skipped and do not use a row. An exception
-                        ' in a record drops the rest of that record and moves on to the next one.
+                        ' in a record drops the rest of that record, keeps its row and moves on to
+                        ' the next one.
                         If StructAss.dr("OptNo") > 0 Then
                             If NewDocument Then
                                 RunExcelMacro(xApp, WSChalService.Name, "AddDocument", True)      ' Add New Source Document Section
@@ -94,7 +95,8 @@ Partial Module eFileModule
                             P = P + 1
                         End If
                     Catch
-
+                        ' The record's section is already added, so its row stays in step.
+                        If Val(StructAss.dr("OptNo").ToString) > 0 Then P = P + 1
                     End Try
                 Loop
                 DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
@@ -151,7 +153,8 @@ Partial Module eFileModule
                             P = P + 1
                         End If
                     Catch
-
+                        ' The record's section is already added, so its row stays in step.
+                        If Val(StructAss.dr("OptNo").ToString) > 0 Then P = P + 1
                     End Try
                 Loop
                 DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
@@ -206,7 +209,8 @@ Partial Module eFileModule
                             P = P + 1
                         End If
                     Catch
-
+                        ' The record's section is already added, so its row stays in step.
+                        If Val(StructAss.dr("OptNo").ToString) > 0 Then P = P + 1
                     End Try
                 Loop
                 DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
