@@ -273,6 +273,7 @@ Partial Module eFileModule
                     Next
                 End If
 
+                cdArr = PrntNCrDTADet("", AssId, SetupArr(3), 2, True, "E")
                 Try
 
                     If SetupArr(3) <= 2 Then
@@ -294,7 +295,6 @@ Partial Module eFileModule
 
                 End Try
 
-                cdArr = PrntNCrDTADet("", AssId, SetupArr(3), 2, True, "E")
                 i = 50
                 WSPayService.Cells(i, m).value = cdArr(1)(1)
                 If IseFileQrtrly Then
@@ -314,6 +314,7 @@ Partial Module eFileModule
                     Next
                 End If
 
+                cdArr = PrntNCrDTADet("", AssId, SetupArr(3), 3, True, "S")
                 Try
 
                     If SetupArr(3) <= 2 Then
@@ -336,7 +337,6 @@ Partial Module eFileModule
                 End Try
 
                 ''''''''''''''''''3rd quarter
-                cdArr = PrntNCrDTADet("", AssId, SetupArr(3), 3, True, "S")
                 i = 60
                 WSPayService.Cells(i, m).value = cdArr(1)(1)
                 If IseFileQrtrly Then
