@@ -18,6 +18,7 @@ Partial Module eFileModule
             If xMacroName.Trim <> "" Then
                 xApp.Run(xMacroName)
             End If
+            RunExcelMacro = True
 
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
