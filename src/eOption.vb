@@ -133,11 +133,12 @@ Public Class eOption
     Public Function ExtractValue(ByVal WebText As String, ByVal SearchText As String, ByVal NextText As String) As String
         Dim ReturnValue As String = ""
         Try
-            ' xInd is a shared cursor. Once a label is not found it becomes -1, and every later
-            ' call throws inside the Try and returns "".
-            xInd = WebText.ToUpper.IndexOf(SearchText.ToString.ToUpper, xInd)
+            ' xInd is a shared cursor. When a label is not found the cursor keeps its last
+            ' position, so later searches still run.
+            Dim xPos As Integer = WebText.ToUpper.IndexOf(SearchText.ToString.ToUpper, xInd)
             ' A label found at position 0 is treated as not found.
-            If xInd > 0 Then
+            If xPos > 0 Then
+                xInd = xPos
                 ' Mid is 1-based, hence +1. Example: "X Name of Assessee ABC Address..." finds the
                 ' label at 2 and the next label at 23. Mid starts at 19 and takes 23-2-16 = 5
                 ' characters, " ABC ", which trims to "ABC".
@@ -168,7 +169,7 @@ Public Class eOption
         ' The bound is inclusive, so the last step reads past the end. Mid returns "" there and
         ' nothing is added.
         For xInd = 0 To xAddress.Length
-            If Mid(xAddress, xInd + 1, 1) = vbCr Or Mid(xAddress, xInd + 1, 1) = "," Then
+            If (Mid(xAddress, xInd + 1, 1) = vbCr Or Mid(xAddress, xInd + 1, 1) = ",") And xCnt < TempAdd.Length - 1 Then
                 TempAdd(xCnt) = tmp
                 tmp = ""
                 xCnt += 1
