@@ -144,8 +144,8 @@ Public Class FrmIPServD
             ' on save. Example: "AUDIT" with id 7 becomes a 151-character string ending in "7".
             CmbIAllServ.Text = padright(DGrdLst.CurrentRow.Cells("ServName").Value, 150, " "c) & DGrdLst.CurrentRow.Cells("ISERV").Value
             Try
-                TxtISHECessCrdt.Text = DGrdLst.CurrentRow.Cells("SHECessCr").Value
-                TxtISHECessDist.Text = DGrdLst.CurrentRow.Cells("NSHE").Value
+                TxtISHECessCrdt.Text = Convert.ToString(DGrdLst.CurrentRow.Cells("SHECessCr").Value)
+                TxtISHECessDist.Text = Convert.ToString(DGrdLst.CurrentRow.Cells("NSHE").Value)
             Catch
             End Try
             Try
