@@ -99,4 +99,23 @@ Public Class PrintOptTests
         C.startwinfile(Fl, "ODD")
         Assert.Equal(2, DirectCast(C.pd.PrintController, PreviewPrintController).GetPreviewPageInfo().Length)
     End Sub
+
+    ' A DOS report longer than a page: the line that comes when the page is full goes on the next page.
+    <Fact> Sub LongDosReportKeepsTheLineThatStartsANewPage()
+        TestTree.Start()
+        DosReports.Crow = 0 : DosReports.Page = 1 : DosReports.PageLength = 62 : DosReports.FileStr = ""
+        For I As Integer = 1 To 70 : DosReports.PLine("LINE " & I) : Next
+        For I As Integer = 1 To 70 : Assert.Contains("LINE " & I & vbCrLf, DosReports.FileStr) : Next
+    End Sub
+
+    ' ST-3 (DOS) with the output invoice annexure: the form is printed once, then the annexure.
+    <Fact> Sub St3WithTheInvoiceAnnexurePrintsTheFormOnce()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUTDET (TABID,OPTABID,[DATE],DOCNO,NAME,TOTAMT) VALUES (1,1,'20170410','INV1','PARTY',10000)", False)
+        For Each I As Integer In {5, 6, 23, 31, 48} : Tool.SetupArr(I) = 0 : Next
+        Tool.SetupArr(3) = 1 : Tool.SetupArr(4) = 1 : Tool.SetupArr(46) = 1 : Tool.SetupArr(47) = "N" : Tool.SetupArr(28) = "" : Tool.SetupArr(50) = ""
+        DosReports.Crow = 0 : DosReports.Page = 1 : DosReports.PageLength = 62
+        TestTree.Answering(Sub() DosReports.SetDosReport("FORMST3"))
+        Assert.Equal(2, DosReports.FileStr.Split({"(Return under section 70 of Finance Act, 1994)"}, StringSplitOptions.None).Length)
+    End Sub
 End Class
