@@ -71,6 +71,21 @@ Public Class FiguresTests
         Next
     End Sub
 
+    ' Arrears of 1000 from April (due 06/05/2017); May's 100 is paid with 1600 on 01/06/2017, before its due date. The
+    ' interest worksheet charges the 1000 of arrears so cleared for 26 days at 15%, not the whole 1500 paid in excess.
+    <Fact> Sub EarlyExcessPaymentIsChargedOnlyOnTheArrearsItClears()
+        TestTree.Start()
+        Dim Svc As Double = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,TADJ) VALUES (1,1," & Svc & ",1000,0)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,TADJ) VALUES (2,2," & Svc & ",100,0)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,[MONTH],SERV,CHALDATE,DUEDT,STPAID,INTPAIDEC,INTPAIDSHE) VALUES (1,1," & Svc & ",'20170506','20170506',0,0,0)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,[MONTH],SERV,CHALDATE,DUEDT,STPAID,INTPAIDEC,INTPAIDSHE) VALUES (2,2," & Svc & ",'20170601','20170606',1600,0,0)", False)
+        DosReports.ASrvArr = New Object() {0, Svc}
+        Dim Ws As Object = Nothing
+        Dim TBlk As Object = DosReports.PreIntArr(Ws, New Object() {0, 0, 0, 1}, Nothing)
+        Assert.Equal(11.0, CDbl(TBlk(1)(2)(2)))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
     End Sub
