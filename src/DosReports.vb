@@ -481,7 +481,7 @@ Partial Module DosReports
             End If
         ElseIf Don = True And Bon = True Then
             If TxtLen = 0 Then TxtLen = 38
-            If (PrnVal.Length - 1) <= TxtLen Then
+            If PrnVal.Length <= TxtLen Then
                 PLine("|" & Boldon & DwidthOn & padcentre(PrnVal, TxtLen) & DwidthOff & BoldOff & "|")
             Else
                 PLine("|" & Boldon & padcentre(PrnVal, 76) & BoldOff & "|")
