@@ -463,8 +463,8 @@ Public Class FrmImport
                                                                             "[DATE] = '" & GetImpDateInSaveFormat(xArr(0)) & "',[DOCNO] = '',[NAME] = '" & xArr(1) & "',[REGNO] = '" & xArr(2) & "',[IADDR] = ''," & "[ISERV] = " & ServID & "," & _
                                                                             "[BDATE] = '" & GetImpDateInSaveFormat(xArr(5)) & "',[IVAL] = " & Val(xArr(6)) & "," & _
                                                                             "[TAXR] = " & Math.Round(100 * Val(xArr(7)) / Val(xArr(6)), 2, MidpointRounding.AwayFromZero) & "," & _
-                                                                            "[CESSR] = " & Math.Round(100 * Val(xArr(8)) / Val(xArr(7)), 2, MidpointRounding.AwayFromZero) & "," & _
-                                                                            "[SHERATE] = " & Math.Round(100 * Val(xArr(9)) / Val(xArr(7)), 2, MidpointRounding.AwayFromZero) & "," & _
+                                                                            "[CESSR] = " & IIf(Val(xArr(7)) = 0, 0, Math.Round(100 * Val(xArr(8)) / Val(xArr(7)), 2, MidpointRounding.AwayFromZero)) & "," & _
+                                                                            "[SHERATE] = " & IIf(Val(xArr(7)) = 0, 0, Math.Round(100 * Val(xArr(9)) / Val(xArr(7)), 2, MidpointRounding.AwayFromZero)) & "," & _
                                                                             "[TAXVAL] = " & Val(xArr(7)) & ",[CESSVAL] = " & Val(xArr(8)) & ",[SHEVAL] = " & Val(xArr(9)) & "," & _
                                                                             "[ICR] = " & Val(xArr(10)) & " WHERE TABID = " & TabId)
                             DateStr2 += 1
