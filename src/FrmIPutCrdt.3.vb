@@ -222,6 +222,7 @@ Partial Public Class FrmIPutCrdt
                     ' The row index only moves on after every cell of the row is set.
                     i += 1
                 Catch
+                    If DGrdLst.Rows.Count > i Then DGrdLst.Rows.RemoveAt(i)
                 End Try
             Loop
             ' The reader must be closed before other queries run on the same connection.
