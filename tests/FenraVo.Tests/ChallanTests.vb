@@ -54,6 +54,20 @@ Public Class ChallanTests
         Assert.Equal({500.0, 10.0}, {Val(F.TxtChlTxCash.Text), Val(F.TxtChlEduCash.Text)})
     End Sub
 
+    ' Output of 1550 (ST 1500, SBC 50) and a saved challan of 1020 that adjusts 100 ST paid in advance: after the
+    ' advance, 400 ST and the 50 SBC are still due, and the net total holds both.
+    <Fact> Public Sub NetTaxAfterAdvanceKeepsTheSbcDue()
+        NewChallan()
+        F.TxtChlTxAdjPay.Text = "100"
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,STPAY,TCESS,HSECESS,CESS,KCCESS,TADJ) VALUES (1,1," & Tool.SCatgArr(1) & ",1550,1500,0,0,50,0,0)", False)
+        TestTree.Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F2)
+        F.CmbChlServ.SelectedIndex = 0
+        F.TxtChlDate.Text = "05/05/" & Tool.FinYear
+        TestTree.Key(F, Keys.F5)
+        Assert.Matches("Advance +100[\s\S]*Tax Payable +450 \(ST: +400 .*SBC: +50 ", F.RtbView.Text)
+    End Sub
+
     <Fact> Public Sub Rule63EntryIsSavedForTheChallanAndTotalledIntoIt()
         NewChallan()
         TestTree.Fire(F.BtnRule63, "Click")

@@ -117,4 +117,23 @@ Public Class ScreenJoinTests
         Assert.Equal(1500.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT] FROM CRED WHERE [MONTH] = 1", False)))
         F.Close()
     End Sub
+
+    ' A sheet of one Inputs and one Capital Goods credit, imported for all categories and then again for Inputs only:
+    ' the second import replaces the Inputs credit and leaves the Capital Goods one as it was, not twice.
+    <Fact> Sub SheetImportedForOneCategoryLeavesTheOthersAlone()
+        TestTree.Start()
+        Dim Svc As Integer = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY", False)), Xls As String = Path.GetTempFileName() & ".xls"
+        File.WriteAllLines(Xls, {"[Sheet1]", "I1" & vbTab & "2016-17", "K1" & vbTab & "APRIL",
+                                 "A3" & vbTab & "12/04/2016", "B3" & vbTab & "STEEL TRADERS", "D3" & vbTab & "STEEL", "F3" & vbTab & "12/04/2016", "G3" & vbTab & "10000", "H3" & vbTab & "1500", "I3" & vbTab & "0", "J3" & vbTab & "0", "K3" & vbTab & "1500", "L3" & vbTab & "Inputs",
+                                 "A4" & vbTab & "14/04/2016", "B4" & vbTab & "LATHE WORKS", "D4" & vbTab & "STEEL", "F4" & vbTab & "14/04/2016", "G4" & vbTab & "20000", "H4" & vbTab & "3000", "I4" & vbTab & "0", "J4" & vbTab & "0", "K4" & vbTab & "3000", "L4" & vbTab & "Capital Goods",
+                                 "S10" & vbTab & "STEEL", "T10" & vbTab & Svc})
+        Dim F As FrmImport = TestTree.Opened(Of FrmImport)("rdXlsImp")
+        F.TxtImpPath.Text = Xls
+        TestTree.Answering(Sub() TestTree.Key(F, Keys.F5))
+        F.optSelected.Checked = True : F.chkInput.Checked = True : F.chkIServices.Checked = False
+        TestTree.Answering(Sub() TestTree.Key(F, Keys.F5))
+        Assert.Equal({1.0, 1.0}, {1, 2}.Select(Function(e) Val(Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM IPUT WHERE ENTFLG = " & e, False))))
+        Assert.Equal({1500.0, 3000.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT],[CGOOD] FROM CRED WHERE [MONTH] = 1", False), Object()).Select(Function(x) CDbl(Val(x))))
+        F.Close()
+    End Sub
 End Class
