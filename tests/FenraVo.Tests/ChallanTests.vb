@@ -68,6 +68,20 @@ Public Class ChallanTests
         Assert.Matches("Advance +100[\s\S]*Tax Payable +450 \(ST: +400 .*SBC: +50 ", F.RtbView.Text)
     End Sub
 
+    ' A challan stored before its KKC fields had values (imported on a data set that gained them later) holds Null
+    ' there; the amount-due view still shows it.
+    <Fact> Public Sub TaxPayableViewTakesAChallanWithoutKkcFigures()
+        NewChallan()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,STPAY,TCESS,HSECESS,CESS,KCCESS,TADJ) VALUES (1,1," & Tool.SCatgArr(1) & ",1530,1500,30,0,0,0,0)", False)
+        TestTree.Key(F, Keys.F10)
+        Tool.DBQuery(Tool.StructAss.con, "UPDATE CHAL SET KCCPAID = NULL,KCCCRED = NULL,KCCADVTAX = NULL,KCCINTPAID = NULL", False)
+        TestTree.Key(F, Keys.F2)
+        F.CmbChlServ.SelectedIndex = 0
+        F.TxtChlDate.Text = "05/05/" & Tool.FinYear
+        TestTree.Answering(Sub() TestTree.Key(F, Keys.F5))
+        Assert.Matches("Tax Payable +1530[\s\S]*1020 +0 +510", F.RtbView.Text)
+    End Sub
+
     <Fact> Public Sub Rule63EntryIsSavedForTheChallanAndTotalledIntoIt()
         NewChallan()
         TestTree.Fire(F.BtnRule63, "Click")
