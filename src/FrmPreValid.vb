@@ -500,7 +500,7 @@ Public Class FrmPreValid
                             Case PRECHALLAN
                                 FrmChalDet.Show()
                                 Dim Mpos As Integer = Tool.GetValue(Tool.StructAss.con, "SELECT MONTH FROM CHAL WHERE TABID = " & Tabid, True)
-                                If Mpos < FrmChalDet.CmbMonQtr.Items.Count Then FrmChalDet.CmbMonQtr.SelectedIndex = (Mpos - 1)
+                                If Mpos <= FrmChalDet.CmbMonQtr.Items.Count Then FrmChalDet.CmbMonQtr.SelectedIndex = (Mpos - 1)
                                 FrmChalDet.BtnMonSel.PerformClick()
                                 Try
                                     For I = 0 To FrmChalDet.DGrdLst.RowCount - 1
@@ -518,7 +518,7 @@ Public Class FrmPreValid
                             Case PRESRCDOC
                                 FrmDocDet.Show()
                                 Dim Mpos As Integer = Tool.GetValue(Tool.StructAss.con, "SELECT MONTH FROM DOCS WHERE TABID = " & Tabid, True)
-                                If Mpos < FrmDocDet.CmbMonQtr.Items.Count Then FrmDocDet.CmbMonQtr.SelectedIndex = (Mpos - 1)
+                                If Mpos <= FrmDocDet.CmbMonQtr.Items.Count Then FrmDocDet.CmbMonQtr.SelectedIndex = (Mpos - 1)
                                 FrmDocDet.BtnMonSel.PerformClick()
                                 Try
                                     For I = 0 To FrmDocDet.DGrdLst.RowCount - 1
