@@ -39,7 +39,7 @@ Public Class FrmPreValid
     ''' Adds one problem row. Formid, CntrId and pRecTabid go into hidden columns that dg_CellClick
     ''' reads back to open the form, select the record with that TABID and focus the faulty control.
     ''' </summary>
-    Private Sub addRow(ByVal data As String, ByVal pValue As String, Optional ByVal pDesc As String = "", Optional ByVal pOption As String = "", Optional ByVal Formid As Integer = 1, Optional ByVal CntrId As Integer = 1, Optional ByVal pRecTabid As Integer = 1)
+    Private Sub addRow(ByVal data As Object, ByVal pValue As String, Optional ByVal pDesc As String = "", Optional ByVal pOption As String = "", Optional ByVal Formid As Integer = 1, Optional ByVal CntrId As Integer = 1, Optional ByVal pRecTabid As Integer = 1)
         dg.Rows.Add(1)
         dg.Rows(dg.Rows.Count - 1).Cells("fieldnm").Value = pValue
         dg.Rows(dg.Rows.Count - 1).Cells("fielddesc").Value = pDesc
