@@ -142,7 +142,7 @@ Partial Public Class FrmOutPut
 
                 I = I + 1
             Catch
-
+                If DGrdLst.Rows.Count > I Then DGrdLst.Rows.RemoveAt(I)
             End Try
 
         End While
