@@ -141,6 +141,7 @@ Partial Public Class FrmRule6Chl
                     Next
                     i += 1
                 Catch
+                    If DGrdLst.Rows.Count > i Then DGrdLst.Rows.RemoveAt(i)
                 End Try
             Loop
             DisposeCmd(.cmd, .dr, Nothing)
