@@ -95,4 +95,26 @@ Public Class OutputTests
         Assert.Equal(2, E.DGrdLst.Rows.Count)
         Assert.Equal(30000.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT SUM(TOTAMT) FROM OPUTDET WHERE OPTABID = " & E.OPTabId, False)))
     End Sub
+
+    ' The year's setting "output service values include tax" (YSETUP OPTAXES 1) opens a new entry as tax-inclusive.
+    <Fact> Public Sub NewEntryFollowsTheIncludeTaxSetting()
+        NewEntry()
+        Tool.DBQuery(Tool.StructY.con, "INSERT INTO YSETUP (RNDOFF, OPTAXES) VALUES (0, 1)", False)
+        TestTree.Fire(F.BtnNew, "Click")
+        Assert.True(F.RdInclTax.Checked)
+    End Sub
+
+    ' A CSV rate of 14.5% is stored as 14.5, not rounded to a whole number.
+    <Fact> Public Sub CsvRateWithDecimalsIsStoredAsIs()
+        NewEntry()
+        OpenInvoices()
+        Dim Csv As String = Path.GetTempFileName(), Y As String = Tool.FinYear & "-" & (Tool.FinYear + 1) Mod 100
+        Dim SvcName As String = Tool.GetValue(Tool.StructSM.con, "SELECT NAME FROM PAY WHERE TABID = " & Svc, False).ToString.Trim
+        File.WriteAllLines(Csv, New String() {"OUTPUT", "Name," & Tool.AssName & ",Service," & SvcName & ",,,,Rate,14.5,Year," & Y & ",Month,APRIL", "Date",
+            "05/04/" & Tool.FinYear & ",PARTY A,INV1,10000,0,0,0,0,10000,1450,0,0,1450,0"})
+        TestTree.Fire(E.BtnImp, "Click")
+        E.TxtImpPath.Text = Csv
+        TestTree.Answering(Sub() TestTree.Fire(E.BtnImport, "Click"))
+        Assert.Equal(14.5, Val(Tool.GetValue(Tool.StructAss.con, "SELECT TAXR FROM OPUTDET WHERE OPTABID = " & E.OPTabId, False)))
+    End Sub
 End Class
