@@ -93,4 +93,20 @@ Public Class ReturnTests
         Assert.Equal(1, Closing)
         Assert.True(M.IsDisposed)
     End Sub
+
+    ' A new return saved twice (F10, then F10 again after a change) updates itself, not the return already listed.
+    <Fact> Sub NewReturnSavedTwiceKeepsTheOtherReturn()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO SRET (TABID, HALF, PLACE) VALUES (1, 2, 'MUMBAI')", False)
+        Dim F As FrmPrntDet = TestTree.Opened(Of FrmPrntDet)("RdeRetST3")
+        TestTree.Fire(F.BtnNew, "Click")
+        F.CmbHalf.SelectedIndex = 0 : F.TxtPlace.Text = "CHENNAI" : F.TxtRetDate.Text = "20/10/2016"
+        TestTree.Fire(F.BtnSave, "Click") : Application.DoEvents()
+        Forms.FrmSTReturn.Close() : F.Enabled = True
+        F.TxtPlace.Text = "DELHI"
+        TestTree.Fire(F.BtnSave, "Click") : Application.DoEvents()
+        Forms.FrmSTReturn.Close()
+        Assert.Equal("MUMBAI", Tool.GetValue(Tool.StructAss.con, "SELECT PLACE FROM SRET WHERE TABID = 1", False).ToString)
+        Assert.Equal("DELHI", Tool.GetValue(Tool.StructAss.con, "SELECT PLACE FROM SRET WHERE TABID <> 1", False).ToString)
+    End Sub
 End Class
