@@ -182,7 +182,7 @@ Partial Module Tool
                             If Not IsDBNull(T.dr(i)) Then
                                 If UCase(T.dr.GetFieldType(i).ToString) = UCase("System.Double") Then
                                     'Update Table
-                                    DBQuery(StructSM.con, "Update " + TblNm + " Set " + T.dr.GetName(i) + " = " & T.dr(i) & " where TabId = " & TabId, False)
+                                    DBQuery(StructSM.con, "Update " + TblNm + " Set " + T.dr.GetName(i) + " = " & CDbl(T.dr(i)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where TabId = " & TabId, False)
                                 ElseIf UCase(T.dr.GetFieldType(i).ToString) = UCase("System.Int32") Then
                                     'Update Table
                                     DBQuery(StructSM.con, "Update " + TblNm + " Set " + T.dr.GetName(i) + " = " & T.dr(i) & " where TabId = " & TabId, False)
@@ -229,7 +229,7 @@ Partial Module Tool
                             If Not IsDBNull(StructM.dr(i)) Then
                                 If UCase(StructM.dr.GetFieldType(i).ToString) = UCase("System.Double") Then
                                     'Update Table
-                                    DBQuery(StructSM.con, "Update " + TblNm + " Set " + StructM.dr.GetName(i) + " = " & StructM.dr(i) & " where TabId = " & TabId, False)
+                                    DBQuery(StructSM.con, "Update " + TblNm + " Set " + StructM.dr.GetName(i) + " = " & CDbl(StructM.dr(i)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " where TabId = " & TabId, False)
 
                                 ElseIf UCase(StructM.dr.GetFieldType(i).ToString) = UCase("System.String") Then
                                     'Update Table
