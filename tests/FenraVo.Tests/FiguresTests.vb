@@ -86,6 +86,26 @@ Public Class FiguresTests
         Assert.Equal(11.0, CDbl(TBlk(1)(2)(2)))
     End Sub
 
+    ' Tax already 200 days late on 13/05/2016 and paid 30 days later: only the new days are charged, all at the rate
+    ' past 183 days (24%), as for tax 183 days late.
+    <Fact> Sub InterestOnTaxOverSixMonthsLateChargesOnlyTheNewDays()
+        Dim Rates() As Object = {0, 0, 0, 0, 0, 15, 24, 30}
+        Dim Late200 As Double = ServCalModule.CalNewDiffInterest(10000, "20160612", "20160513", 200, Rates, 36600)
+        Assert.Equal(Math.Ceiling(10000 * 29 * 24 / 36600), Late200)
+        Assert.Equal(ServCalModule.CalNewDiffInterest(10000, "20160612", "20160513", 183, Rates, 36600), Late200)
+    End Sub
+
+    ' Quarterly return: the credit of 100 used in July is in the April to September total of credit used.
+    <Fact> Sub QuarterlyCreditStatementTotalsTheCreditUsedInAllSixMonths()
+        TestTree.Start()
+        Tool.AssRetType = 2
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO IDIST (TABID,[TYPE],[DATE],TAXCR,NTAX) VALUES (1,2,'20160710',100,0)", False)
+        Dim Rows As ArrayList = ServCalModule.CaliDist(1, 1, False)
+        Dim Total() As Object = CType(Rows(Rows.Count - 1), Object())
+        Assert.Equal("Total", Total(0))
+        Assert.Equal(100.0, Val(Total(2).ToString))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
     End Sub

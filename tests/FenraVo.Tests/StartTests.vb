@@ -30,4 +30,14 @@ Public Class StartTests
             Assert.Equal("0", Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM " & Tbl, False).ToString)
         Next
     End Sub
+
+    ' A challan saved before its SB cess field (CCPAID) existed keeps its paid tax when the step that sums STPAID runs.
+    <Fact> Sub ChallanWithoutSbCessKeepsItsPaidTaxWhenTheAssesseeIsUpdated()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,TAXPAID,CESSPAID,HSE,CCPAID,STPAID) VALUES (901,1000,20,10,NULL,1030)", False)
+        File.Delete(Tool.ASSPATH & "\Updt15_S06.txt")
+        Tool.StructAss.con.Close()
+        Tool.OpnAssCon()
+        Assert.Equal(1030.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT STPAID FROM CHAL WHERE TABID = 901", False).ToString))
+    End Sub
 End Class
