@@ -106,6 +106,19 @@ Public Class FiguresTests
         Assert.Equal(100.0, Val(Total(2).ToString))
     End Sub
 
+    ' An ST-4 whose grounds of appeal were never stored (NULL) prints in full, with no error box.
+    <Fact> Sub St4PrintsWithoutGroundsOfAppeal()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO FORMST (TABID,FLAG,APLNO,PLACE) VALUES (1,4,'A1','PUNE')", False)
+        Forms.FrmMain.ST4ToolStripMenuItem.PerformClick() : Application.DoEvents()
+        Dim A As FrmASTR1 = Forms.FrmASTR1
+        A.DGrdLst.CurrentCell = A.DGrdLst.Rows(0).Cells(0)
+        Assert.Equal(0, TestTree.Answering(Sub() TestTree.Fire(A.BtnPrnt, "Click")))
+        Dim Htm As String = File.ReadAllText(Forms.PrintOpt.LblFlName.Text)
+        Assert.Contains("PUNE", Htm) : Assert.DoesNotContain("?place?", Htm)
+        Forms.PrintOpt.Close() : A.Close()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
     End Sub
