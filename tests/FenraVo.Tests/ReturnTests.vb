@@ -67,6 +67,24 @@ Public Class ReturnTests
         Assert.Equal("2", Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM OPUT WHERE SERVTYPE = 1", False).ToString)
     End Sub
 
+    ' An advance-payment challan (CTYPE 3) of 5000: e-RETURN's XML lists it, and the XML import stores it back.
+    <Fact> Sub AdvanceChallanOfTheReturnXmlImportsBack()
+        TestTree.Start()
+        Dim Svc As Integer = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))
+        Tool.DBQuery(Tool.StructM.con, "UPDATE SASS SET CAT01 = " & Svc & " WHERE TABID = 3", False) : Tool.GetAssMastVal()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERVTYPE,SERV,NETRCV,STPAY,TPAY) VALUES (1,1,1," & Svc & ",10000,1500,1500)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,[MONTH],SERV,CTYPE,CHALNO,CHALDATE,TAXPAID) VALUES (1,1,0,3,'0510001','20160410',5000)", False)
+        Tool.UpdtDBNullField(Tool.StructAss.con, "OPUT") : Tool.UpdtDBNullField(Tool.StructAss.con, "CHAL")
+        DirectXml().Close()
+        Assert.Contains("<CHALN-NUMBER>0510001</CHALN-NUMBER>", File.ReadAllText(Tool.XMLLocation))
+        TestTree.Choose("rdXmlImp")
+        Dim X As XmlImport = Forms.XmlImport
+        X.dg.Rows.Add(False, Tool.XMLLocation)
+        X.OptUpdtData.Checked = True : X.BtnImport.Enabled = True
+        WinShellTests.Started("notepad", Sub() TestTree.Answering(Sub() TestTree.Fire(X.BtnImport, "Click")))
+        Assert.Equal(5000.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT SUM(TAXPAID) FROM CHAL WHERE CTYPE = 3", False).ToString))
+    End Sub
+
     ' REG unlicensed and without a key: Esc on the activation screen closes the start screen, whose closing ends the
     ' program (its FormClosing handler, which calls End, is held back here).
     <Fact> Sub ExitOnTheActivationScreenEndsTheProgram()
