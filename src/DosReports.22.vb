@@ -57,7 +57,7 @@ Partial Module DosReports
             End If
             If Not empty(StructM.dr("Add6")) Then
                 TempStr = Space(9) & CompOn & Space(42)
-                TempStr += StructM.dr("Add6") + Space(2)
+                TempStr += padright(StructM.dr("Add6"), 40, " "c) & Space(2)
                 TempStr += StructM.dr("Pin")
                 aadd(OutStr, TempStr + CompOff)
             End If
