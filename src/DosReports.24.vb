@@ -71,13 +71,13 @@ Partial Module DosReports
                 ' Any exception in a row is swallowed and reading goes on with the next row.
                 Try
                     ' For FinYear 2012 with SetupArr(3) at 2 or less, flags 2 to 4 pick quarters
-                    ' (Apr-Jun, Jul-Sep, Oct-Dec) and flag 5 picks Oct-Mar. Otherwise flag 2 is
+                    ' (Apr-Jun, Jul-Sep, Oct-Dec) and flag 5 picks Jan-Mar. Otherwise flag 2 is
                     ' Apr-Sep and flag 3 is Oct-Mar. Flag 1 always passes.
                     If FinYear = 2012 And SetupArr(3) <= 2 Then
                         GoAhead = (Flag = 1) Or (Flag = 2 And (GetMon(StructAss.dr!Date, True) >= 4 And GetMon(StructAss.dr!Date, True) <= 6)) Or _
                         (Flag = 3 And (GetMon(StructAss.dr!Date, True) >= 7 And GetMon(StructAss.dr!Date, True) <= 9)) Or _
                         (Flag = 4 And (GetMon(StructAss.dr!Date, True) >= 10 And GetMon(StructAss.dr!Date, True) <= 12)) Or _
-                        (Flag = 5 And ((GetMon(StructAss.dr!Date, True) < 4 Or GetMon(StructAss.dr!Date, True) > 9)))
+                        (Flag = 5 And (GetMon(StructAss.dr!Date, True) < 4))
                     Else
                         GoAhead = (Flag = 1) Or (Flag = 2 And (GetMon(StructAss.dr!Date, True) >= 4 And GetMon(StructAss.dr!Date, True) <= 9)) Or _
                         (Flag = 3 And ((GetMon(StructAss.dr!Date, True) < 4 Or GetMon(StructAss.dr!Date, True) > 9)))
