@@ -127,4 +127,39 @@ Public Class ReturnTests
         Assert.Equal("MUMBAI", Tool.GetValue(Tool.StructAss.con, "SELECT PLACE FROM SRET WHERE TABID = 1", False).ToString)
         Assert.Equal("DELHI", Tool.GetValue(Tool.StructAss.con, "SELECT PLACE FROM SRET WHERE TABID <> 1", False).ToString)
     End Sub
+
+    ' Openings of education cess 100, SHE cess 50 and KCC 20: the return's combined cess credit (5B part II) opens with 170.
+    <Fact> Sub CombinedCessCreditOpensWithEveryCess()
+        TestTree.Start()
+        ServCalModule.GetOSet(1)
+        Tool.DBQuery(Tool.StructAss.con, "UPDATE OSET SET ECESS1 = 100, SHECESS1 = 50, KCC1 = 20", False)
+        Assert.Equal(170.0, CDbl(DosReports.PrntNCredADet("", Tool.AssId, 1, 2, True, "B")(1)(1)))
+    End Sub
+
+    ' 2012 by quarters: CENVAT opening 1000 and 500 taken in June; July to September opens with 1500.
+    <Fact> Sub SecondQuarterOf2012OpensWithTheFirstQuartersClosing()
+        TestTree.Start()
+        ServCalModule.GetOSet(1)
+        Tool.DBQuery(Tool.StructAss.con, "UPDATE OSET SET STAX1 = 1000", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CRED (TABID,[MONTH],CTOT,INPUT,CGOOD,ISERV,IDIST,CVLTU,STOTH) VALUES (1,3,500,500,0,0,0,0,0)", False)
+        Tool.FinYear = 2012 : Tool.SetupArr(3) = 1
+        Assert.Equal(1500.0, CDbl(DosReports.PrntNCredADet("", Tool.AssId, 2, 1, True, "B")(1)(1)))
+    End Sub
+
+    ' 2012 by quarters: a distributor's credit of 300 less 100 received in May is May's figure in April to June.
+    <Fact> Sub DistributorCreditOfTheFirstQuarterOf2012IsCounted()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO IDIST (TABID,[TYPE],[DATE],TAXCR,NTAX) VALUES (1,1,'20120515',300,100)", False)
+        Tool.FinYear = 2012 : Tool.SetupArr(3) = 1
+        Dim M() As Object = {Nothing, New Object() {0, 0, 0, 0, 0}, New Object() {0, 0, 0, 0, 0}, New Object() {0, 0, 0, 0, 0}}
+        DosReports.GetIST3CrDet(1, M, 1, 1, "B")
+        Assert.Equal({300.0, 100.0}, {CDbl(M(2)(1)), CDbl(M(2)(4))})
+    End Sub
+
+    ' The three-line challan number of the special print keeps all 17 characters of a 17-character number.
+    <Fact> Sub SeventeenCharacterChallanNumberIsPrintedWhole()
+        TestTree.Start()
+        Forms.PrintOpt.RdSpec.Checked = True
+        Assert.Equal("0510308" & vbCrLf & "05052016" & vbCrLf & "12", DosReports.SetPrnChlNo("05103080505201612"))
+    End Sub
 End Class
