@@ -310,7 +310,7 @@ Partial Module SpecialRep
 
                         End If
                     Else
-                        ' For later 2012 quarters, the opening is the sum of SchA3(1)(3) for each
+                        ' For later 2012 quarters, the opening is the sum of SchA3(8)(3), the closing balance, for each
                         ' earlier quarter from 1 to RHalf minus 1. When OutStr is Nothing, it
                         ' stays 0.
                         If Not IsNothing(OutStr) Then
@@ -318,18 +318,18 @@ Partial Module SpecialRep
                             For index As Integer = 1 To RHalf - 1
                                 TSch1 = Nothing
                                 SchA3 = DosReports.PrntNCredADet(TSch1, AssId, index, Flag, True, OptCess)
-                                GrandCredit8 += SchA3(1)(3)
+                                GrandCredit8 += SchA3(8)(3)
                             Next
                         End If
                     End If
 
                 Else
                     If Flag = 1 Then
-                        GrandCredit8 = IIf(RHalf <= 2, OSet(1), OSet(2))
+                        GrandCredit8 = IIf(RHalf = 1, OSet(1), OSet(2))
                     Else
 
-                        If OptCess = "B" Or OptCess = "E" Then GrandCredit8 = IIf(RHalf <= 2, OSet(3), OSet(4))
-                        If OptCess = "B" Or OptCess = "S" Then GrandCredit8 += IIf(RHalf <= 2, OSet(5), OSet(6))
+                        If OptCess = "B" Or OptCess = "E" Then GrandCredit8 = IIf(RHalf = 1, OSet(3), OSet(4))
+                        If OptCess = "B" Or OptCess = "S" Then GrandCredit8 += IIf(RHalf = 1, OSet(5), OSet(6))
 
                     End If
                 End If
