@@ -332,7 +332,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub BtnOpnFld_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOpnFld.Click
-        If My.Computer.FileSystem.DirectoryExists(ASSPATH) Then Shell("Explorer.exe " & ASSPATH, AppWinStyle.MaximizedFocus)
+        If My.Computer.FileSystem.DirectoryExists(ASSPATH) Then Shell("Explorer.exe """ & ASSPATH & """", AppWinStyle.MaximizedFocus)
     End Sub
 
     ''' <summary>
@@ -413,7 +413,7 @@ Partial Public Class FrmMain
         ' happens, not even the not-found message.
         If My.Computer.FileSystem.FileExists(IexplorerPath) Then
             If My.Computer.FileSystem.FileExists(eSUPPORTPATH & "\nService.txt") Then
-                Shell("NOTEPAD " & eSUPPORTPATH & "\nService.txt", AppWinStyle.NormalFocus)
+                Shell("NOTEPAD """ & eSUPPORTPATH & "\nService.txt""", AppWinStyle.NormalFocus)
             Else
                 MsgBox("File not found !")
             End If
