@@ -597,7 +597,7 @@ Public Class FrmSTReturn
                 End If
                 If Res = DialogResult.Yes Then
                     If MsgBox("Would you like to View" & " e-File ?" & vbCrLf & LblLocation.Text, MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
-                        Shell(ExcelPath & " " & """" & LblLocation.Text & """", AppWinStyle.NormalFocus, False)
+                        Shell("""" & ExcelPath & """ """ & LblLocation.Text & """", AppWinStyle.NormalFocus, False)
 
                     End If
                 End If
@@ -891,7 +891,7 @@ Public Class FrmSTReturn
     Private Sub BtnViewXml_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnViewXml.Click
         If My.Computer.FileSystem.FileExists(LblXmlFlNm.Text) Then
             Try
-                Shell("Explorer.exe " & LblXmlFlNm.Text, AppWinStyle.NormalFocus)
+                Shell("Explorer.exe """ & LblXmlFlNm.Text & """", AppWinStyle.NormalFocus)
             Catch
             End Try
         End If
