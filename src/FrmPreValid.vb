@@ -196,6 +196,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
+            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
             MsgBox("Error during Return Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -237,6 +238,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
+            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
             MsgBox("Error during Output Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -275,6 +277,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
+            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
             MsgBox("Error during Challan Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -339,6 +342,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
+            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
             MsgBox("Error during Source Document Detail", MsgBoxStyle.Critical)
         End Try
         Return True
