@@ -39,7 +39,7 @@ Public Class FrmPreValid
     ''' Adds one problem row. Formid, CntrId and pRecTabid go into hidden columns that dg_CellClick
     ''' reads back to open the form, select the record with that TABID and focus the faulty control.
     ''' </summary>
-    Private Sub addRow(ByVal data As String, ByVal pValue As String, Optional ByVal pDesc As String = "", Optional ByVal pOption As String = "", Optional ByVal Formid As Integer = 1, Optional ByVal CntrId As Integer = 1, Optional ByVal pRecTabid As Integer = 1)
+    Private Sub addRow(ByVal data As Object, ByVal pValue As String, Optional ByVal pDesc As String = "", Optional ByVal pOption As String = "", Optional ByVal Formid As Integer = 1, Optional ByVal CntrId As Integer = 1, Optional ByVal pRecTabid As Integer = 1)
         dg.Rows.Add(1)
         dg.Rows(dg.Rows.Count - 1).Cells("fieldnm").Value = pValue
         dg.Rows(dg.Rows.Count - 1).Cells("fielddesc").Value = pDesc
@@ -127,7 +127,7 @@ Public Class FrmPreValid
 
             If Tool.StructM.dr("name").ToString.Trim = "" Then
                 PrnHeader(Print, "", "Assessee Information", PREASSMASTER)
-                addRow(Tool.StructM.dr("name"), "Name", "Name should not be blank.", FieldOption, PREASSMASTER, ASSNAME, 1)
+                addRow(Tool.StructM.dr("name").ToString, "Name", "Name should not be blank.", FieldOption, PREASSMASTER, ASSNAME, 1)
             ElseIf Tool.StructM.dr("name").ToString.IndexOf("&") > -1 Then
                 PrnHeader(Print, "", "Assessee Information", PREASSMASTER)
                 addRow(Tool.StructM.dr("name"), "Name", "Name should not be contain '&' character.", FieldOption, PREASSMASTER, ASSNAME, 1)
@@ -162,6 +162,7 @@ Public Class FrmPreValid
 
             Tool.DisposeCmd(Tool.StructM.cmd, Tool.StructM.dr, Nothing)
         Catch
+            If Tool.StructM.dr IsNot Nothing AndAlso Not Tool.StructM.dr.IsClosed Then Tool.StructM.dr.Close()
             MsgBox("Error during Assesse Detail", MsgBoxStyle.Critical)
         End Try
         ' Returns True even after an error. The error is only reported in a message box.
@@ -195,6 +196,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
+            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
             MsgBox("Error during Return Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -223,7 +225,7 @@ Public Class FrmPreValid
                     ' example, "21/2004-ST" is exactly 10.
                     If Tool.StructAss.dr("N2").ToString.Length >= 10 Then
                         ' The suffix test is case-insensitive, so "-st" and "-s.t." also pass.
-                        If Not IsNumeric(Val(Mid(Tool.StructAss.dr("N2").ToString, 1, 3))) Or Not IsNumeric(Val(Mid(Tool.StructAss.dr("N2").ToString, 5, 4))) Or Not _
+                        If Not IsNumeric(Tool.StructAss.dr("N2").ToString.Split("/"c)(0)) Or Not IsNumeric(Mid(Tool.StructAss.dr("N2").ToString, Tool.StructAss.dr("N2").ToString.IndexOf("/") + 2, 4)) Or Not _
                         ((Tool.StructAss.dr("N2").ToString.ToUpper.EndsWith("-ST")) Or (Tool.StructAss.dr("N2").ToString.ToUpper.EndsWith("-S.T."))) Then
                             PrnHeader(Print, "", "Output Information", PREOUTPUT)
                             addRow(Tool.StructAss.dr("N2"), "Sr.No. of Notification", "Please give Valid Sr.No. of Notification. (Format1 : 'NNN/NNNN-ST' or Format2 : 'NNN/NNNN-S.T.' ,e.g. 21/2004-ST or 021/2004-S.T.)", FieldOption, PREOUTPUT, NOTESRNO, Tabid)
@@ -236,6 +238,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
+            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
             MsgBox("Error during Output Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -269,11 +272,12 @@ Public Class FrmPreValid
                 End If
                 If Tool.StructAss.dr("CHALDATE").ToString.Trim = "" Then
                     PrnHeader(Print, "", "Challan Information", PRECHALLAN)
-                    addRow(Tool.StructAss.dr("CHALDATE"), "Challan Date", "Please give Valid Challan Submission Date.", FieldOption, PRECHALLAN, CCHALDT, Tabid)
+                    addRow(Tool.StructAss.dr("CHALDATE").ToString, "Challan Date", "Please give Valid Challan Submission Date.", FieldOption, PRECHALLAN, CCHALDT, Tabid)
                 End If
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
+            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
             MsgBox("Error during Challan Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -338,6 +342,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
+            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
             MsgBox("Error during Source Document Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -479,9 +484,9 @@ Public Class FrmPreValid
                                 FrmOutPut.Show()
                                 ' The record's stored month picks the month in the target form, so
                                 ' month 1 becomes index 0. The index is set only when Mpos is
-                                ' below the item count.
+                                ' not above the item count.
                                 Dim Mpos As Integer = Tool.GetValue(Tool.StructAss.con, "SELECT MONTH FROM OPUT WHERE TABID = " & Tabid, True)
-                                If Mpos < FrmOutPut.CmbMonQtr.Items.Count Then FrmOutPut.CmbMonQtr.SelectedIndex = (Mpos - 1)
+                                If Mpos <= FrmOutPut.CmbMonQtr.Items.Count Then FrmOutPut.CmbMonQtr.SelectedIndex = (Mpos - 1)
                                 FrmOutPut.BtnMonSel.PerformClick()
                                 Try
                                     For I = 0 To FrmOutPut.DGrdLst.RowCount - 1
@@ -499,7 +504,7 @@ Public Class FrmPreValid
                             Case PRECHALLAN
                                 FrmChalDet.Show()
                                 Dim Mpos As Integer = Tool.GetValue(Tool.StructAss.con, "SELECT MONTH FROM CHAL WHERE TABID = " & Tabid, True)
-                                If Mpos < FrmChalDet.CmbMonQtr.Items.Count Then FrmChalDet.CmbMonQtr.SelectedIndex = (Mpos - 1)
+                                If Mpos <= FrmChalDet.CmbMonQtr.Items.Count Then FrmChalDet.CmbMonQtr.SelectedIndex = (Mpos - 1)
                                 FrmChalDet.BtnMonSel.PerformClick()
                                 Try
                                     For I = 0 To FrmChalDet.DGrdLst.RowCount - 1
@@ -517,7 +522,7 @@ Public Class FrmPreValid
                             Case PRESRCDOC
                                 FrmDocDet.Show()
                                 Dim Mpos As Integer = Tool.GetValue(Tool.StructAss.con, "SELECT MONTH FROM DOCS WHERE TABID = " & Tabid, True)
-                                If Mpos < FrmDocDet.CmbMonQtr.Items.Count Then FrmDocDet.CmbMonQtr.SelectedIndex = (Mpos - 1)
+                                If Mpos <= FrmDocDet.CmbMonQtr.Items.Count Then FrmDocDet.CmbMonQtr.SelectedIndex = (Mpos - 1)
                                 FrmDocDet.BtnMonSel.PerformClick()
                                 Try
                                     For I = 0 To FrmDocDet.DGrdLst.RowCount - 1

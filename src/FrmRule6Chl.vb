@@ -141,6 +141,7 @@ Partial Public Class FrmRule6Chl
                     Next
                     i += 1
                 Catch
+                    If DGrdLst.Rows.Count > i Then DGrdLst.Rows.RemoveAt(i)
                 End Try
             Loop
             DisposeCmd(.cmd, .dr, Nothing)
@@ -186,8 +187,12 @@ Partial Public Class FrmRule6Chl
             TxtISheCess.Text = DGrdLst.CurrentRow.Cells("SHEVAL").Value
             TxtITotCrdt.Text = DGrdLst.CurrentRow.Cells("ICR").Value
 
-            ' Reading a missing column or a null value throws and is ignored here, leaving the
-            ' previous field values in place.
+            ' Reading a missing column or a null value throws and is ignored here, leaving these
+            ' fields at zero.
+            TxtCCEssRate.Text = "0"
+            TxtCCEss.Text = "0"
+            txtKCCRate.Text = "0"
+            txtKCC.Text = "0"
             Try
                 TxtCCEssRate.Text = DGrdLst.CurrentRow.Cells("CCessR").Value
                 TxtCCEss.Text = DGrdLst.CurrentRow.Cells("CNCESS").Value

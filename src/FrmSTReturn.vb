@@ -597,7 +597,7 @@ Public Class FrmSTReturn
                 End If
                 If Res = DialogResult.Yes Then
                     If MsgBox("Would you like to View" & " e-File ?" & vbCrLf & LblLocation.Text, MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
-                        Shell(ExcelPath & " " & """" & LblLocation.Text & """", AppWinStyle.NormalFocus, False)
+                        Shell("""" & ExcelPath & """ """ & LblLocation.Text & """", AppWinStyle.NormalFocus, False)
 
                     End If
                 End If
@@ -649,6 +649,10 @@ Public Class FrmSTReturn
                 GetWorkSheet(workbook, 3, , AssStatus, xWSName, xMacroName)
                 eFileModule.RunExcelMacro(xApp, xWSName, xMacroName, False)
             End If
+            If (ChkPaidServiceDetail.Checked Or xForceToValidate) Then
+                GetWorkSheet(workbook, 4, , AssStatus, xWSName, xMacroName)
+                eFileModule.RunExcelMacro(xApp, xWSName, xMacroName, False)
+            End If
             If (ChkChallanService.Checked Or xForceToValidate) Then
                 GetWorkSheet(workbook, 5, , , xWSName, xMacroName)
                 eFileModule.RunExcelMacro(xApp, xWSName, xMacroName, False)
@@ -683,7 +687,7 @@ Public Class FrmSTReturn
                     xMacroName = "xmlGenerationMonthly"
                 End If
                 Try
-                    xWSName = xApp.ActiveWorkbook.ActiveSheet
+                    xWSName = xApp.ActiveWorkbook.ActiveSheet.Name
                     eFileModule.RunExcelMacro(xApp, xWSName, xMacroName, True)
                 Catch
                 End Try
@@ -887,7 +891,7 @@ Public Class FrmSTReturn
     Private Sub BtnViewXml_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnViewXml.Click
         If My.Computer.FileSystem.FileExists(LblXmlFlNm.Text) Then
             Try
-                Shell("Explorer.exe " & LblXmlFlNm.Text, AppWinStyle.NormalFocus)
+                Shell("Explorer.exe """ & LblXmlFlNm.Text & """", AppWinStyle.NormalFocus)
             Catch
             End Try
         End If

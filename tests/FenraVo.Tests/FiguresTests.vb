@@ -71,6 +71,54 @@ Public Class FiguresTests
         Next
     End Sub
 
+    ' Arrears of 1000 from April (due 06/05/2017); May's 100 is paid with 1600 on 01/06/2017, before its due date. The
+    ' interest worksheet charges the 1000 of arrears so cleared for 26 days at 15%, not the whole 1500 paid in excess.
+    <Fact> Sub EarlyExcessPaymentIsChargedOnlyOnTheArrearsItClears()
+        TestTree.Start()
+        Dim Svc As Double = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,TADJ) VALUES (1,1," & Svc & ",1000,0)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERV,TPAY,TADJ) VALUES (2,2," & Svc & ",100,0)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,[MONTH],SERV,CHALDATE,DUEDT,STPAID,INTPAIDEC,INTPAIDSHE) VALUES (1,1," & Svc & ",'20170506','20170506',0,0,0)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,[MONTH],SERV,CHALDATE,DUEDT,STPAID,INTPAIDEC,INTPAIDSHE) VALUES (2,2," & Svc & ",'20170601','20170606',1600,0,0)", False)
+        DosReports.ASrvArr = New Object() {0, Svc}
+        Dim Ws As Object = Nothing
+        Dim TBlk As Object = DosReports.PreIntArr(Ws, New Object() {0, 0, 0, 1}, Nothing)
+        Assert.Equal(11.0, CDbl(TBlk(1)(2)(2)))
+    End Sub
+
+    ' Tax already 200 days late on 13/05/2016 and paid 30 days later: only the new days are charged, all at the rate
+    ' past 183 days (24%), as for tax 183 days late.
+    <Fact> Sub InterestOnTaxOverSixMonthsLateChargesOnlyTheNewDays()
+        Dim Rates() As Object = {0, 0, 0, 0, 0, 15, 24, 30}
+        Dim Late200 As Double = ServCalModule.CalNewDiffInterest(10000, "20160612", "20160513", 200, Rates, 36600)
+        Assert.Equal(Math.Ceiling(10000 * 29 * 24 / 36600), Late200)
+        Assert.Equal(ServCalModule.CalNewDiffInterest(10000, "20160612", "20160513", 183, Rates, 36600), Late200)
+    End Sub
+
+    ' Quarterly return: the credit of 100 used in July is in the April to September total of credit used.
+    <Fact> Sub QuarterlyCreditStatementTotalsTheCreditUsedInAllSixMonths()
+        TestTree.Start()
+        Tool.AssRetType = 2
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO IDIST (TABID,[TYPE],[DATE],TAXCR,NTAX) VALUES (1,2,'20160710',100,0)", False)
+        Dim Rows As ArrayList = ServCalModule.CaliDist(1, 1, False)
+        Dim Total() As Object = CType(Rows(Rows.Count - 1), Object())
+        Assert.Equal("Total", Total(0))
+        Assert.Equal(100.0, Val(Total(2).ToString))
+    End Sub
+
+    ' An ST-4 whose grounds of appeal were never stored (NULL) prints in full, with no error box.
+    <Fact> Sub St4PrintsWithoutGroundsOfAppeal()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO FORMST (TABID,FLAG,APLNO,PLACE) VALUES (1,4,'A1','PUNE')", False)
+        Forms.FrmMain.ST4ToolStripMenuItem.PerformClick() : Application.DoEvents()
+        Dim A As FrmASTR1 = Forms.FrmASTR1
+        A.DGrdLst.CurrentCell = A.DGrdLst.Rows(0).Cells(0)
+        Assert.Equal(0, TestTree.Answering(Sub() TestTree.Fire(A.BtnPrnt, "Click")))
+        Dim Htm As String = File.ReadAllText(Forms.PrintOpt.LblFlName.Text)
+        Assert.Contains("PUNE", Htm) : Assert.DoesNotContain("?place?", Htm)
+        Forms.PrintOpt.Close() : A.Close()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If F IsNot Nothing AndAlso Not F.IsDisposed Then F.Close()
     End Sub

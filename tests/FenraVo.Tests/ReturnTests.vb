@@ -67,6 +67,24 @@ Public Class ReturnTests
         Assert.Equal("2", Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM OPUT WHERE SERVTYPE = 1", False).ToString)
     End Sub
 
+    ' An advance-payment challan (CTYPE 3) of 5000: e-RETURN's XML lists it, and the XML import stores it back.
+    <Fact> Sub AdvanceChallanOfTheReturnXmlImportsBack()
+        TestTree.Start()
+        Dim Svc As Integer = Val(Tool.GetValue(Tool.StructSM.con, "SELECT MIN(TABID) FROM PAY WHERE NAME NOT LIKE '%,%'", False))
+        Tool.DBQuery(Tool.StructM.con, "UPDATE SASS SET CAT01 = " & Svc & " WHERE TABID = 3", False) : Tool.GetAssMastVal()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,[MONTH],SERVTYPE,SERV,NETRCV,STPAY,TPAY) VALUES (1,1,1," & Svc & ",10000,1500,1500)", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CHAL (TABID,[MONTH],SERV,CTYPE,CHALNO,CHALDATE,TAXPAID) VALUES (1,1,0,3,'0510001','20160410',5000)", False)
+        Tool.UpdtDBNullField(Tool.StructAss.con, "OPUT") : Tool.UpdtDBNullField(Tool.StructAss.con, "CHAL")
+        DirectXml().Close()
+        Assert.Contains("<CHALN-NUMBER>0510001</CHALN-NUMBER>", File.ReadAllText(Tool.XMLLocation))
+        TestTree.Choose("rdXmlImp")
+        Dim X As XmlImport = Forms.XmlImport
+        X.dg.Rows.Add(False, Tool.XMLLocation)
+        X.OptUpdtData.Checked = True : X.BtnImport.Enabled = True
+        WinShellTests.Started("notepad", Sub() TestTree.Answering(Sub() TestTree.Fire(X.BtnImport, "Click")))
+        Assert.Equal(5000.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT SUM(TAXPAID) FROM CHAL WHERE CTYPE = 3", False).ToString))
+    End Sub
+
     ' REG unlicensed and without a key: Esc on the activation screen closes the start screen, whose closing ends the
     ' program (its FormClosing handler, which calls End, is held back here).
     <Fact> Sub ExitOnTheActivationScreenEndsTheProgram()
@@ -92,5 +110,56 @@ Public Class ReturnTests
         Assert.NotNull(Act)
         Assert.Equal(1, Closing)
         Assert.True(M.IsDisposed)
+    End Sub
+
+    ' A new return saved twice (F10, then F10 again after a change) updates itself, not the return already listed.
+    <Fact> Sub NewReturnSavedTwiceKeepsTheOtherReturn()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO SRET (TABID, HALF, PLACE) VALUES (1, 2, 'MUMBAI')", False)
+        Dim F As FrmPrntDet = TestTree.Opened(Of FrmPrntDet)("RdeRetST3")
+        TestTree.Fire(F.BtnNew, "Click")
+        F.CmbHalf.SelectedIndex = 0 : F.TxtPlace.Text = "CHENNAI" : F.TxtRetDate.Text = "20/10/2016"
+        TestTree.Fire(F.BtnSave, "Click") : Application.DoEvents()
+        Forms.FrmSTReturn.Close() : F.Enabled = True
+        F.TxtPlace.Text = "DELHI"
+        TestTree.Fire(F.BtnSave, "Click") : Application.DoEvents()
+        Forms.FrmSTReturn.Close()
+        Assert.Equal("MUMBAI", Tool.GetValue(Tool.StructAss.con, "SELECT PLACE FROM SRET WHERE TABID = 1", False).ToString)
+        Assert.Equal("DELHI", Tool.GetValue(Tool.StructAss.con, "SELECT PLACE FROM SRET WHERE TABID <> 1", False).ToString)
+    End Sub
+
+    ' Openings of education cess 100, SHE cess 50 and KCC 20: the return's combined cess credit (5B part II) opens with 170.
+    <Fact> Sub CombinedCessCreditOpensWithEveryCess()
+        TestTree.Start()
+        ServCalModule.GetOSet(1)
+        Tool.DBQuery(Tool.StructAss.con, "UPDATE OSET SET ECESS1 = 100, SHECESS1 = 50, KCC1 = 20", False)
+        Assert.Equal(170.0, CDbl(DosReports.PrntNCredADet("", Tool.AssId, 1, 2, True, "B")(1)(1)))
+    End Sub
+
+    ' 2012 by quarters: CENVAT opening 1000 and 500 taken in June; July to September opens with 1500.
+    <Fact> Sub SecondQuarterOf2012OpensWithTheFirstQuartersClosing()
+        TestTree.Start()
+        ServCalModule.GetOSet(1)
+        Tool.DBQuery(Tool.StructAss.con, "UPDATE OSET SET STAX1 = 1000", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO CRED (TABID,[MONTH],CTOT,INPUT,CGOOD,ISERV,IDIST,CVLTU,STOTH) VALUES (1,3,500,500,0,0,0,0,0)", False)
+        Tool.FinYear = 2012 : Tool.SetupArr(3) = 1
+        Assert.Equal(1500.0, CDbl(DosReports.PrntNCredADet("", Tool.AssId, 2, 1, True, "B")(1)(1)))
+    End Sub
+
+    ' 2012 by quarters: a distributor's credit of 300 less 100 received in May is May's figure in April to June.
+    <Fact> Sub DistributorCreditOfTheFirstQuarterOf2012IsCounted()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO IDIST (TABID,[TYPE],[DATE],TAXCR,NTAX) VALUES (1,1,'20120515',300,100)", False)
+        Tool.FinYear = 2012 : Tool.SetupArr(3) = 1
+        Dim M() As Object = {Nothing, New Object() {0, 0, 0, 0, 0}, New Object() {0, 0, 0, 0, 0}, New Object() {0, 0, 0, 0, 0}}
+        DosReports.GetIST3CrDet(1, M, 1, 1, "B")
+        Assert.Equal({300.0, 100.0}, {CDbl(M(2)(1)), CDbl(M(2)(4))})
+    End Sub
+
+    ' The three-line challan number of the special print keeps all 17 characters of a 17-character number.
+    <Fact> Sub SeventeenCharacterChallanNumberIsPrintedWhole()
+        TestTree.Start()
+        Forms.PrintOpt.RdSpec.Checked = True
+        Assert.Equal("0510308" & vbCrLf & "05052016" & vbCrLf & "12", DosReports.SetPrnChlNo("05103080505201612"))
     End Sub
 End Class
