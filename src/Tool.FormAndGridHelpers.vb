@@ -82,14 +82,14 @@ Partial Module Tool
 
     ''' <summary>
     ''' A text field's help button (the F1/F2 button just right of it) shows while the field has the focus:
-    ''' a shows or hides it; b puts the cursor in the field. ctl is the field or its button.
+    ''' Show shows or hides it; FocusField puts the cursor in the field. ctl is the field or its button.
     ''' </summary>
-    Public Sub HlpVis(ByVal ctl As Object, ByVal a As Boolean, ByVal b As Boolean)
+    Public Sub HlpVis(ByVal ctl As Object, ByVal Show As Boolean, ByVal FocusField As Boolean)
         Dim Fld As Control = ctl, Btn As Control = Nothing
         If TypeOf ctl Is Button Then Btn = ctl : Fld = HlpPair(Btn, False) Else Btn = HlpPair(Fld, True)
         ' Leaving the field to click its button keeps the button.
-        If Not IsNothing(Btn) AndAlso (a OrElse Not Btn.ClientRectangle.Contains(Btn.PointToClient(Control.MousePosition))) Then Btn.Visible = a
-        If b AndAlso Not IsNothing(Fld) Then Fld.Focus()
+        If Not IsNothing(Btn) AndAlso (Show OrElse Not Btn.ClientRectangle.Contains(Btn.PointToClient(Control.MousePosition))) Then Btn.Visible = Show
+        If FocusField AndAlso Not IsNothing(Fld) Then Fld.Focus()
     End Sub
 
     Private Function HlpPair(ByVal c As Control, ByVal FindBtn As Boolean) As Control
@@ -130,10 +130,10 @@ Partial Module Tool
         cmb.Items.AddRange(Arr)
     End Sub
 
-    ''' <summary>Grid look for pick lists: whole-row selection (a) and multi-selection (b).</summary>
-    Public Sub DGridSkin(ByVal dg As DataGridView, ByVal a As Boolean, ByVal b As Boolean)
-        dg.SelectionMode = IIf(a, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.CellSelect)
-        dg.MultiSelect = b
+    ''' <summary>Grid look for pick lists: whole-row selection (FullRow) and multi-selection (MultiSel).</summary>
+    Public Sub DGridSkin(ByVal dg As DataGridView, ByVal FullRow As Boolean, ByVal MultiSel As Boolean)
+        dg.SelectionMode = IIf(FullRow, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.CellSelect)
+        dg.MultiSelect = MultiSel
     End Sub
 
     Public Function IsLeapYr(ByVal yr As Integer) As Boolean

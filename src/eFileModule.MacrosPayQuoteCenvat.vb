@@ -116,10 +116,10 @@ Partial Module eFileModule
     ''' quarterly sheet the two quarters in AI and AK.
     ''' </summary>
     Private Sub SetAmtRow(ByVal WS As Excel.Worksheet, ByVal xRow As Integer, ByVal AmtArr As Object, Optional ByVal OpClosing As Char = "N"c)
-        Dim A As Object = Nothing
-        XMLFile.GetXMLAmtArr(AmtArr, A, IseFileQrtrly, OpClosing)
+        Dim PeriodAmt As Object = Nothing
+        XMLFile.GetXMLAmtArr(AmtArr, PeriodAmt, IseFileQrtrly, OpClosing)
         For c As Integer = 1 To IIf(IseFileQrtrly, 2, 6)
-            WS.Cells(xRow, IIf(IseFileQrtrly, IIf(c = 1, "AI", "AK"), "A" & Chr(71 + c))).value = Val(A(c))
+            WS.Cells(xRow, IIf(IseFileQrtrly, IIf(c = 1, "AI", "AK"), "A" & Chr(71 + c))).value = Val(PeriodAmt(c))
         Next
     End Sub
 

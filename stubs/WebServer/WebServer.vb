@@ -35,8 +35,8 @@ Public Module WebServer
             Dim file As String = Path.Combine(root, url.Host, Uri.UnescapeDataString(url.AbsolutePath).TrimStart("/"c))
             Dim found As Boolean = IO.File.Exists(file)
             Dim body() As Byte = If(found, IO.File.ReadAllBytes(file), Encoding.ASCII.GetBytes("Not Found"))
-            Dim head As String = If(found, "200 OK", "404 Not Found")
-            Dim header() As Byte = Encoding.ASCII.GetBytes("HTTP/1.0 " & head & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+            Dim status As String = If(found, "200 OK", "404 Not Found")
+            Dim header() As Byte = Encoding.ASCII.GetBytes("HTTP/1.0 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
             stream.Write(header, 0, header.Length)
             stream.Write(body, 0, body.Length)
         End Using
