@@ -7,7 +7,6 @@ Public Class ChallanTests
     Implements IDisposable
     Private F As FrmChalDet, R As FrmRule6Chl
 
-    ' A key pressed on the form (KeyPreview), as the form's KeyDown handler gets it.
     ' A new challan for the first period of the assessee's only service, typed in: BSR code, date and serial (from
     ' which the challan number is built), 1000 tax and 20 cess in cash.
     Private Sub NewChallan()
@@ -34,7 +33,7 @@ Public Class ChallanTests
         Assert.Equal(1020.0, Val(F.DGrdLst.Rows(0).Cells("ChalAmt").Value))
         Dim C() As Object = Tool.GetValue(Tool.StructAss.con, "SELECT CHALNO,BSRCODE,CSRNO,TAXPAID,CESSPAID,STPAID FROM CHAL", False)
         Assert.Equal({No, "0510308", "123"}, C.Take(3).Select(Function(x) x.ToString))
-        Assert.Equal({1000.0, 20.0, 1020.0}, C.Skip(3).Select(Function(x) CDbl(Val(x))))
+        Assert.Equal({1000.0, 20.0, 1020.0}, C.Skip(3).Select(Function(x) Val(x)))
     End Sub
 
     ' Output of 1530 (ST 1500, EC 30) in the month and the saved challan of 1020 leave 510 due (ST 500, EC 10): F5
@@ -92,7 +91,7 @@ Public Class ChallanTests
         TestTree.Key(R, Keys.F10)
         Assert.Equal(1, R.DGrdLst.Rows.Count)
         Dim E() As Object = Tool.GetValue(Tool.StructAss.con, "SELECT ENTFLG,CHALID,TAXVAL,[MONTH] FROM RULE6CHL", False)
-        Assert.Equal({CDbl(FrmRule6Chl.RULE63), Val(Tool.GetValue(Tool.StructAss.con, "SELECT TABID FROM CHAL", False)), 1500.0, 1.0}, E.Select(Function(x) CDbl(Val(x))))
+        Assert.Equal({CDbl(FrmRule6Chl.RULE63), Val(Tool.GetValue(Tool.StructAss.con, "SELECT TABID FROM CHAL", False)), 1500.0, 1.0}, E.Select(Function(x) Val(x)))
         TestTree.Key(R, Keys.F3) : TestTree.Key(R, Keys.F10) ' modified and saved again, the entry keeps its KKC
         ' Mono makes the window of a form that joins ServMDI in its Load only when messages are pumped; without it Close
         ' would dispose the form without FormClosing.

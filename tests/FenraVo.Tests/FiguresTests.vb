@@ -49,7 +49,7 @@ Public Class FiguresTests
         Next
         Assert.Equal({75.0, 40.0}, {Val(F.TxtChlCCR63.Text), Val(F.TxtChlCCR64a.Text)})
         TestTree.Key(F, Keys.F10)
-        Assert.Equal({75.0, 40.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT CC63,CC63A FROM CHAL", False), Object()).Select(Function(x) CDbl(Val(x))))
+        Assert.Equal({75.0, 40.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT CC63,CC63A FROM CHAL", False), Object()).Select(Function(x) Val(x)))
     End Sub
 
     ' Each field the print of the form reads (FORMST4..7.HTM) is shown on its entry panel; the others stay hidden.

@@ -4,7 +4,7 @@ Imports System.Reflection
 ' Keys and lists under Mono: the list keeps the keys after a query (F9), the input-service-distributor list loads each
 ' saved entry, and Esc closes the Windows print preview.
 Public Class KeysTests
-    Private Const ST As BindingFlags = BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public
+    Private Const AnyStatic As BindingFlags = BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public
     ' The keys go to the focused control: after a query, and after a cancelled one, that is the list again.
     <Fact> Sub AfterAQueryTheListHasTheFocus()
         TestTree.Start()
@@ -32,13 +32,13 @@ Public Class KeysTests
         TestTree.Start() : Tool.PrntRepFlg = "FORMST1"
         Dim F As PrintOpt = FenraVo.My.MyProject.Forms.PrintOpt, UI As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
         Dim KeyDown As MethodInfo = GetType(PrintOpt).GetMethod("PrintOpt_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance), Ticks As Integer = 0
-        Dim Post As MethodInfo = UI.GetMethods(ST).First(Function(m) m.Name = "PostMessage" And m.GetParameters().Length = 4)
+        Dim Post As MethodInfo = UI.GetMethods(AnyStatic).First(Function(m) m.Name = "PostMessage" And m.GetParameters().Length = 4)
         F.Show() : Application.DoEvents()
         F.RdWin.Checked = True : TestTree.Answering(Sub() KeyDown.Invoke(F, {F, New KeyEventArgs(Keys.F10)}))
         Using T As New Timer With {.Interval = 500}
             AddHandler T.Tick, Sub()
                                    Ticks += 1
-                                   If Ticks = 1 Then Post.Invoke(Nothing, {UI.GetMethod("GetFocus", ST).Invoke(Nothing, Nothing), [Enum].ToObject(Post.GetParameters()(1).ParameterType, &H100), New IntPtr(Keys.Escape), IntPtr.Zero})
+                                   If Ticks = 1 Then Post.Invoke(Nothing, {UI.GetMethod("GetFocus", AnyStatic).Invoke(Nothing, Nothing), [Enum].ToObject(Post.GetParameters()(1).ParameterType, &H100), New IntPtr(Keys.Escape), IntPtr.Zero})
                                    If Ticks = 6 Then F.Preview.Close()
                                End Sub
             T.Start()

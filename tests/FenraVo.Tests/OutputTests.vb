@@ -4,7 +4,6 @@ Imports System.Reflection
 Public Class OutputTests
     Private F As FrmOutPut, E As FrmOPutEnt, Svc As Integer
 
-    ' Raises a control's event (Click, Leave, LostFocus, FormClosing) as Windows would, so the form's Handles clauses run.
     ' A new entry for April of a service whose name a CSV line can carry (made the assessee's only category).
     Private Sub NewEntry()
         TestTree.Start()

@@ -1,7 +1,7 @@
 Imports System.Linq
 Imports System.Reflection
 
-' e-RETURN's direct XML, XML import, return pre-validation and the activation screen (issue 22), driven as a user
+' e-RETURN's direct XML, XML import, return pre-validation and the activation screen, driven as a user
 ' drives them from the start screen.
 Public Class ReturnTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms

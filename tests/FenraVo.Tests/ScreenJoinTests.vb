@@ -58,7 +58,7 @@ Public Class ScreenJoinTests
         I.TxtIBillVal.Text = "10000" : I.TxtSRate.Text = "15" : TestTree.Fire(I.TxtSRate, "LostFocus")
         TestTree.Key(I, Keys.F10) : I.Close()
         TestTree.Fire(F.TxtCVIput, "LostFocus") : TestTree.Key(F, Keys.F10)
-        Assert.Equal({1500.0, 1500.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT],CTOT FROM CRED WHERE [MONTH] = 1", False), Object()).Select(Function(x) CDbl(Val(x))))
+        Assert.Equal({1500.0, 1500.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT],CTOT FROM CRED WHERE [MONTH] = 1", False), Object()).Select(Function(x) Val(x)))
         F.Close()
     End Sub
 
@@ -133,7 +133,7 @@ Public Class ScreenJoinTests
         F.optSelected.Checked = True : F.chkInput.Checked = True : F.chkIServices.Checked = False
         TestTree.Answering(Sub() TestTree.Key(F, Keys.F5))
         Assert.Equal({1.0, 1.0}, {1, 2}.Select(Function(e) Val(Tool.GetValue(Tool.StructAss.con, "SELECT COUNT(*) FROM IPUT WHERE ENTFLG = " & e, False))))
-        Assert.Equal({1500.0, 3000.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT],[CGOOD] FROM CRED WHERE [MONTH] = 1", False), Object()).Select(Function(x) CDbl(Val(x))))
+        Assert.Equal({1500.0, 3000.0}, CType(Tool.GetValue(Tool.StructAss.con, "SELECT [INPUT],[CGOOD] FROM CRED WHERE [MONTH] = 1", False), Object()).Select(Function(x) Val(x)))
         F.Close()
     End Sub
 End Class

@@ -1,6 +1,6 @@
 Imports System.Linq
 
-' Slips of one line seen by use (issue 28): the April-June 2012 direct XML, ST-7's printed penalty, the bulk download
+' Slips of one line seen by use: the April-June 2012 direct XML, ST-7's printed penalty, the bulk download
 ' of a notification typed in the program, and a service category saved without a name.
 Public Class SlipTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' The start (issue 7): as `mono FenraVo.exe` runs it, and the assessee grid of the start screen.
+' The start: as `mono FenraVo.exe` runs it, and the assessee grid of the start screen.
 Public Class StartTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms
 

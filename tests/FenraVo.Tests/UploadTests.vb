@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Runtime.Remoting.Messaging
 Imports System.Runtime.Remoting.Proxies
 
-' The LOGIN screen's F10 (issue 23): the department's site in the screen's browser, as eOption goes to its sites.
+' The LOGIN screen's F10: the department's site in the screen's browser, as eOption goes to its sites.
 Public Class UploadTests
     Private Const NP As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 

@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
 
-' The maker's web servers (issue 13), answered from a folder by the stand-in in stubs/WebServer, reached through the
+' The maker's web servers, answered from a folder by the stand-in in stubs/WebServer, reached through the
 ' proxy setting as the README starts the two together.
 Public Class WebTests
     Private Shared ReadOnly Forms As FenraVo.My.MyProject.MyForms = FenraVo.My.MyProject.Forms

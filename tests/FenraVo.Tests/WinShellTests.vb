@@ -1,6 +1,6 @@
 Imports System.Linq
 
-' The Windows programs the code starts through Shell (issue 24), answered by the stand-in in stubs/WinShell that the
+' The Windows programs the code starts through Shell, answered by the stand-in in stubs/WinShell that the
 ' build lays beside FenraVo.exe; each test puts that folder in PATH, as the README's start command does.
 Public Class WinShellTests
     Implements IDisposable
