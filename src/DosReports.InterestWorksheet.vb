@@ -511,7 +511,7 @@ Partial Module DosReports
                                 ' A slot is printed when it has a payable amount or at least one
                                 ' row.
                                 If Not empty(PArr(l)(1)) Or Not IsNothing(PArr(l)(2)) Then
-                                    If FinYear = 2012 And SetupArr(3) <= 2 And AssRetType <> 1 Then
+                                    If FinYear = 2012 And SetupArr(3) <= 2 And AssRetType <> enm_AssRetType.Monthly_Assessee Then
                                         ' With quarterly slots, this keeps only the slot of the
                                         ' quarter being reported. Slot 2 is dropped for quarters 1
                                         ' and 3, and slot 1 for quarters 2 and 4.

@@ -135,7 +135,7 @@ Public Class eOption
         Try
             ' xInd is a shared cursor. When a label is not found the cursor keeps its last
             ' position, so later searches still run.
-            Dim xPos As Integer = WebText.ToUpper.IndexOf(SearchText.ToString.ToUpper, xInd)
+            Dim xPos As Integer = WebText.ToUpper.IndexOf(SearchText.ToUpper, xInd)
             ' A label found at position 0 is treated as not found.
             If xPos > 0 Then
                 xInd = xPos
