@@ -162,7 +162,7 @@ Public Class FrmPreValid
 
             Tool.DisposeCmd(Tool.StructM.cmd, Tool.StructM.dr, Nothing)
         Catch
-            If Tool.StructM.dr IsNot Nothing AndAlso Not Tool.StructM.dr.IsClosed Then Tool.StructM.dr.Close()
+            Tool.DisposeCmd(Tool.StructM.cmd, Tool.StructM.dr, Nothing)
             MsgBox("Error during Assesse Detail", MsgBoxStyle.Critical)
         End Try
         ' Returns True even after an error. The error is only reported in a message box.
@@ -196,7 +196,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
-            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
+            Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
             MsgBox("Error during Return Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -238,7 +238,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
-            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
+            Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
             MsgBox("Error during Output Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -277,7 +277,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
-            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
+            Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
             MsgBox("Error during Challan Detail", MsgBoxStyle.Critical)
         End Try
         Return True
@@ -342,7 +342,7 @@ Public Class FrmPreValid
             Loop
             Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
         Catch
-            If Tool.StructAss.dr IsNot Nothing AndAlso Not Tool.StructAss.dr.IsClosed Then Tool.StructAss.dr.Close()
+            Tool.DisposeCmd(Tool.StructAss.cmd, Tool.StructAss.dr, Nothing)
             MsgBox("Error during Source Document Detail", MsgBoxStyle.Critical)
         End Try
         Return True

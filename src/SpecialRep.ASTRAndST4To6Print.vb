@@ -120,7 +120,7 @@ Partial Module SpecialRep
             DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
-            If StructAss.dr IsNot Nothing AndAlso Not StructAss.dr.IsClosed Then DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+            DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         End Try
         PrntFlName = "st4" & Trim(AssId.ToString)
         Return sHTML
@@ -194,7 +194,7 @@ Partial Module SpecialRep
             DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Critical)
-            If StructAss.dr IsNot Nothing AndAlso Not StructAss.dr.IsClosed Then DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
+            DisposeCmd(StructAss.cmd, StructAss.dr, Nothing)
         End Try
         PrntFlName = "st5" & Trim(AssId.ToString)
         Return sHTML

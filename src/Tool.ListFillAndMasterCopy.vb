@@ -49,8 +49,7 @@ Partial Module Tool
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Source)
         Finally
-            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
-            If cmd IsNot Nothing Then cmd.Dispose()
+            DisposeCmd(cmd, dr, Nothing)
         End Try
     End Sub
     ''' <summary>
@@ -246,7 +245,7 @@ Partial Module Tool
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.Source)
         Finally
-            If StructM.dr IsNot Nothing AndAlso Not StructM.dr.IsClosed Then StructM.dr.Close()
+            DisposeCmd(StructM.cmd, StructM.dr, Nothing)
         End Try
 
     End Sub

@@ -128,12 +128,6 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             closed = True
         End Sub
-
-        Public ReadOnly Property IsClosed As Boolean
-            Get
-                Return closed
-            End Get
-        End Property
     End Class
 
     ' Fill gives the columns, with their Jet types, even when there are no rows.
