@@ -144,6 +144,9 @@ Public Class STaxMast
     Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnNew.Click
         AddFlg = True
         PnlDGrdLst.Enabled = False
+        RdCollectorate.Visible = False
+        RdDivision.Visible = False
+        RdRange.Visible = False
         PnlEntr.Visible = True
         PnlEntr.BringToFront()
         ClearText(Me, PnlEntr)
@@ -224,9 +227,10 @@ Public Class STaxMast
             ToolModule.SetDllGridFld(Me.PnlDGrdLst, Tool.DATAPATH & "\STAXMAST.MDB", " WHERE TYPE = " & HelpType, STaxPswd, False)
         End If
 
-        ' The order must match the grid columns CNAME, CODE, TYPE, TABID. ADDR and JURISD are not
-        ' included here.
+        ' The order must match the grid columns CNAME, CODE, TYPE, TABID. ADDR and JURISD are set
+        ' on their own, as banks have no such columns.
         Dim DSP() As Object = {TxtName.Text, TxtCode.Text, HelpType, TabId}
+        If Not AddFlg And HelpType <> BANKS Then DGrdLst.CurrentRow.Cells("ADDR").Value = TxtAddress.Text.Trim : DGrdLst.CurrentRow.Cells("JURISD").Value = txtJurisd.Text.Trim
 
         ''--- added new value into grid
         SetContr4Grid(DGrdLst, BtnMod, BtnRem, BtnPrnt, AddFlg, DSP)
@@ -236,9 +240,9 @@ Public Class STaxMast
 
     Private Sub BtnBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnBack.Click
         PnlDGrdLst.Enabled = True
-        RdCollectorate.Visible = True
-        RdDivision.Visible = True
-        RdRange.Visible = True
+        RdCollectorate.Visible = HelpType <> BANKS
+        RdDivision.Visible = HelpType <> BANKS
+        RdRange.Visible = HelpType <> BANKS
         PnlEntr.Visible = False
         DGrdLst.Focus()
     End Sub

@@ -40,4 +40,28 @@ Public Class MastersTests
         Assert.Equal(Serv(1).ToString, Forms.FrmRectify.DGrdLst("SERVNAME", 0).Value.ToString)
         Forms.FrmRectify.Close()
     End Sub
+
+    <Fact> Sub CollectorateModifiedTwiceKeepsItsNewAddress()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructSM.con, "INSERT INTO CMAST (TABID,TYPE,NAME,CODE,ADDR,JURISD) VALUES (9001,1,'PUNE','P1','OLD ROAD','OLD AREA')", False)
+        Dim F As STaxMast = TestTree.Opened(Of STaxMast)("RdCollectorate")
+        F.DGrdLst.CurrentCell = F.DGrdLst.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("CNAME").Value.ToString = "PUNE").Cells("CNAME")
+        TestTree.Key(F, Keys.F3) : F.TxtAddress.Text = "NEW ROAD" : TestTree.Key(F, Keys.F10)
+        TestTree.Key(F, Keys.F3) : TestTree.Key(F, Keys.F10)
+        Assert.Equal("NEW ROAD", Tool.GetValue(Tool.StructSM.con, "SELECT ADDR FROM CMAST WHERE TABID = 9001", False).ToString)
+        F.Close()
+    End Sub
+
+    ' Focusing a type button switches the list's type: none can take the focus while a new entry is made, nor on BANK.
+    <Fact> Sub TypeButtonsTakeNoFocusInANewEntryNorOnBanks()
+        TestTree.Start()
+        Dim F As STaxMast = TestTree.Opened(Of STaxMast)("RdCollectorate")
+        TestTree.Key(F, Keys.F2) : F.TxtName.Text = "NASIK" : F.RdRange.Focus() : TestTree.Key(F, Keys.F10)
+        Assert.Equal("1", Tool.GetValue(Tool.StructSM.con, "SELECT TYPE FROM CMAST WHERE NAME = 'NASIK'", False).ToString)
+        F.Close()
+        F = TestTree.Opened(Of STaxMast)("RdBanks")
+        TestTree.Key(F, Keys.F2) : TestTree.Key(F, Keys.Escape) : F.RdCollectorate.Focus()
+        Assert.Equal(4, F.HelpType)
+        F.Close()
+    End Sub
 End Class
