@@ -111,8 +111,7 @@ Module CreateDB
             End If
             myDBcon.Open()
         Catch
-            ' Failures are shown and not rethrown. The caller carries on with whatever myDBcon
-            ' then holds.
+            ' Failures are shown and not rethrown. The caller skips a database left unopened.
             MsgBox(Err.Description, MsgBoxStyle.Information, Err.Source)
         End Try
     End Sub
@@ -231,8 +230,11 @@ Module CreateDB
             FrmPrgBar.ProgressBar1.Maximum = dbfnd
             For dbid = 0 To dbfnd - 1
                 dbstr = db_name(dbid).ToString
-                ' myDBcon is pointed at this database for every table below.
+                ' myDBcon is pointed at this database for every table below. A database that
+                ' selectDb cannot open is skipped, so its tables are not made in the one before.
+                myDBcon = New OleDbConnection
                 selectDb(Levelid, dbcode(dbid))
+                If myDBcon.State <> ConnectionState.Open Then Continue For
                 tbfnd = getCount("select count(t.tid) from table1 t where t.dbid=" & dbcode(dbid))
                 ' A count of 0 gives empty arrays, and the table loop below does not run.
                 ReDim tbcode(tbfnd - 1)
@@ -293,15 +295,15 @@ Module CreateDB
                                         ' keyfield is read as "True"/"False" text and converted to
                                         ' Boolean to choose the PRIMARY KEY clause.
                                         If rs.Item(4).ToString Then ' IF KEY FIELD THEN
-                                            addstr = addstr & "[" & rs.Item(0).ToString & "] " & DTYPE & " (" & rs.Item(2).ToString & ") PRIMARY KEY"
+                                            addstr = addstr & "[" & rs.Item(0).ToString & "] " & DTYPE & " " & tdc & "PRIMARY KEY"
                                         ElseIf rs.Item(3).ToString = " " Or rs.Item(3).ToString = "" Then ' IF NO DEFAULT VALUE 
-                                            addstr = addstr & "[" & rs.Item(0).ToString & "] " & DTYPE & " (" & rs.Item(2).ToString & ") "
+                                            addstr = addstr & "[" & rs.Item(0).ToString & "] " & DTYPE & " " & tdc
                                         Else
-                                            addstr = addstr & "[" & rs.Item(0).ToString & "] " & DTYPE & " (" & rs.Item(2).ToString & ")  DEFAULT " & rs.Item(3).ToString
+                                            addstr = addstr & "[" & rs.Item(0).ToString & "] " & DTYPE & " " & tdc & " DEFAULT " & rs.Item(3).ToString
                                         End If
                                     ElseIf k = fichk - 1 Then ' TO CHECK LAST FIELD
                                         If rs.Item(4).ToString Then
-                                            addstr = addstr & ",[" & rs.Item(0).ToString & "] " & DTYPE & " (" & rs.Item(2).ToString & ") PRIMARY KEY"
+                                            addstr = addstr & ",[" & rs.Item(0).ToString & "] " & DTYPE & " " & tdc & "PRIMARY KEY"
                                         ElseIf rs.Item(3).ToString = " " Or rs.Item(3).ToString = "" Then
                                             addstr = addstr & ",[" & rs.Item(0).ToString & "] " & DTYPE & " " & tdc
                                         Else
@@ -309,7 +311,7 @@ Module CreateDB
                                         End If
                                     Else
                                         If rs.Item(4).ToString Then
-                                            addstr = addstr & ",[" & rs.Item(0).ToString & "] " & DTYPE & " (" & rs.Item(2).ToString & ") PRIMARY KEY"
+                                            addstr = addstr & ",[" & rs.Item(0).ToString & "] " & DTYPE & " " & tdc & "PRIMARY KEY"
                                         ElseIf rs.Item(3).ToString.ToString = " " Or rs.Item(3).ToString = "" Then
                                             addstr = addstr & ",[" & rs.Item(0).ToString & "] " & DTYPE & " " & tdc
                                         Else
@@ -425,6 +427,8 @@ NextFld:
                                     f = rs.Item(3)
                                 End If
                             ElseIf rs.Item(1).ToString.ToUpper = "DATETIME" Then
+                                f = "Null"
+                                cmd = New OleDbCommand("ALTER TABLE " & Trim(tb_name(i)) & " ADD " & rs.Item(0) & " " & DTYPE & " ;", myDBcon)
                             Else
                                 If IsDBNull(rs.Item(3)) Then
                                     f = 0

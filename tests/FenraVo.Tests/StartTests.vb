@@ -40,4 +40,32 @@ Public Class StartTests
         Tool.OpnAssCon()
         Assert.Equal(1030.0, Val(Tool.GetValue(Tool.StructAss.con, "SELECT STPAID FROM CHAL WHERE TABID = 901", False).ToString))
     End Sub
+
+    ' The start on the tree laid out, with the assessee.
+    Private Shared Sub Opened()
+        Tool.SetServTaxConn() : Tool.OpnAssCon()
+    End Sub
+
+    ' The schema catalogue (SDATADEF) as the start's upgrade reads it: a new date field of an existing table, and a
+    ' database that cannot be made.
+    <Fact> Sub UpgradeMakesEachFieldOfTheCatalogueInItsOwnDatabase()
+        TestTree.Lay()
+        Dim Def As New Tool.myDatabase()
+        Def.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & TestTree.Root & "\SRVSUPPORT\SDATADEF.mdb")
+        Tool.DBQuery(Def.con, "INSERT INTO field1 (fid,tid,fname,dtype,dsize,keyfield,srno) VALUES (9001,13,'SEENON','DATETIME',0,0,999)", False)
+        Def.con.Close()
+        Assert.Equal(0, TestTree.Answering(AddressOf Opened))
+        Assert.Equal("0", Tool.GetValue(Tool.StructSM.con, "SELECT COUNT(SEENON) FROM CMAST", False).ToString)
+
+        ' The upgrade run again on a catalogue that names one more database, whose copy from blank.mdb fails.
+        Def.OpenConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & TestTree.Root & "\SRVSUPPORT\SDATADEF.mdb")
+        Tool.DBQuery(Def.con, "INSERT INTO db VALUES (9, 'EXTRA.mdb', 2)", False)
+        Tool.DBQuery(Def.con, "INSERT INTO table1 VALUES (99, 'EXTRATAB', 9)", False)
+        Tool.DBQuery(Def.con, "INSERT INTO field1 (fid,tid,fname,dtype,dsize,keyfield,srno) VALUES (9002,99,'TABID','DOUBLE',0,0,1)", False)
+        Def.con.Close()
+        File.Delete(Tool.eSUPPORTPATH & "\blank.mdb") : Directory.CreateDirectory(Tool.eSUPPORTPATH & "\blank.mdb")
+        File.Delete(Tool.DATAPATH & "\" & CreateDB.UpDtFileNm)
+        TestTree.Answering(Sub() CreateDB.CheckDatabase(2))
+        Assert.Equal("", Tool.GetValue(Tool.StructSM.con, "SELECT COUNT(*) FROM EXTRATAB", False).ToString)
+    End Sub
 End Class
