@@ -41,9 +41,9 @@ Partial Module DosReports
                     incr = IIf(RHalf = 1, Mon, Mon - 6)
                 End If
                 If MBool Then
-                    ' tFlag picks the levy: 1 is tax, 2 is the cess named by OptCess ("E" or "S"),
-                    ' and 4 is the further levy.
-                    Select Case tFlag
+                    ' tFlag picks the levy: 1 is tax, 2 is the cess named by OptCess ("E", "S" or
+                    ' "B" for both), and 4, or 2 with "K", is the further levy.
+                    Select Case IIf(tFlag = 2 And OptCess = "K", 4, tFlag)
                         Case 1
                             ' For RType 1, columns 1 and 4 both add up. Any other type adds to
                             ' column 2 only.
@@ -54,14 +54,15 @@ Partial Module DosReports
                                 MtArr(incr)(2) += dr.Item("TaxCr")
                             End If
                         Case 2
-                            If OptCess = "E" Then
+                            If OptCess = "B" Or OptCess = "E" Then
                                 If RType = 1 Then
                                     MtArr(incr)(1) += dr.Item("CessCr")
                                     MtArr(incr)(4) += dr.Item("NCess")
                                 Else
                                     MtArr(incr)(2) += dr.Item("CessCr")
                                 End If
-                            ElseIf OptCess = "S" Then
+                            End If
+                            If OptCess = "B" Or OptCess = "S" Then
                                 If RType = 1 Then
                                     MtArr(incr)(1) += dr.Item("SHECessCr")
                                     MtArr(incr)(4) += dr.Item("NSHE")

@@ -156,6 +156,18 @@ Public Class ReturnTests
         Assert.Equal({300.0, 100.0}, {CDbl(M(2)(1)), CDbl(M(2)(4))})
     End Sub
 
+    ' The cess rows of distributed credit: "B" (the return before 2012) counts both cesses, "K" (from 2016) the KKC.
+    <Fact> Sub DistributedCreditOfBothCessesAndOfKkcIsCounted()
+        TestTree.Start()
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO IDIST (TABID,[TYPE],[DATE],CESSCR,NCESS,SHECESSCR,NSHE,KCCCRED,KCCDIST) VALUES (1,1,'20160515',20,4,10,2,50,5)", False)
+        Tool.SetupArr(3) = 1
+        For Each Opt As String In {"B", "K"}
+            Dim M() As Object = {Nothing, New Object() {0, 0, 0, 0, 0}, New Object() {0, 0, 0, 0, 0}}
+            DosReports.GetIST3CrDet(1, M, 2, 1, Opt)
+            Assert.Equal(If(Opt = "B", {30.0, 6.0}, {50.0, 5.0}), {CDbl(M(2)(1)), CDbl(M(2)(4))})
+        Next
+    End Sub
+
     ' The three-line challan number of the special print keeps all 17 characters of a 17-character number.
     <Fact> Sub SeventeenCharacterChallanNumberIsPrintedWhole()
         TestTree.Start()
