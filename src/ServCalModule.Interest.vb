@@ -38,8 +38,8 @@ Partial Module ServCalModule
         ' These are the built-in period end dates. They line up by index with aryRate and are used
         ' only for slots the table did not fill.
         Dim aryYr() As Object = {ToolModule.SetDateInSaveFormat(D1_YR), ToolModule.SetDateInSaveFormat(D2_YR), ToolModule.SetDateInSaveFormat(D3_YR), _
-                                 ToolModule.SetDateInSaveFormat(D4_YR), ToolModule.SetDateInSaveFormat(D5_YR), ToolModule.SetDateInSaveFormat(D6_YR), ""}
-        Dim aryRate() As Double = {18, 24, 15, 13, 18, 18, 15}
+                                 ToolModule.SetDateInSaveFormat(D4_YR), ToolModule.SetDateInSaveFormat(D5_YR), ToolModule.SetDateInSaveFormat(D6_YR), "", "", ""}
+        Dim aryRate() As Double = {18, 24, 15, 13, 18, 18, 24, 30, 15}
         Dim ArryDate() As Object = {}
         Dim ArryRate() As Double = {}
         Dim k As Integer = 0
@@ -78,10 +78,10 @@ Partial Module ServCalModule
             End While : Tool.StructM.cmd.Dispose() : Tool.StructM.dr.Close()
         Catch ex As Exception
         End Try
-        ' This pads both arrays to at least 8 slots with the built-in value at the same index. The
+        ' This pads both arrays to at least 9 slots with the built-in value at the same index. The
         ' ReDim runs before the lookup, so the loop always ends even when the lookup throws. An
-        ' index past the 7 built-in rates throws, and that slot keeps its default.
-        While ArryDate.Length < 8
+        ' index past the built-in values throws, and that slot keeps its default.
+        While ArryDate.Length < 9
             Try
                 ReDim Preserve ArryDate(ArryDate.Length), ArryRate(ArryRate.Length)
                 ArryDate(ArryDate.Length - 1) = aryYr(ArryDate.Length - 1)

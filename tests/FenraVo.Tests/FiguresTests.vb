@@ -29,6 +29,16 @@ Public Class FiguresTests
         Assert.Matches("Interest on +16800 +116 \(ST: +111 EC: +0 SHE: +0 SBC: +5 KKC: +0\)", F.RtbView.Text)
     End Sub
 
+    ' 10000 paid 10 days late after 13/05/2016 bears 15%, also when the rate row from 14/05/2016, or every interest row,
+    ' has been removed from the rates.
+    <Fact> Sub InterestAfter13May2016WithoutItsRateRowUsesTheBuiltInRate()
+        TestTree.Start()
+        For Each Removed As String In {"FROMDATE = '20160514'", "TABID > 0"}
+            Tool.DBQuery(Tool.StructSM.con, "DELETE FROM STAXRATE WHERE RATETYPE = 2 AND " & Removed, False)
+            Assert.Equal(41.0, ServCalModule.IntSCal(10000, "20160530", "20160520"))
+        Next
+    End Sub
+
     ' Rule 6(3) and 6(4A) entries with SB cess 75 and 40 (bills of 15000 and 8000 at 0.5%) go to the challan's SB cess.
     <Fact> Sub Rule6SbCessIsCarriedToTheChallan()
         TestTree.Start()
