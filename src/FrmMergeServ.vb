@@ -56,12 +56,18 @@ Public Class FrmMergeServ
             Finally
                 Tool.DisposeCmd(Tool.StructM.cmd, Tool.StructM.dr, Nothing)
             End Try
-            ' Each update runs on its own. If one throws, the rest are skipped and the catch only
+            ' The four updates run in one transaction: if one fails, none is kept and the catch
             ' shows the error.
-            Tool.DBQuery(Tool.StructAss.con, "UPDATE OPUT SET SERV = " & tocode & " WHERE SERV = " & tempid, True)
-            Tool.DBQuery(Tool.StructAss.con, "UPDATE CHAL SET SERV = " & tocode & " WHERE SERV = " & tempid, True)
-            Tool.DBQuery(Tool.StructAss.con, "UPDATE IPUT SET ISERV = " & tocode & " WHERE ISERV = " & tempid, True)
-            Tool.DBQuery(Tool.StructAss.con, "UPDATE IDIST SET ISERV = " & tocode & " WHERE ISERV = " & tempid, True)
+            Dim Tr As OleDbTransaction = Tool.StructAss.con.BeginTransaction()
+            Try
+                Call New OleDbCommand("UPDATE OPUT SET SERV = " & tocode & " WHERE SERV = " & tempid, Tool.StructAss.con, Tr).ExecuteNonQuery()
+                Call New OleDbCommand("UPDATE CHAL SET SERV = " & tocode & " WHERE SERV = " & tempid, Tool.StructAss.con, Tr).ExecuteNonQuery()
+                Call New OleDbCommand("UPDATE IPUT SET ISERV = " & tocode & " WHERE ISERV = " & tempid, Tool.StructAss.con, Tr).ExecuteNonQuery()
+                Call New OleDbCommand("UPDATE IDIST SET ISERV = " & tocode & " WHERE ISERV = " & tempid, Tool.StructAss.con, Tr).ExecuteNonQuery()
+                Tr.Commit()
+            Catch
+                Tr.Rollback() : Throw
+            End Try
 
             MsgBox("Service Merged successfully ...", MsgBoxStyle.Information)
             Me.Close()

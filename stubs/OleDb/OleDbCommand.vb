@@ -1,5 +1,5 @@
-' Stand-in for the Jet OLE DB provider (System.Data.OleDb): command, positional parameters, data reader, data
-' adapter and exception, as the program uses them, over the SQLite connection in OleDbConnection.vb.
+' Stand-in for the Jet OLE DB provider (System.Data.OleDb): command, transaction, positional parameters, data reader,
+' data adapter and exception, as the program uses them, over the SQLite connection in OleDbConnection.vb.
 Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
@@ -14,6 +14,10 @@ Namespace Global.System.Data.OleDb
         Public Sub New(cmdText As String, Optional connection As OleDbConnection = Nothing)
             CommandText = cmdText
             Me.Connection = connection
+        End Sub
+
+        Public Sub New(cmdText As String, connection As OleDbConnection, transaction As OleDbTransaction)
+            Me.New(cmdText, connection)
         End Sub
 
         Private Function Con() As OleDbConnection
@@ -32,6 +36,19 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Sub Dispose()
+        End Sub
+    End Class
+
+    Public Class OleDbTransaction
+        Private ReadOnly Tr As SqliteTransaction
+        Friend Sub New(tr As SqliteTransaction)
+            Me.Tr = tr
+        End Sub
+        Public Sub Commit()
+            Tr.Commit()
+        End Sub
+        Public Sub Rollback()
+            Tr.Rollback()
         End Sub
     End Class
 

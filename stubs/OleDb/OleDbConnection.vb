@@ -38,6 +38,11 @@ Namespace Global.System.Data.OleDb
             Db.Open()
         End Sub
 
+        ' The commands run on this connection until Commit or Rollback belong to the transaction.
+        Public Function BeginTransaction() As OleDbTransaction
+            Return New OleDbTransaction(Db.BeginTransaction())
+        End Function
+
         Public Sub Close()
             If Db IsNot Nothing Then Db.Dispose()
             Db = Nothing

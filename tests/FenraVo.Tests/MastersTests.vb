@@ -64,4 +64,21 @@ Public Class MastersTests
         Assert.Equal(4, F.HelpType)
         F.Close()
     End Sub
+
+    ' MERGE SERVICE CATEGORY moves the From service's entries to the To service: all of them or, when one table refuses
+    ' the change (another user's lock, here a trigger), none.
+    <Fact> Sub MergedServiceMovesAllItsEntriesOrNone()
+        TestTree.Start()
+        Dim F As FrmMergeServ = TestTree.Opened(Of FrmMergeServ)("RdMerge")
+        F.CboFrom.SelectedIndex = 0 : F.CboTo.SelectedIndex = 1
+        Dim FromId As Double = Tool.GetSetComboId(F.CboFrom.Text, True), ToId As Double = Tool.GetSetComboId(F.CboTo.Text, True)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO OPUT (TABID,SERV) VALUES (1," & FromId & ")", False)
+        Tool.DBQuery(Tool.StructAss.con, "INSERT INTO IDIST (TABID,ISERV) VALUES (1," & FromId & ")", False)
+        Tool.DBQuery(Tool.StructAss.con, "CREATE TRIGGER Locked BEFORE UPDATE ON IDIST BEGIN SELECT RAISE(ABORT, 'IDIST is locked'); END", False)
+        Assert.Equal(1, TestTree.Answering(Sub() TestTree.Key(F, Keys.F10)))
+        Assert.Equal(FromId, Val(Tool.GetValue(Tool.StructAss.con, "SELECT SERV FROM OPUT", False).ToString))
+        Tool.DBQuery(Tool.StructAss.con, "DROP TRIGGER Locked", False)
+        TestTree.Answering(Sub() TestTree.Key(F, Keys.F10))
+        Assert.Equal({ToId, ToId}, {Val(Tool.GetValue(Tool.StructAss.con, "SELECT SERV FROM OPUT", False).ToString), Val(Tool.GetValue(Tool.StructAss.con, "SELECT ISERV FROM IDIST", False).ToString)})
+    End Sub
 End Class
