@@ -233,8 +233,8 @@ Partial Public Class FrmMain
                         End Try
                         If bStatus = False Then
                             ' Timeout is in milliseconds. Upload failures are swallowed by the
-                            ' outer Catch.
-                            My.Computer.Network.UploadFile(tFile, "ftp://FTP_USER@www.taxvendor.example/" & rFile & "/" & tFile, "FTP_USER", "FTP_PASSWORD", False, 1000000, FileIO.UICancelOption.DoNothing)
+                            ' outer Catch. The account is the installation's (FtpUser, FtpPassword).
+                            My.Computer.Network.UploadFile(tFile, "ftp://" & My.Settings.FtpUser & "@www.taxvendor.example/" & rFile & "/" & tFile, My.Settings.FtpUser, My.Settings.FtpPassword, False, 1000000, FileIO.UICancelOption.DoNothing)
                         End If
                     End If
                 Catch

@@ -50,6 +50,20 @@ Namespace My
                 Return CType(Me("MailServer"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property FtpUser() As String
+            Get
+                Return CType(Me("FtpUser"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public ReadOnly Property FtpPassword() As String
+            Get
+                Return CType(Me("FtpPassword"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
